@@ -1,0 +1,61 @@
+Partial Class EditJob
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents txtCust_Code As System.Windows.Forms.TextBox
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents txtJobNo As System.Windows.Forms.TextBox
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents lblCustName As System.Windows.Forms.Label
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents txtSteamShip As System.Windows.Forms.TextBox
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents txtComments As System.Windows.Forms.TextBox
+    Friend WithEvents C1DPickupDate As C1.Win.C1Input.C1DateEdit
+    Friend WithEvents txtBooking As System.Windows.Forms.TextBox
+    Friend WithEvents txtReferenceNum As System.Windows.Forms.TextBox
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents txtContainer As System.Windows.Forms.TextBox
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents lblReturnDock As System.Windows.Forms.Label
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents txtReturnDock As System.Windows.Forms.TextBox
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents C1DDropDate As C1.Win.C1Input.C1DateEdit
+    Friend WithEvents lblJobStatus As System.Windows.Forms.Label
+    Friend WithEvents ToolTip As System.Windows.Forms.ToolTip
+    Friend WithEvents C1SL As C1.Win.C1Sizer.C1SizerLight
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents C1NJobAmt As C1.Win.C1Input.C1NumericEdit
+    Friend WithEvents txtPickFrom As System.Windows.Forms.TextBox
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents txtPickCity As System.Windows.Forms.TextBox
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents txtPickProv As System.Windows.Forms.TextBox
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents txtPickPostal As System.Windows.Forms.TextBox
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
+    Friend WithEvents txtDropPostal As System.Windows.Forms.TextBox
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents txtDropProv As System.Windows.Forms.TextBox
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents txtDropCity As System.Windows.Forms.TextBox
+    Friend WithEvents Label21 As System.Windows.Forms.Label
+    Friend WithEvents Label23 As System.Windows.Forms.Label
+    Friend WithEvents txtDropName As System.Windows.Forms.TextBox
+    Friend WithEvents Label24 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox3 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox4 As System.Windows.Forms.GroupBox
+    Friend WithEvents CmbCanSize As System.Windows.Forms.ComboBox
+    Friend WithEvents cmbTrType As System.Windows.Forms.ComboBox
+    Friend WithEvents Label25 As System.Windows.Forms.Label
+    Friend WithEvents txtPickAddr As System.Windows.Forms.TextBox
+    Friend WithEvents txtDropAddr As System.Windows.Forms.TextBox
+    Friend WithEvents Label22 As System.Windows.Forms.Label
+    Friend WithEvents txtPickUpDock As System.Windows.Forms.TextBox
+    Friend WithEvents lblPickupDock As System.Windows.Forms.Label
+
+End Class

@@ -1,0 +1,50 @@
+Partial Class FrmMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents mnuReportsRecieptsList As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuReportsReceiptsSummary As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator8 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuReportsTablesList As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuReportsTableCustomer As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuReportsTableDriver As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuReportsTableTruck As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator9 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuReportsDriver As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuReportsDriverPhoneList As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuReportsDriverLicenceExpiry As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuReportsDriverNationalAbs As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuReportsDriverPublicAbstract As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuReportsDriverTDGExpiry As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator10 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuReportsDriverStartDate As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator11 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuReportsTruck As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator12 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuReportsMisc As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuReportsMiscLetterHead As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuReportsMiscFaxCover As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuPayables As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuPayablesInvoices As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuPayablesPayments As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator13 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuPayablesType As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator14 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuPayablesReverse As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator15 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuPayablesReports As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuPayablesReportsOutstandingList As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuPayablesReportsOutDueList As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuPayablesReportListbyInvDate As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuPayablesReportsListbyAcctype As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuPayablesReportsPaidList As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuGlobal As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuGlobalCustCodeChange As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuGlobalChangeVendor As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator16 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuGlobalCustCodeMerge As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuSystem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuSystemUser As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuSystemChangePassword As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator17 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuSystemSysDefaults As System.Windows.Forms.ToolStripMenuItem
+End Class

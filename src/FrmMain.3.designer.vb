@@ -1,0 +1,49 @@
+Partial Class FrmMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents mnuSystemSalesTax As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator18 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuSystemLogo As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator19 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuSystemGridLayout As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator20 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuSystemLicense As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuSystemHelp As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuSystemAbout As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuSystemInvDet As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator23 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuDisplayCustomerSalesTotal As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator24 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuReceiptsDebitCreditNote As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuReceiptsDBCrInvoice As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuDriverPayTruckOwners As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator27 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuDriverPayOwnerPay As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuDriverPayDriver As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator28 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuDriverPayReversePayment As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator30 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuDriverPayReports As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuDriverPayReportsPayTransList As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuDriverPayReportsPayCheqDet As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuDriverPayReportsUnitAlloc As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator31 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuTablesTrailer As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuTablesOtherEquipment As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator32 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuTablesSalesman As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuTablesInvType As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator6 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuTablesMType As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuTablesTerminal As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuPayablesVendor As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuReportsInvoices As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuReportsSalesbySalesman As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuReportsBookingList As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator7 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuReportsTableTrailer As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuReportsTableOtherEq As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuReportsTableSalesman As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator33 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuReportsTruckSummaryList As System.Windows.Forms.ToolStripMenuItem
+End Class

@@ -1,0 +1,50 @@
+Partial Class FrmMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents mnuReportsTruckInsuranceExpiry As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuReportsTruckSafetyExpiry As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator25 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuReportsTruckMaintenance As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuReportsTrailer As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuReportsTrailerSummaryList As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuReportsTrailerInsExp As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuReportsTrailerSafetyExp As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator34 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator35 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuReportsTrailerMaintenanceList As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuReportsOE As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuReportsOESummaryList As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator36 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuReportsOESafetyExp As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator37 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuReportsOEMaintenanceList As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuDriverHourlyPay As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator22 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuDriverClosedHourlyPay As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator29 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuReportsJobToInv As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator38 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuGlobalChangeDriver As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuGlobalChangeTruckUnitNo As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuGlobalChangeTrailerUnitNo As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator39 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuTablesLoadDrop As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuBooking As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents C1SLight As C1.Win.C1Sizer.C1SizerLight
+    Friend WithEvents mnuSystemDataIntegrity As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator40 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents SyraLioHelpProvider As System.Windows.Forms.HelpProvider
+    Friend WithEvents ToolStripSeparator41 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuReportsBookingDetailList As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuSystemPostingPeriod As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator42 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuTablesCityCode As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuSystemEmailDef As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator43 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuReportsBadDebt As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuReportsPostingSummary As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuDispatch As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TSMenuDispatch As System.Windows.Forms.ToolStripButton
+    Friend WithEvents mnySystemChequeLayout As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuTablesCellProvider As System.Windows.Forms.ToolStripMenuItem
+End Class

@@ -1,0 +1,53 @@
+Partial Class FrmMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents TSMenu As System.Windows.Forms.ToolStrip
+    Friend WithEvents TSMenuJobs As System.Windows.Forms.ToolStripButton
+    Friend WithEvents TSMenuInvoice As System.Windows.Forms.ToolStripButton
+    Friend WithEvents TSMenuReceipts As System.Windows.Forms.ToolStripButton
+    Friend WithEvents TSMenuCustomer As System.Windows.Forms.ToolStripButton
+    Friend WithEvents TSMenuTruck As System.Windows.Forms.ToolStripButton
+    Friend WithEvents TSMenuDriver As System.Windows.Forms.ToolStripButton
+    Friend WithEvents TSMenuPayables As System.Windows.Forms.ToolStripButton
+    Friend WithEvents TSMenuExit As System.Windows.Forms.ToolStripButton
+    Friend WithEvents MSMainMenu As System.Windows.Forms.MenuStrip
+    Friend WithEvents mnuFile As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFileOpenExisting As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFileCreateNew As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuFileReIndex As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuFileBackup As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuFileExit As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuJobs As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuInvoicing As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuCustomer As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuDisplay As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuDisplayCustomerActivity As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuDisplaySalesGSTSummary As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuDisplayCustomerSummary As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuDisplayARSummaryTotals As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuDisplayAgedSummary As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuDisplayContainerTotal As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuReciepts As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuReceiptsApplyPayments As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuReceiptsRevPayment As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuDriverPay As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuTables As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuTablesCustomer As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuTablesDrivers As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuTablesUnitTruck As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator5 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuTablesPaymentType As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuReports As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuReportsStatements As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuReportsGSTandSalesPosted As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuReportsInvoiceListOpen As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuReportsAgedAr As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator26 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuReportsSalesSummary As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuReportsOutStandingbyCust As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator21 As System.Windows.Forms.ToolStripSeparator
+End Class

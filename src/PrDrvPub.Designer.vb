@@ -1,0 +1,239 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class PrDrvPub
+    Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(PrDrvPub))
+        Me.lblTo = New System.Windows.Forms.Label()
+        Me.C1DToDate = New C1.Win.C1Input.C1DateEdit()
+        Me.lblFrom = New System.Windows.Forms.Label()
+        Me.C1DFromDate = New C1.Win.C1Input.C1DateEdit()
+        Me.btnPrint = New System.Windows.Forms.Button()
+        Me.btnExit = New System.Windows.Forms.Button()
+        Me.ChkActive = New System.Windows.Forms.CheckBox()
+        Me.gbHorvRule = New System.Windows.Forms.GroupBox()
+        Me.ToolTip = New System.Windows.Forms.ToolTip(Me.components)
+        Me.btnPreview = New System.Windows.Forms.Button()
+        Me.Pdoc = New C1.C1Preview.C1PrintDocument()
+        Me.C1SLight = New C1.Win.C1Sizer.C1SizerLight(Me.components)
+        Me.CNetHelpProvider = New System.Windows.Forms.HelpProvider()
+        CType(Me.C1DToDate, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.C1DFromDate, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Pdoc, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.C1SLight, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'lblTo
+        '
+        Me.CNetHelpProvider.SetHelpKeyword(Me.lblTo, "AR_Form_PrDrvPub.htm#PrDrvPub_lblTo")
+        Me.CNetHelpProvider.SetHelpNavigator(Me.lblTo, System.Windows.Forms.HelpNavigator.Topic)
+        Me.lblTo.Location = New System.Drawing.Point(56, 48)
+        Me.lblTo.Name = "lblTo"
+        Me.CNetHelpProvider.SetShowHelp(Me.lblTo, True)
+        Me.lblTo.Size = New System.Drawing.Size(224, 18)
+        Me.lblTo.TabIndex = 103
+        Me.lblTo.Text = "To Public Abstract Expiry Date:"
+        Me.lblTo.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        '
+        'C1DToDate
+        '
+        Me.C1DToDate.AllowSpinLoop = False
+        Me.C1DToDate.BackColor = System.Drawing.Color.White
+        Me.C1DToDate.Calendar.CurrentCulture = New System.Globalization.CultureInfo("en-CA")
+        Me.C1DToDate.Calendar.DayNameLength = 1
+        Me.C1DToDate.Calendar.MinDate = New Date(1980, 1, 1, 0, 0, 0, 0)
+        Me.C1DToDate.EmptyAsNull = True
+        Me.C1DToDate.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.C1DToDate.FormatType = CType(18, C1.Win.C1Input.FormatTypeEnum)
+        Me.CNetHelpProvider.SetHelpKeyword(Me.C1DToDate, "AR_Form_PrDrvPub.htm#PrDrvPub_C1DToDate")
+        Me.CNetHelpProvider.SetHelpNavigator(Me.C1DToDate, System.Windows.Forms.HelpNavigator.Topic)
+        Me.C1DToDate.ImagePadding = New System.Windows.Forms.Padding(0, 0, 0, 0)
+        Me.C1DToDate.Location = New System.Drawing.Point(280, 48)
+        Me.C1DToDate.Name = "C1DToDate"
+        Me.CNetHelpProvider.SetShowHelp(Me.C1DToDate, True)
+        Me.C1DToDate.Size = New System.Drawing.Size(136, 19)
+        Me.C1DToDate.TabIndex = 1
+        Me.C1DToDate.Tag = Nothing
+        '
+        'lblFrom
+        '
+        Me.CNetHelpProvider.SetHelpKeyword(Me.lblFrom, "AR_Form_PrDrvPub.htm#PrDrvPub_lblFrom")
+        Me.CNetHelpProvider.SetHelpNavigator(Me.lblFrom, System.Windows.Forms.HelpNavigator.Topic)
+        Me.lblFrom.Location = New System.Drawing.Point(25, 16)
+        Me.lblFrom.Name = "lblFrom"
+        Me.CNetHelpProvider.SetShowHelp(Me.lblFrom, True)
+        Me.lblFrom.Size = New System.Drawing.Size(255, 18)
+        Me.lblFrom.TabIndex = 102
+        Me.lblFrom.Text = "From Public Abstract Expiry Date:"
+        Me.lblFrom.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        '
+        'C1DFromDate
+        '
+        Me.C1DFromDate.AllowSpinLoop = False
+        Me.C1DFromDate.BackColor = System.Drawing.Color.White
+        Me.C1DFromDate.Calendar.CurrentCulture = New System.Globalization.CultureInfo("en-CA")
+        Me.C1DFromDate.Calendar.DayNameLength = 1
+        Me.C1DFromDate.Calendar.MinDate = New Date(1980, 1, 1, 0, 0, 0, 0)
+        Me.C1DFromDate.EmptyAsNull = True
+        Me.C1DFromDate.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.C1DFromDate.FormatType = CType(18, C1.Win.C1Input.FormatTypeEnum)
+        Me.CNetHelpProvider.SetHelpKeyword(Me.C1DFromDate, "AR_Form_PrDrvPub.htm#PrDrvPub_C1DFromDate")
+        Me.CNetHelpProvider.SetHelpNavigator(Me.C1DFromDate, System.Windows.Forms.HelpNavigator.Topic)
+        Me.C1DFromDate.ImagePadding = New System.Windows.Forms.Padding(0, 0, 0, 0)
+        Me.C1DFromDate.Location = New System.Drawing.Point(280, 16)
+        Me.C1DFromDate.Name = "C1DFromDate"
+        Me.CNetHelpProvider.SetShowHelp(Me.C1DFromDate, True)
+        Me.C1DFromDate.Size = New System.Drawing.Size(136, 19)
+        Me.C1DFromDate.TabIndex = 0
+        Me.C1DFromDate.Tag = Nothing
+        '
+        'btnPrint
+        '
+        Me.btnPrint.AccessibleDescription = ""
+        Me.btnPrint.AccessibleName = ""
+        Me.btnPrint.BackColor = System.Drawing.SystemColors.ButtonHighlight
+        Me.btnPrint.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.CNetHelpProvider.SetHelpKeyword(Me.btnPrint, "AR_Form_PrDrvPub.htm#PrDrvPub_btnPrint")
+        Me.CNetHelpProvider.SetHelpNavigator(Me.btnPrint, System.Windows.Forms.HelpNavigator.Topic)
+        Me.btnPrint.ImeMode = System.Windows.Forms.ImeMode.NoControl
+        Me.btnPrint.Location = New System.Drawing.Point(272, 96)
+        Me.btnPrint.Name = "btnPrint"
+        Me.CNetHelpProvider.SetShowHelp(Me.btnPrint, True)
+        Me.btnPrint.Size = New System.Drawing.Size(85, 27)
+        Me.btnPrint.TabIndex = 4
+        Me.btnPrint.Text = "&Print"
+        Me.btnPrint.UseVisualStyleBackColor = False
+        '
+        'btnExit
+        '
+        Me.btnExit.AccessibleDescription = ""
+        Me.btnExit.AccessibleName = ""
+        Me.btnExit.BackColor = System.Drawing.SystemColors.ButtonHighlight
+        Me.btnExit.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.CNetHelpProvider.SetHelpKeyword(Me.btnExit, "AR_Form_PrDrvPub.htm#PrDrvPub_btnExit")
+        Me.CNetHelpProvider.SetHelpNavigator(Me.btnExit, System.Windows.Forms.HelpNavigator.Topic)
+        Me.btnExit.ImeMode = System.Windows.Forms.ImeMode.NoControl
+        Me.btnExit.Location = New System.Drawing.Point(496, 96)
+        Me.btnExit.Name = "btnExit"
+        Me.CNetHelpProvider.SetShowHelp(Me.btnExit, True)
+        Me.btnExit.Size = New System.Drawing.Size(85, 27)
+        Me.btnExit.TabIndex = 5
+        Me.btnExit.Text = "E&xit"
+        Me.btnExit.UseVisualStyleBackColor = False
+        '
+        'ChkActive
+        '
+        Me.ChkActive.Checked = True
+        Me.ChkActive.CheckState = System.Windows.Forms.CheckState.Checked
+        Me.CNetHelpProvider.SetHelpKeyword(Me.ChkActive, "AR_Form_PrDrvPub.htm#PrDrvPub_ChkActive")
+        Me.CNetHelpProvider.SetHelpNavigator(Me.ChkActive, System.Windows.Forms.HelpNavigator.Topic)
+        Me.ChkActive.Location = New System.Drawing.Point(440, 48)
+        Me.ChkActive.Name = "ChkActive"
+        Me.CNetHelpProvider.SetShowHelp(Me.ChkActive, True)
+        Me.ChkActive.Size = New System.Drawing.Size(192, 20)
+        Me.ChkActive.TabIndex = 2
+        Me.ChkActive.Text = "Print Active Drivers Only"
+        '
+        'gbHorvRule
+        '
+        Me.gbHorvRule.BackColor = System.Drawing.Color.Gray
+        Me.CNetHelpProvider.SetHelpKeyword(Me.gbHorvRule, "AR_Form_PrDrvPub.htm#PrDrvPub_gbHorvRule")
+        Me.CNetHelpProvider.SetHelpNavigator(Me.gbHorvRule, System.Windows.Forms.HelpNavigator.Topic)
+        Me.gbHorvRule.Location = New System.Drawing.Point(0, 80)
+        Me.gbHorvRule.Name = "gbHorvRule"
+        Me.CNetHelpProvider.SetShowHelp(Me.gbHorvRule, True)
+        Me.gbHorvRule.Size = New System.Drawing.Size(670, 2)
+        Me.gbHorvRule.TabIndex = 101
+        Me.gbHorvRule.TabStop = False
+        '
+        'btnPreview
+        '
+        Me.btnPreview.AccessibleDescription = ""
+        Me.btnPreview.AccessibleName = ""
+        Me.btnPreview.BackColor = System.Drawing.SystemColors.ButtonHighlight
+        Me.btnPreview.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.CNetHelpProvider.SetHelpKeyword(Me.btnPreview, "AR_Form_PrDrvPub.htm#PrDrvPub_btnPreview")
+        Me.CNetHelpProvider.SetHelpNavigator(Me.btnPreview, System.Windows.Forms.HelpNavigator.Topic)
+        Me.btnPreview.ImeMode = System.Windows.Forms.ImeMode.NoControl
+        Me.btnPreview.Location = New System.Drawing.Point(68, 96)
+        Me.btnPreview.Name = "btnPreview"
+        Me.CNetHelpProvider.SetShowHelp(Me.btnPreview, True)
+        Me.btnPreview.Size = New System.Drawing.Size(85, 27)
+        Me.btnPreview.TabIndex = 3
+        Me.btnPreview.Text = "P&review"
+        Me.btnPreview.UseVisualStyleBackColor = False
+        '
+        'Pdoc
+        '
+        Me.Pdoc.DocumentInfo.Creator = "C1Reports Engine version 2.6.20112.54405"
+        '
+        'CNetHelpProvider
+        '
+        Me.CNetHelpProvider.HelpNamespace = "AR.chm"
+        '
+        'C1SLight
+        '
+        Me.C1SLight.SetAutoResize(Me, True)
+        '
+        'PrDrvPub
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(8.0!, 15.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.ClientSize = New System.Drawing.Size(666, 135)
+        Me.Controls.Add(Me.btnPreview)
+        Me.Controls.Add(Me.lblTo)
+        Me.Controls.Add(Me.C1DToDate)
+        Me.Controls.Add(Me.lblFrom)
+        Me.Controls.Add(Me.C1DFromDate)
+        Me.Controls.Add(Me.btnPrint)
+        Me.Controls.Add(Me.btnExit)
+        Me.Controls.Add(Me.ChkActive)
+        Me.Controls.Add(Me.gbHorvRule)
+        Me.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
+        Me.CNetHelpProvider.SetHelpKeyword(Me, "AR_Form_PrDrvPub.htm")
+        Me.CNetHelpProvider.SetHelpNavigator(Me, System.Windows.Forms.HelpNavigator.Topic)
+        Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
+        Me.KeyPreview = True
+        Me.MaximizeBox = False
+        Me.MinimizeBox = False
+        Me.Name = "PrDrvPub"
+        Me.CNetHelpProvider.SetShowHelp(Me, True)
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Text = "Print Driver Public Abstract Expiry List"
+        CType(Me.C1DToDate, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.C1DFromDate, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Pdoc, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.C1SLight, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+
+    End Sub
+
+    Friend WithEvents C1DToDate As C1.Win.C1Input.C1DateEdit
+    Friend WithEvents C1DFromDate As C1.Win.C1Input.C1DateEdit
+    Friend WithEvents btnPrint As System.Windows.Forms.Button
+    Friend WithEvents btnExit As System.Windows.Forms.Button
+    Friend WithEvents ChkActive As System.Windows.Forms.CheckBox
+    Friend WithEvents gbHorvRule As System.Windows.Forms.GroupBox
+    Friend WithEvents ToolTip As System.Windows.Forms.ToolTip
+    Friend WithEvents lblTo As System.Windows.Forms.Label
+    Friend WithEvents lblFrom As System.Windows.Forms.Label
+    Friend WithEvents Pdoc As C1.C1Preview.C1PrintDocument
+    Friend WithEvents C1SLight As C1.Win.C1Sizer.C1SizerLight
+    Friend WithEvents CNetHelpProvider As System.Windows.Forms.HelpProvider
+    Friend WithEvents btnPreview As System.Windows.Forms.Button
+End Class

@@ -1,0 +1,58 @@
+Partial Class PrSalesMan
+    Inherits System.Windows.Forms.Form
+
+#Region " Windows Form Designer generated code "
+    Private components As System.ComponentModel.IContainer
+
+    'Form overrides dispose to clean up the component list.
+    Protected Overloads Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing Then
+            If Not (components Is Nothing) Then
+                components.Dispose()
+            End If
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer. 
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(PrSalesMan))
+        Me.Pdoc = New C1.C1Preview.C1PrintDocument
+        Me.CNetHelpProvider = New System.Windows.Forms.HelpProvider
+        CType(Me.Pdoc, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'Pdoc
+        '
+        Me.Pdoc.DocumentInfo.Creator = "C1Reports Engine version 2.6.20101.54005"
+        '
+        'CNetHelpProvider
+        '
+        Me.CNetHelpProvider.HelpNamespace = "AR.chm"
+        '
+        'PrSalesMan
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(8.0!, 15.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.ClientSize = New System.Drawing.Size(293, 28)
+        Me.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedToolWindow
+        Me.CNetHelpProvider.SetHelpKeyword(Me, "AR_Form_PrSalesMan.htm")
+        Me.CNetHelpProvider.SetHelpNavigator(Me, System.Windows.Forms.HelpNavigator.Topic)
+        Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
+        Me.KeyPreview = True
+        Me.Name = "PrSalesMan"
+        Me.CNetHelpProvider.SetShowHelp(Me, True)
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Text = "Print Salesman List"
+        CType(Me.Pdoc, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+
+    End Sub
+    Friend WithEvents Pdoc As C1.C1Preview.C1PrintDocument
+    Friend WithEvents CNetHelpProvider As System.Windows.Forms.HelpProvider
+#End Region
+
+End Class
