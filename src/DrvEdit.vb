@@ -32,6 +32,7 @@ Public Class DrvEdit
         Me.New()
         cDriverId = cCode.ToString()
         lNewDriver = lNew
+        cMode = cEd
 
     End Sub
 

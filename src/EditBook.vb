@@ -814,7 +814,7 @@ Public Class EditBook
         SysVar.TJobNoTable.PutString("PickFrom", txtPickFrom.Text.ToString.Trim)
         SysVar.TJobNoTable.PutString("PickAddr", txtPickAddr.Text.ToString.Trim)
         SysVar.TJobNoTable.PutString("PickCity", txtPickCity.Text.ToString.Trim)
-        SysVar.TJobNoTable.PutString("PickProvince", txtPickProv.Text.ToString.Trim)
+        SysVar.TJobNoTable.PutString("PickProv", txtPickProv.Text.ToString.Trim)
         SysVar.TJobNoTable.PutString("PickPostal", txtPickPostal.Text.ToString.Trim)
         SysVar.TJobNoTable.PutString("Cansize", CmbContSize1.Text.ToString)
         ' Fixed defaults for every new slot: standard trip, full at both ends, CDN currency and a

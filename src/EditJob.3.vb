@@ -298,4 +298,257 @@ Partial Public Class EditJob
 
 #End Region
 
+#Region " Job Fields and Save "
+
+    Private Sub EditJob_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+        ' KeyPreview is on, so the form sees keys first. Enter is turned into Tab to move between
+        ' fields.
+        If e.KeyCode = Keys.Enter Then
+            e.Handled = True
+            SendKeys.Send("{Tab}")
+        End If
+    End Sub
+
+    Private Sub txtCust_Code_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtCust_Code.DoubleClick
+        LookCustCode()
+    End Sub
+
+    Private Sub txtCust_Code_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtCust_Code.KeyDown
+        If e.KeyCode = Keys.F5 Then
+            e.Handled = True
+            LookCustCode()
+        End If
+    End Sub
+
+    Private Sub txtCust_Code_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtCust_Code.Validating
+        Dim cCust As String
+
+        cCust = txtCust_Code.Text.ToString.ToUpper.Trim
+        lblCustName.ResetText()
+        ' An empty code is allowed through here and refused on Save. An unknown one is cleared
+        ' and focus is held.
+        If cCust.ToString.Length > 0 Then
+            If cCust.ToString.Length < 20 Then cCust = SysFunc.FillInSpace(cCust.ToString, 20)
+            If SysVar.TCustomerTable.Find("CUST_CODE:" & SysFunc.PrepareStr(cCust.ToString), "CUSTOMER_CUSTCODE") = True Then
+                Me.lblCustName.Text = DBFOpen.GetStrData(SysVar.TCustomerTable, "Company").ToString.Trim
+            Else
+                MsgBox("Customer Code NOT on File.", MsgBoxStyle.Critical, "Customer Code Validation")
+                txtCust_Code.Clear()
+                e.Cancel = True
+            End If
+        End If
+        cCust = Nothing
+    End Sub
+
+    Private Sub txtDropName_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtDropName.DoubleClick
+        LookDropName()
+    End Sub
+
+    Private Sub txtJobNo_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtJobNo.Validating
+        Dim cJob As String
+
+        cJob = txtJobNo.Text.ToString.ToUpper.Trim
+        ' A job number typed for a new job must not be on file already.
+        If lNewJob And cJob.ToString.Length > 0 Then
+            If cJob.ToString.Length < 10 Then cJob = SysFunc.FillInSpace(cJob.ToString, 10)
+            If SysVar.TJobNoTable.Find("JOBNO:" & SysFunc.PrepareStr(cJob.ToString), "JOBNO_JOBNO", False, False) = True Then
+                MsgBox("Job Number already on File.", MsgBoxStyle.Critical, "Job Number Validation")
+                txtJobNo.Clear()
+                e.Cancel = True
+            End If
+        End If
+        cJob = Nothing
+    End Sub
+
+    Private Sub txtPickUpDock_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtPickUpDock.DoubleClick
+        LookPickUp()
+    End Sub
+
+    Private Sub txtPickUpDock_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtPickUpDock.KeyDown
+        If e.KeyCode = Keys.F5 Then
+            e.Handled = True
+            LookPickUp()
+        End If
+    End Sub
+
+    Private Sub txtPickUpDock_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtPickUpDock.Validating
+        e.Cancel = Not ValidDock(txtPickUpDock, lblPickupDock)
+    End Sub
+
+    Private Sub txtReturnDock_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtReturnDock.DoubleClick
+        LookTerminal()
+    End Sub
+
+    Private Sub txtReturnDock_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtReturnDock.KeyDown
+        If e.KeyCode = Keys.F5 Then
+            e.Handled = True
+            LookTerminal()
+        End If
+    End Sub
+
+    Private Sub txtReturnDock_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtReturnDock.Validating
+        e.Cancel = Not ValidDock(txtReturnDock, lblReturnDock)
+    End Sub
+
+    ''' <summary>
+    ''' An empty dock code passes. A code on file shows its terminal name in the label; an unknown
+    ''' one is cleared and refused.
+    ''' </summary>
+    Private Function ValidDock(ByVal txtDock As TextBox, ByVal lblDock As Label) As Boolean
+        Dim cDock As String
+
+        cDock = txtDock.Text.ToString.ToUpper.Trim
+        lblDock.ResetText()
+        ValidDock = True
+        If cDock.ToString.Length > 0 Then
+            ' Dock codes are padded to 10, the MaxLength of both dock fields.
+            If cDock.ToString.Length < 10 Then cDock = SysFunc.FillInSpace(cDock.ToString, 10)
+            If SysVar.TTerminalTable.Find("DOCKCODE:" & SysFunc.PrepareStr(cDock.ToString), "TERMINAL_DOCKCODE") = True Then
+                lblDock.Text = DBFOpen.GetStrData(SysVar.TTerminalTable, "TerminalName").ToString.Trim
+            Else
+                MsgBox("Terminal (Dock) Code NOT on File.", MsgBoxStyle.Critical, "Terminal (Dock) Code  Validation")
+                txtDock.Clear()
+                ValidDock = False
+            End If
+        End If
+        cDock = Nothing
+    End Function
+
+    Private Sub C1DPickupDate_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles C1DPickupDate.Validating
+        e.Cancel = Not ValidJobDates()
+    End Sub
+
+    Private Sub C1DDropDate_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles C1DDropDate.Validating
+        e.Cancel = Not ValidJobDates()
+    End Sub
+
+    ''' <summary>
+    ''' Either date may be empty. When both are set, the container cannot be delivered before it
+    ''' is picked up.
+    ''' </summary>
+    Private Function ValidJobDates() As Boolean
+        ValidJobDates = True
+        If Not C1DPickupDate.ValueIsDbNull And Not C1DDropDate.ValueIsDbNull Then
+            If CDate(C1DDropDate.Value).Date < CDate(C1DPickupDate.Value).Date Then
+                MsgBox("Delivery Date cannot be before the Pick-up Date", MsgBoxStyle.Critical, "Job Date Validation")
+                ValidJobDates = False
+            End If
+        End If
+    End Function
+
+    ''' <summary>
+    ''' A job billed by the hour is invoiced from its hours, so it carries no job amount.
+    ''' </summary>
+    Private Sub ChkHourly_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles ChkHourly.Validating
+        If ChkHourly.Checked = True Then C1NJobAmt.Value = 0
+        C1NJobAmt.Enabled = Not ChkHourly.Checked And CmbCurrency.Enabled
+    End Sub
+
+    ''' <summary>
+    ''' A job paid by the hour keeps its pay in the hourly detail, and any other job in its moves.
+    ''' The choice cannot change once the job has pay recorded the other way.
+    ''' </summary>
+    Private Sub ChkPayHourly_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles ChkPayHourly.Validating
+        Dim cJob As String
+
+        If lNewJob Then Exit Sub
+        cJob = SysFunc.FillInSpace(txtJobNo.Text.ToString.Trim, 10)
+        If ChkPayHourly.Checked Then
+            If SysVar.TDrAmtTable.Find("JOBNO:" & SysFunc.PrepareStr(cJob.ToString), "DRAMT_JOBNO", False, False) = True Then
+                MsgBox("This Job already has Moves dispatched. Cannot pay it Hourly", MsgBoxStyle.Critical, "Pay Hourly Validation")
+                ChkPayHourly.Checked = False
+            End If
+        ElseIf SysVar.THDetTable.Find("JOBNO:" & SysFunc.PrepareStr(cJob.ToString), "HDET_JOBNO", False, False) = True Then
+            MsgBox("This Job already has Hourly Pay detail. It must stay Paid Hourly", MsgBoxStyle.Critical, "Pay Hourly Validation")
+            ChkPayHourly.Checked = True
+        End If
+        cJob = Nothing
+    End Sub
+
+    ''' <summary>
+    ''' Writes the job from the form, the reverse of LoadJobRec. A new job takes its key from
+    ''' SysFunc.ReturnNextJobNo as "J" and the number; an edited job is found by its key and
+    ''' locked. The job number is handed back in SysVar.iRetVal.
+    ''' </summary>
+    Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
+        Dim nId As Int64
+
+        If txtCust_Code.Text.ToString.Trim.Length = 0 Then
+            MsgBox("Customer Code Required", MsgBoxStyle.Critical, "Customer Code Validation")
+            txtCust_Code.Focus()
+            Exit Sub
+        End If
+        If Not ValidJobDates() Then Exit Sub
+
+        If lNewJob Then
+            nId = SysFunc.ReturnNextJobNo
+            cJobNo = "J" & Str(nId).Trim
+            SysVar.TJobNoTable.Insert()
+            SysVar.TJobNoTable.PutString("JobStatus", "OPEN")
+            SysVar.TJobNoTable.PutInt64("Id", nId)
+            SysVar.TJobNoTable.PutInt64("Invoice", 0)
+            SysVar.TJobNoTable.PutString("JobNo", cJobNo.ToString)
+            SysVar.TJobNoTable.PutBoolean("Dispatched", False)
+        Else
+            If SysVar.TJobNoTable.Find("JOBNO:" + SysFunc.PrepareStr(cJobNo.ToString()), "JOBNO_JOBNO", False, False) = False Then Exit Sub
+            If DBFOpen.LockRecord(SysVar.TJobNoTable, "Jobs File") = False Then Exit Sub
+        End If
+        SysVar.TJobNoTable.PutString("Cust_Code", txtCust_Code.Text.ToString.Trim.ToUpper)
+        SysVar.TJobNoTable.PutString("ResNum", txtResNum.Text.ToString.Trim)
+        SysVar.TJobNoTable.PutString("PickFrom", txtPickFrom.Text.ToString.Trim)
+        SysVar.TJobNoTable.PutString("PickAddr", txtPickAddr.Text.ToString.Trim)
+        SysVar.TJobNoTable.PutString("PickCity", txtPickCity.Text.ToString.Trim)
+        SysVar.TJobNoTable.PutString("PickProv", txtPickProv.Text.ToString.Trim)
+        SysVar.TJobNoTable.PutString("PickPostal", txtPickPostal.Text.ToString.Trim)
+        SysVar.TJobNoTable.PutString("Currency", CmbCurrency.Text.ToString)
+        SysVar.TJobNoTable.PutString("DropName", txtDropName.Text.ToString.Trim)
+        SysVar.TJobNoTable.PutString("DropAddr", txtDropAddr.Text.ToString.Trim)
+        SysVar.TJobNoTable.PutString("DropCity", txtDropCity.Text.ToString.Trim)
+        SysVar.TJobNoTable.PutString("DropProv", txtDropProv.Text.ToString.Trim)
+        SysVar.TJobNoTable.PutString("DropPostal", txtDropPostal.Text.ToString.Trim)
+        SysVar.TJobNoTable.PutString("Cansize", CmbCanSize.Text.ToString.Trim)
+        SysVar.TJobNoTable.PutString("DropLoad", CmbDropLoad.Text.ToString.Trim)
+        SysVar.TJobNoTable.PutString("PickLoad", CmbPickLoad.Text.ToString.Trim)
+        SysVar.TJobNoTable.PutString("TrType", cmbTrType.Text.ToString.Trim)
+        SysVar.TJobNoTable.PutString("ReturnDock", txtReturnDock.Text.ToString.Trim)
+        SysVar.TJobNoTable.PutString("SteamShip", txtSteamShip.Text.ToString.Trim)
+        SysVar.TJobNoTable.PutString("Booking", txtBooking.Text.ToString.Trim)
+        SysVar.TJobNoTable.PutString("ReferenceNum", txtReferenceNum.Text.ToString.Trim)
+        SysVar.TJobNoTable.PutString("Container", txtContainer.Text.ToString.Trim)
+        SysVar.TJobNoTable.PutString("Container2", txtContainer2.Text.ToString.Trim)
+        SysVar.TJobNoTable.PutString("Comments", txtComments.Text.ToString)
+        SysVar.TJobNoTable.PutString("Location", txtLocation.Text.ToString.Trim)
+        SysVar.TJobNoTable.PutDouble("JobAmt", C1NJobAmt.Value)
+        SysVar.TJobNoTable.PutDouble("WeightKG", C1NWeightKG.Value)
+        SysVar.TJobNoTable.PutString("PickUpDock", txtPickUpDock.Text.ToString.Trim)
+        SysVar.TJobNoTable.PutBoolean("Hourly", ChkHourly.Checked)
+        SysVar.TJobNoTable.PutBoolean("PayHourly", ChkPayHourly.Checked)
+        SysVar.TJobNoTable.PutBoolean("ChgAppt", ChkChgAppt.Checked)
+        PutJobDate("CutOffDate", C1DCutOffDate)
+        PutJobDate("PickUpDate", C1DPickupDate)
+        PutJobDate("DropDate", C1DDropDate)
+        PutJobDate("ResDate", C1DResDate)
+        SysVar.TJobNoTable.PutString("UserId", SysVar.iUserId.ToString.Trim)
+        SysVar.TJobNoTable.PutDateTime("ChgDate", Now())
+        SysVar.TJobNoTable.Post()
+        SysVar.TJobNoTable.Unlock(SysVar.TJobNoTable.CurrentRow.RowId)
+
+        lAdded = True
+        SysVar.iRetVal = cJobNo.ToString.Trim
+        DialogResult = DialogResult.OK
+    End Sub
+
+    ''' <summary>
+    ''' An empty date is stored as null, the reverse of LoadJobRec's Clear.
+    ''' </summary>
+    Private Sub PutJobDate(ByVal cField As String, ByVal dDate As C1.Win.C1Input.C1DateEdit)
+        If dDate.ValueIsDbNull Then
+            SysVar.TJobNoTable.PutNull(cField)
+        Else
+            SysVar.TJobNoTable.PutDateTime(cField, dDate.Value)
+        End If
+    End Sub
+
+#End Region
+
 End Class

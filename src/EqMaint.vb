@@ -78,7 +78,7 @@ Public Class EqMaint
                 ChkChgGst.Checked = DBFOpen.GetBooleanData(SysVar.TEqMaintTable, "ChgGst")
                 ChkChgPst.Checked = DBFOpen.GetBooleanData(SysVar.TEqMaintTable, "ChgPst")
                 ChkCalcTax.Checked = DBFOpen.GetBooleanData(SysVar.TEqMaintTable, "CalcTax")
-                txtVendor.Text = DBFOpen.GetStrData(SysVar.TPayableTable, "Vendor").ToString.Trim
+                txtVendor.Text = DBFOpen.GetStrData(SysVar.TEqMaintTable, "Vendor").ToString.Trim
                 '
                 If (SysVar.TEqMaintTable.Get("ServiceDate")).IsNull Then
                     C1DServiceDate.Clear()
@@ -86,7 +86,7 @@ Public Class EqMaint
                     C1DServiceDate.Value = SysVar.TEqMaintTable.Get("ServiceDate").Value
                     dServDate = SysVar.TEqMaintTable.Get("ServiceDate").Value
                 End If
-                lblVendor.Text = SysFunc.GetVendorName(DBFOpen.GetStrData(SysVar.TPayableTable, "Vendor").ToString)
+                lblVendor.Text = SysFunc.GetVendorName(DBFOpen.GetStrData(SysVar.TEqMaintTable, "Vendor").ToString)
             End If
         End If
         ' dServDate is today for a new record and the stored service date otherwise, so the tax
@@ -252,7 +252,7 @@ Public Class EqMaint
         SysVar.TEqMaintTable.PutString("Fixed_At", txtFixed_At.Text.ToString)
         SysVar.TEqMaintTable.PutString("MaintType", CmbMaintType.Text.ToString)
         SysVar.TEqMaintTable.PutString("MileKm", CmbMileKm.Text.ToString)
-        SysVar.TPayableTable.PutString("Vendor", txtVendor.Text.ToString.Trim)
+        SysVar.TEqMaintTable.PutString("Vendor", txtVendor.Text.ToString.Trim)
         If Not C1DServiceDate.ValueIsDbNull Then
             SysVar.TEqMaintTable.PutDateTime("ServiceDate", C1DServiceDate.Value)
         Else

@@ -15,7 +15,7 @@ Partial Class FrmInv
     Friend WithEvents TSEDIT As System.Windows.Forms.ToolStripButton
     Friend WithEvents lblCurrency As System.Windows.Forms.Label
     Friend WithEvents lblContPhone As System.Windows.Forms.Label
-    Friend WithEvents SyraLioHelpProvider As System.Windows.Forms.HelpProvider
+    Friend WithEvents CNetHelpProvider As System.Windows.Forms.HelpProvider
     Friend WithEvents lblAmount As System.Windows.Forms.Label
     Friend WithEvents Label11 As System.Windows.Forms.Label
     Friend WithEvents lblOtherCharges As System.Windows.Forms.Label

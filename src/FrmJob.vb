@@ -121,7 +121,7 @@ Public Class FrmJob
         If lColChg = True Then
             lReturnValue = MsgBox("Grid Layout changed. Save Changes?", MsgBoxStyle.YesNo, "Save Changes To Grid Layout")
             If lReturnValue = MsgBoxResult.Yes Then
-                DbGJob.SaveLayout(SysFunc.ReturnUserDataPath.ToString & "Job.txt")
+                DbGJob.SaveLayout(SysFunc.ReturnUserDataPath.ToString & "JOB.txt")
                 SysFunc.SaveGridLayOut("JOB")
             End If
         End If

@@ -747,5 +747,195 @@ skipnext:
         MsgBox("Update Complete")
     End Sub
 
+    '+++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++
+    Private Sub TSMenu_ItemClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.ToolStripItemClickedEventArgs) Handles TSMenu.ItemClicked
+        '+++ Each toolbar button does what the menu item of the same caption does
+        Select Case e.ClickedItem.Name.ToUpper
+            Case "TSMENUJOBS"
+                mnuJobs.PerformClick()
+            Case "TSMENUDISPATCH"
+                mnuDispatch.PerformClick()
+            Case "TSMENUINVOICE"
+                mnuInvoicing.PerformClick()
+            Case "TSMENURECEIPTS"
+                mnuReceiptsApplyPayments.PerformClick()
+            Case "TSMENUCUSTOMER"
+                mnuTablesCustomer.PerformClick()
+            Case "TSMENUTRUCK"
+                mnuTablesUnitTruck.PerformClick()
+            Case "TSMENUDRIVER"
+                mnuTablesDrivers.PerformClick()
+            Case "TSMENUPAYABLES"
+                mnuPayablesInvoices.PerformClick()
+            Case "TSMENUEXIT"
+                mnuFileExit.PerformClick()
+        End Select
+    End Sub
+    '+++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++
+    Private Sub mnuBooking_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuBooking.Click
+        '+++ This Event Opens the Booking List, where bookings are added and edited
+        If SysFunc.ScrAccess(8, "WV") = True Then
+            System.Windows.Forms.Cursor.Current = Cursors.WaitCursor
+            Dim frm As New LookBook("")
+            System.Windows.Forms.Cursor.Current = Cursors.Default
+            frm.ShowDialog()
+            frm.Dispose()
+        End If
+    End Sub
+    '+++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++
+    Private Sub mnuCustomer_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuCustomer.Click
+        '+++ The same screen as Tables > Customer
+        mnuTablesCustomer.PerformClick()
+    End Sub
+    '+++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++
+    Private Sub mnuDispatch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuDispatch.Click
+        '+++ This Event Opens the Dispatch Form
+        If SysFunc.ScrAccess(8, "WV") = True Then
+            System.Windows.Forms.Cursor.Current = Cursors.WaitCursor
+            Dim frm As New Dispatch
+            frm.Show()
+            System.Windows.Forms.Cursor.Current = Cursors.Default
+        End If
+    End Sub
+    '+++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++
+    Private Sub mnuDriverHourlyPay_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuDriverHourlyPay.Click
+        '+++ This Event Opens the Open Hourly Pay List
+        If SysFunc.ScrAccess(EnumScrId.Truck_Owners, "WV") = True Then
+            System.Windows.Forms.Cursor.Current = Cursors.WaitCursor
+            Dim frm As New FrmHourly()
+            frm.Show()
+            System.Windows.Forms.Cursor.Current = Cursors.Default
+        End If
+    End Sub
+    '+++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++
+    Private Sub mnuDriverClosedHourlyPay_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuDriverClosedHourlyPay.Click
+        '+++ This Event Opens the Closed Hourly Pay List
+        If SysFunc.ScrAccess(EnumScrId.Truck_Owners, "WV") = True Then
+            System.Windows.Forms.Cursor.Current = Cursors.WaitCursor
+            Dim frm As New FrmHourly(True)
+            frm.Show()
+            System.Windows.Forms.Cursor.Current = Cursors.Default
+        End If
+    End Sub
+    '+++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++
+    Private Sub mnuDriverPaymentList_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuDriverPaymentList.Click
+        '+++ This Event Opens the Driver / Owner Payment List
+        If SysFunc.ScrAccess(EnumScrId.Truck_Owners, "WV") = True Then
+            System.Windows.Forms.Cursor.Current = Cursors.WaitCursor
+            Dim frm As New FrmPaidList
+            frm.Show()
+            System.Windows.Forms.Cursor.Current = Cursors.Default
+        End If
+    End Sub
+    '+++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++
+    Private Sub mnuGlobalChangeDriver_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuGlobalChangeDriver.Click
+        '+++ This Event Opens the Change Driver ID Form
+        If SysFunc.ScrAccess(EnumScrId.System_Configuration, "W") = True Then
+            System.Windows.Forms.Cursor.Current = Cursors.WaitCursor
+            Dim frm As New ChgDrv
+            frm.Show()
+            System.Windows.Forms.Cursor.Current = Cursors.Default
+        End If
+    End Sub
+    '+++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++
+    Private Sub mnuGlobalChangeTruckUnitNo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuGlobalChangeTruckUnitNo.Click
+        '+++ This Event Opens the Change Truck Unit Number Form
+        If SysFunc.ScrAccess(EnumScrId.System_Configuration, "W") = True Then
+            System.Windows.Forms.Cursor.Current = Cursors.WaitCursor
+            Dim frm As New ChgUnitNo
+            frm.Show()
+            System.Windows.Forms.Cursor.Current = Cursors.Default
+        End If
+    End Sub
+    '+++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++
+    Private Sub mnuGlobalChangeTrailerUnitNo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuGlobalChangeTrailerUnitNo.Click
+        '+++ This Event Opens the Change Trailer Unit Number Form
+        If SysFunc.ScrAccess(EnumScrId.System_Configuration, "W") = True Then
+            System.Windows.Forms.Cursor.Current = Cursors.WaitCursor
+            Dim frm As New ChgTrUnitNo
+            frm.Show()
+            System.Windows.Forms.Cursor.Current = Cursors.Default
+        End If
+    End Sub
+    '+++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++
+    Private Sub mnuReportsJobToInv_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuReportsJobToInv.Click
+        '+++ This Event Opens the Print Jobs to Invoice List Form
+        If SysFunc.ScrAccess(9, "WV") = True Then
+            System.Windows.Forms.Cursor.Current = Cursors.WaitCursor
+            Dim frm As New PrJobsToInv
+            frm.Show()
+            System.Windows.Forms.Cursor.Current = Cursors.Default
+        End If
+    End Sub
+    '+++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++
+    Private Sub mnuReportsPostingDetail_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuReportsPostingDetail.Click
+        '+++ This Event Opens the Print Transaction List by Transaction Date Form
+        If SysFunc.ScrAccess(9, "WV") = True Then
+            System.Windows.Forms.Cursor.Current = Cursors.WaitCursor
+            Dim frm As New PrTransList
+            frm.Show()
+            System.Windows.Forms.Cursor.Current = Cursors.Default
+        End If
+    End Sub
+    '+++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++
+    Private Sub mnuReportsPostingSummary_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuReportsPostingSummary.Click
+        '+++ This Event Opens the Postings Summary Totals by Transaction Date Form
+        If SysFunc.ScrAccess(9, "WV") = True Then
+            System.Windows.Forms.Cursor.Current = Cursors.WaitCursor
+            Dim frm As New PrTaxSub
+            frm.Show()
+            System.Windows.Forms.Cursor.Current = Cursors.Default
+        End If
+    End Sub
+    '+++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++
+    Private Sub mnuReportsBookingDetailList_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuReportsBookingDetailList.Click
+        '+++ This Event Opens the Print Booking Detail List Form
+        If SysFunc.ScrAccess(9, "WV") = True Then
+            System.Windows.Forms.Cursor.Current = Cursors.WaitCursor
+            Dim frm As New PrBookDet
+            frm.Show()
+            System.Windows.Forms.Cursor.Current = Cursors.Default
+        End If
+    End Sub
+    '+++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++
+    Private Sub mnuSystemImpCust_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuSystemImpCust.Click
+        '+++ This Event Opens the Import Customer Data Form
+        If SysFunc.ScrAccess(EnumScrId.System_Configuration, "W") = True Then
+            System.Windows.Forms.Cursor.Current = Cursors.WaitCursor
+            Dim frm As New ImpCust("CUST")
+            frm.Show()
+            System.Windows.Forms.Cursor.Current = Cursors.Default
+        End If
+    End Sub
+    '+++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++
+    Private Sub mnuSystemPostingPeriod_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuSystemPostingPeriod.Click
+        '+++ This Event Opens the Transactions Posting Period Form
+        If SysFunc.ScrAccess(1, "W") = True Then
+            Dim frm As New FrmFiscalDates
+            frm.ShowDialog()
+            frm.Dispose()
+        End If
+    End Sub
+    '+++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++
+    Private Sub mnuSystemSalesTax_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuSystemSalesTax.Click
+        '+++ This Event Opens the Sales Tax Defaults Form
+        If SysFunc.ScrAccess(1, "W") = True Then
+            System.Windows.Forms.Cursor.Current = Cursors.WaitCursor
+            Dim frm As New TaxDefault
+            frm.Show()
+            System.Windows.Forms.Cursor.Current = Cursors.Default
+        End If
+    End Sub
+    '+++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++
+    Private Sub mnuTablesLoadDrop_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuTablesLoadDrop.Click
+        '+++ This Event Opens the Load/Drop Address List
+        If SysFunc.ScrAccess(4, "WV") = True Then
+            System.Windows.Forms.Cursor.Current = Cursors.WaitCursor
+            Dim frm As New FrmLD
+            frm.Show()
+            System.Windows.Forms.Cursor.Current = Cursors.Default
+        End If
+    End Sub
+
 #End Region
 End Class

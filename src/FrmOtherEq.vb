@@ -81,9 +81,7 @@ Public Class FrmOtherEq
     Private Sub FrmOtherEq_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         If lColChg = True Then
             If MsgBox("Grid Layout changed. Save Changes?", MsgBoxStyle.YesNo, "Save Changes To Grid Layout") = MsgBoxResult.Yes Then
-                ' Load reads this file as OTHEREQ.txt. Windows paths ignore case, so both names
-                ' refer to one file.
-                DbGOEq.SaveLayout(ReturnUserDataPath.ToString & "OtherEq.txt")
+                DbGOEq.SaveLayout(ReturnUserDataPath.ToString & "OTHEREQ.txt")
                 SaveGridLayOut("OTHEREQ")
             End If
         End If

@@ -130,7 +130,7 @@ Public Class FrmTerminal
                         BtnSet(True)
                         Exit Sub
                     End If
-                    If SysVar.TBookingTable.Find("PICKCODE:" & SysFunc.PrepareStr(cCode.ToString), "BOOKING_PICKCODE") = True Then
+                    If SysVar.TBookingTable.Find("PICKDOCK:" & SysFunc.PrepareStr(cCode.ToString), "BOOKING_PICKDOCK") = True Then
                         MsgBox("Terminal Dock Code Linked to Booking Records Pickup Dock Code. Cannot Delete!", MsgBoxStyle.Critical, "Delete Terminal - Dock Code Record")
                         BtnSet(True)
                         Exit Sub

@@ -240,7 +240,7 @@ Public Class InvHead
         ' lAddErr is set by txtCust_Code_Validating and cleared at each load and each
         ' revalidation.
         If lAddErr Then    'if error in customer code during add then dont save anything
-            MsgBox("Error in Customer Code.  Please Re-Enter Customer Code", MsgBoxStyle.OkOnly + MsgBoxStyle.Critical, "Add New Invoice Record")
+            MsgBox("Error in Customer Code.  Please Re-Enter Customer Code", MsgBoxStyle.OkOnly Or MsgBoxStyle.Critical, "Add New Invoice Record")
             Exit Sub
         End If
 
@@ -266,13 +266,13 @@ Public Class InvHead
         Else
             nInv = nInvNum
             If SysVar.TInvoiceTable.Find("INVOICE:" & nInvNum, "INVOICE_INVOICE", False, False) = False Then
-                MsgBox("Invoice Record Not found.  Cannot Save record.", MsgBoxStyle.OkOnly + MsgBoxStyle.Critical, "Save Changes to Invoice Header Record")
+                MsgBox("Invoice Record Not found.  Cannot Save record.", MsgBoxStyle.OkOnly Or MsgBoxStyle.Critical, "Save Changes to Invoice Header Record")
                 Exit Sub
             End If
             ' Only the edit path locks the row. The Unlock after Post releases the current row on
             ' both paths.
             If DBFOpen.LockRecord(SysVar.TInvoiceTable, "Invoice Header Record") = False Then
-                MsgBox("Invoice Header Record Locked by another User.  Cannot Save record.", MsgBoxStyle.OkOnly + MsgBoxStyle.Critical, "Save Changes to Invoice Header Record")
+                MsgBox("Invoice Header Record Locked by another User.  Cannot Save record.", MsgBoxStyle.OkOnly Or MsgBoxStyle.Critical, "Save Changes to Invoice Header Record")
                 Exit Sub
             End If
 

@@ -14,7 +14,7 @@ Public Class Logo
         If System.IO.File.Exists(SysFunc.ReturnUserDataPath.ToString() + "Logo.Bmp") Then
             System.IO.File.Delete(SysFunc.ReturnUserDataPath.ToString() + "Logo.Bmp")
         End If
-        SysVar.TSysValueTable.GetToFile("Logo", SysFunc.ReturnUserDataPath.ToString + "Logo.BMP")
+        SysVar.TSysValueTable.GetToFile("Logo", SysFunc.ReturnUserDataPath.ToString + "Logo.Bmp")
         Dim file As New System.IO.FileStream(lPath.ToString + "Logo.Bmp", IO.FileMode.Open, System.IO.FileAccess.Read)
 
         PBLogo.Image = System.Drawing.Image.FromStream(file)
@@ -104,7 +104,7 @@ Public Class Logo
                 System.IO.File.Delete(SysFunc.ReturnUserDataPath.ToString() + "Logo.Bmp")
             End If
             ' Refreshes the local copy from whatever the table now holds.
-            SysVar.TSysValueTable.GetToFile("Logo", SysFunc.ReturnUserDataPath.ToString + "Logo.BMP") ' get Bitmap file to the user data path
+            SysVar.TSysValueTable.GetToFile("Logo", SysFunc.ReturnUserDataPath.ToString + "Logo.Bmp") ' get Bitmap file to the user data path
 
 
             Me.Close()

@@ -3,6 +3,11 @@ Public Class LookTruck
 
     Private lDClick As Boolean
 
+    Public Sub New()
+        MyBase.New()
+        InitializeComponent()
+    End Sub
+
     Friend Sub New(ByVal cCode As String)
         Me.New()
         ' cCode must not be Nothing, since ToString on it would throw.

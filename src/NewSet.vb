@@ -158,7 +158,7 @@ Public Class NewSet
             SysVar.iDataFileName = cFile.ToString.Trim
 
             'Record in System Files - OLd System
-            FileOpen(1, cSysPath & "PATH.TXT", OpenMode.Output)
+            FileOpen(1, cSysPath & "Path.Txt", OpenMode.Output)
             'Write to Files
             Write(1, cTmpPath.ToString)
             ' Write emits quoted, comma-separated fields that Input reads back in GetDataPath.

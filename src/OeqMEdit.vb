@@ -188,7 +188,7 @@ Public Class OeqMEdit
             nMaintId1 = nMaintId
             ' An edit writes nothing unless the row is found and then locked. Either failure shows
             ' the same locked message and leaves the record unchanged.
-            If Not SysVar.TOtherMaintTable.Find("MAINTID:" & nMaintId, "OTHERMAINT_MAINTID", False, False) Then
+            If Not SysVar.TOtherMaintTable.Find("OTHERMAINTID:" & nMaintId, "OTHERMAINT_OTHERMAINTID", False, False) Then
                 MsgBox("Other Equipment Maintenance Record Locked by another.  Cannot Save record.", 16, "Save Changes to Other Equipment Maintenance Record")
                 Exit Sub
             End If

@@ -17,7 +17,7 @@ Public Class PrDocView
             If IO.File.Exists(ReturnUserDataPath.ToString & "DOC2.Bmp") Then
                 IO.File.Delete(ReturnUserDataPath.ToString & "DOC2.Bmp")
             End If
-            TCInvDocTable.GetToFile("DocImage", ReturnUserDataPath.ToString & "DOC2.BMP")
+            TCInvDocTable.GetToFile("DocImage", ReturnUserDataPath.ToString & "DOC2.Bmp")
             ViewRepDoc()
         End If
         DialogResult = DialogResult.OK

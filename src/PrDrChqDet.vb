@@ -235,7 +235,7 @@ Public Class PrDrChqDet
             ' amount and do not change the total.
             If GetStrData(TDrAmtTable, "InvType") = "I" Then
                 If Mid(cJobNo.ToString, 1, 1) = "H" Then
-                    THDetTable.ActiveIndex = "HJOB"
+                    THDetTable.ActiveIndex = "HDET_HJOB"
                     If THDetTable.Find("HOURLYID:" & PrepareStr(cJobNo.ToString), "HDET_HJOB", True, False) Then
                         ' Stops at the first detail row with another HourlyId or at the end of the
                         ' table.

@@ -12,7 +12,7 @@ Public Class PrPayAge
         ' The lookup dialog returns its pick through SysVar.iStrData. The box is updated only when
         ' the user confirms with OK.
         SysVar.iStrData = " "
-        Dim LookVendorForm As New LookVend(Me.txtVendor.ToString)
+        Dim LookVendorForm As New LookVend(Me.txtVendor.Text.ToString)
         If LookVendorForm.ShowDialog() = Windows.Forms.DialogResult.OK Then
             txtVendor.Text = SysVar.iStrData.ToString
         End If
@@ -316,7 +316,7 @@ Public Class PrPayAge
         If strVendor.ToString.Trim.Length > 0 Then
             ' The STATUS literal keeps its trailing space to match the stored padded value.
             SysVar.TPayableTable.SetFilter("INVDATE <= '" + SysFunc.RetDBDateFormat(dToDate.Date) + "' AND VENDOR = " + _
-                                            SysFunc.PrepareStr(strVendor.ToString) + "' AND STATUS = 'DUE '", True)
+                                            SysFunc.PrepareStr(strVendor.ToString) + " AND STATUS = 'DUE '", True)
         Else
             SysVar.TPayableTable.SetFilter("INVDATE <= '" + SysFunc.RetDBDateFormat(dToDate.Date) + "' AND STATUS = 'DUE '", True)
         End If

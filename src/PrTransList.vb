@@ -180,7 +180,7 @@ Public Class PrTransList
         Pdoc.Style.FontName = "Times New Roman"
 
         ' Print Header 
-        With SysVar
+        With New With {SysVar.TSysValueTable}
             .TSysValueTable.First()
 
             ' The header table is the page header, so it repeats on every page. [PageNo] and

@@ -28,6 +28,7 @@ Partial Public Class ReIndex
     Friend WithEvents txtBookingUser As System.Windows.Forms.TextBox
     Private lClosed As Boolean
     Friend WithEvents CNetHelpProvider As System.Windows.Forms.HelpProvider
+    Friend WithEvents SyraLioHelpProvider As System.Windows.Forms.HelpProvider
     ''' <summary>
     ''' Holds the flag passed to the constructor; it keeps the value given at construction unless
     ''' other form code changes it.

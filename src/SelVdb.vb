@@ -49,7 +49,7 @@ Public Class SelVdb
         aFile(30) = "SALESMAN"
         aFile(31) = "SYSVALUE"
         aFile(32) = "TERMINAL"
-        aFile(33) = "TRAILER'"
+        aFile(33) = "TRAILER"
         aFile(34) = "TRANS"
         aFile(35) = "TRMAINT"
         aFile(36) = "TRUCK"
@@ -301,7 +301,7 @@ Public Class SelVdb
         If IO.File.Exists((cFilePath.ToString.Trim() & cFileName.ToString.Trim).ToString.Trim) Then
             SysVar.iDataFilePath = cFilePath.ToString.Trim
             SysVar.iDataFileName = cFileName.ToString.Trim
-            FileOpen(1, cPath.ToString & "PATH.TXT", OpenMode.Output)
+            FileOpen(1, cPath.ToString & "Path.Txt", OpenMode.Output)
             Write(1, SysVar.iDataFilePath.ToString)
             Write(1, SysVar.iDataFileName.ToString)
 
@@ -357,7 +357,7 @@ Public Class SelVdb
         ' and CreateTransferXML work on SysVar's path and name.
         SysVar.iDataFilePath = cFilePath.ToString.Trim
         SysVar.iDataFileName = cFileName.ToString.Trim
-        FileOpen(1, cPath.ToString & "PATH.TXT", OpenMode.Output)
+        FileOpen(1, cPath.ToString & "Path.Txt", OpenMode.Output)
         Write(1, SysVar.iDataFilePath.ToString)
         Write(1, SysVar.iDataFileName.ToString)
 

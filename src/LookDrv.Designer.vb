@@ -1,0 +1,218 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class LookDrv
+    Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container()
+        Me.Label1 = New System.Windows.Forms.Label()
+        Me.txtSchId = New System.Windows.Forms.TextBox()
+        Me.Label2 = New System.Windows.Forms.Label()
+        Me.txtSchName = New System.Windows.Forms.TextBox()
+        Me.GroupBox1 = New System.Windows.Forms.GroupBox()
+        Me.DbGDrv = New C1.Win.C1TrueDBGrid.C1TrueDBGrid()
+        Me.gbHorvRule = New System.Windows.Forms.GroupBox()
+        Me.btnSelect = New System.Windows.Forms.Button()
+        Me.btnAdd = New System.Windows.Forms.Button()
+        Me.btnEdit = New System.Windows.Forms.Button()
+        Me.BtnExit = New System.Windows.Forms.Button()
+        Me.btnBrowse = New System.Windows.Forms.Button()
+        Me.ToolTip = New System.Windows.Forms.ToolTip(Me.components)
+        Me.C1SL = New C1.Win.C1Sizer.C1SizerLight(Me.components)
+        Me.CNetHelpProvider = New System.Windows.Forms.HelpProvider()
+        CType(Me.DbGDrv, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.C1SL, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'Label1
+        '
+        Me.Label1.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label1.Location = New System.Drawing.Point(10, 22)
+        Me.Label1.Name = "Label1"
+        Me.Label1.Size = New System.Drawing.Size(150, 18)
+        Me.Label1.TabIndex = 0
+        Me.Label1.Text = "Search by Driver ID:"
+        Me.Label1.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        '
+        'txtSchId
+        '
+        Me.txtSchId.Location = New System.Drawing.Point(165, 22)
+        Me.txtSchId.MaxLength = 20
+        Me.txtSchId.Name = "txtSchId"
+        Me.txtSchId.Size = New System.Drawing.Size(250, 20)
+        Me.txtSchId.TabIndex = 1
+        '
+        'Label2
+        '
+        Me.Label2.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label2.Location = New System.Drawing.Point(460, 22)
+        Me.Label2.Name = "Label2"
+        Me.Label2.Size = New System.Drawing.Size(150, 18)
+        Me.Label2.TabIndex = 2
+        Me.Label2.Text = "Search by Last Name:"
+        Me.Label2.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        '
+        'txtSchName
+        '
+        Me.txtSchName.Location = New System.Drawing.Point(615, 22)
+        Me.txtSchName.MaxLength = 30
+        Me.txtSchName.Name = "txtSchName"
+        Me.txtSchName.Size = New System.Drawing.Size(250, 20)
+        Me.txtSchName.TabIndex = 3
+        '
+        'GroupBox1
+        '
+        Me.GroupBox1.BackColor = System.Drawing.Color.Gray
+        Me.GroupBox1.Location = New System.Drawing.Point(0, 50)
+        Me.GroupBox1.Name = "GroupBox1"
+        Me.GroupBox1.Size = New System.Drawing.Size(922, 2)
+        Me.GroupBox1.TabIndex = 4
+        Me.GroupBox1.TabStop = False
+        '
+        'DbGDrv
+        '
+        Me.DbGDrv.AllowUpdate = False
+        Me.DbGDrv.BackColor = System.Drawing.Color.WhiteSmoke
+        Me.DbGDrv.Caption = "Driver List"
+        Me.DbGDrv.CaptionHeight = 17
+        Me.DbGDrv.Cursor = System.Windows.Forms.Cursors.Default
+        Me.DbGDrv.ForeColor = System.Drawing.Color.Red
+        Me.DbGDrv.Location = New System.Drawing.Point(2, 60)
+        Me.DbGDrv.MarqueeStyle = C1.Win.C1TrueDBGrid.MarqueeEnum.HighlightRow
+        Me.DbGDrv.Name = "DbGDrv"
+        Me.DbGDrv.RowHeight = 18
+        Me.DbGDrv.RowSubDividerColor = System.Drawing.Color.White
+        Me.DbGDrv.Size = New System.Drawing.Size(916, 485)
+        Me.DbGDrv.TabIndex = 5
+        Me.DbGDrv.Text = "Driver List"
+        Me.DbGDrv.VisualStyle = C1.Win.C1TrueDBGrid.VisualStyle.Office2010Blue
+        '
+        'gbHorvRule
+        '
+        Me.gbHorvRule.BackColor = System.Drawing.Color.Gray
+        Me.gbHorvRule.Location = New System.Drawing.Point(0, 554)
+        Me.gbHorvRule.Name = "gbHorvRule"
+        Me.gbHorvRule.Size = New System.Drawing.Size(922, 2)
+        Me.gbHorvRule.TabIndex = 6
+        Me.gbHorvRule.TabStop = False
+        '
+        'btnSelect
+        '
+        Me.btnSelect.BackColor = System.Drawing.SystemColors.ButtonHighlight
+        Me.btnSelect.Location = New System.Drawing.Point(47, 562)
+        Me.btnSelect.Name = "btnSelect"
+        Me.btnSelect.Size = New System.Drawing.Size(90, 27)
+        Me.btnSelect.TabIndex = 7
+        Me.btnSelect.Text = "&Select"
+        Me.btnSelect.UseVisualStyleBackColor = False
+        '
+        'btnAdd
+        '
+        Me.btnAdd.BackColor = System.Drawing.SystemColors.ButtonHighlight
+        Me.btnAdd.Location = New System.Drawing.Point(231, 562)
+        Me.btnAdd.Name = "btnAdd"
+        Me.btnAdd.Size = New System.Drawing.Size(90, 27)
+        Me.btnAdd.TabIndex = 8
+        Me.btnAdd.Text = "&Add"
+        Me.btnAdd.UseVisualStyleBackColor = False
+        '
+        'btnEdit
+        '
+        Me.btnEdit.BackColor = System.Drawing.SystemColors.ButtonHighlight
+        Me.btnEdit.Location = New System.Drawing.Point(415, 562)
+        Me.btnEdit.Name = "btnEdit"
+        Me.btnEdit.Size = New System.Drawing.Size(90, 27)
+        Me.btnEdit.TabIndex = 9
+        Me.btnEdit.Text = "&Edit"
+        Me.btnEdit.UseVisualStyleBackColor = False
+        '
+        'BtnExit
+        '
+        Me.BtnExit.BackColor = System.Drawing.SystemColors.ButtonHighlight
+        Me.BtnExit.Location = New System.Drawing.Point(599, 562)
+        Me.BtnExit.Name = "BtnExit"
+        Me.BtnExit.Size = New System.Drawing.Size(90, 27)
+        Me.BtnExit.TabIndex = 10
+        Me.BtnExit.Text = "E&xit"
+        Me.BtnExit.UseVisualStyleBackColor = False
+        '
+        'btnBrowse
+        '
+        Me.btnBrowse.BackColor = System.Drawing.SystemColors.ButtonHighlight
+        Me.btnBrowse.Location = New System.Drawing.Point(783, 562)
+        Me.btnBrowse.Name = "btnBrowse"
+        Me.btnBrowse.Size = New System.Drawing.Size(90, 27)
+        Me.btnBrowse.TabIndex = 11
+        Me.btnBrowse.Text = "&View All"
+        Me.btnBrowse.UseVisualStyleBackColor = False
+        '
+        'CNetHelpProvider
+        '
+        Me.CNetHelpProvider.HelpNamespace = "AR.chm"
+        '
+        'C1SL
+        '
+        Me.C1SL.SetAutoResize(Me, True)
+        '
+        'LookDrv
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(7.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.ClientSize = New System.Drawing.Size(920, 604)
+        Me.Controls.Add(Me.Label1)
+        Me.Controls.Add(Me.txtSchId)
+        Me.Controls.Add(Me.Label2)
+        Me.Controls.Add(Me.txtSchName)
+        Me.Controls.Add(Me.GroupBox1)
+        Me.Controls.Add(Me.DbGDrv)
+        Me.Controls.Add(Me.gbHorvRule)
+        Me.Controls.Add(Me.btnSelect)
+        Me.Controls.Add(Me.btnAdd)
+        Me.Controls.Add(Me.btnEdit)
+        Me.Controls.Add(Me.BtnExit)
+        Me.Controls.Add(Me.btnBrowse)
+        Me.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.CNetHelpProvider.SetHelpKeyword(Me, "AR_Form_LookDrv.htm")
+        Me.CNetHelpProvider.SetHelpNavigator(Me, System.Windows.Forms.HelpNavigator.Topic)
+        Me.KeyPreview = True
+        Me.Name = "LookDrv"
+        Me.CNetHelpProvider.SetShowHelp(Me, True)
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Text = "Search / Browse Driver List"
+        CType(Me.DbGDrv, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.C1SL, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents txtSchId As System.Windows.Forms.TextBox
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents txtSchName As System.Windows.Forms.TextBox
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents DbGDrv As C1.Win.C1TrueDBGrid.C1TrueDBGrid
+    Friend WithEvents gbHorvRule As System.Windows.Forms.GroupBox
+    Friend WithEvents btnSelect As System.Windows.Forms.Button
+    Friend WithEvents btnAdd As System.Windows.Forms.Button
+    Friend WithEvents btnEdit As System.Windows.Forms.Button
+    Friend WithEvents BtnExit As System.Windows.Forms.Button
+    Friend WithEvents btnBrowse As System.Windows.Forms.Button
+    Friend WithEvents ToolTip As System.Windows.Forms.ToolTip
+    Friend WithEvents C1SL As C1.Win.C1Sizer.C1SizerLight
+    Friend WithEvents CNetHelpProvider As System.Windows.Forms.HelpProvider
+End Class

@@ -1,0 +1,120 @@
+Imports VistaDB.Provider
+
+''' <summary>
+''' The table lists, look-ups and global code changes, each through the job it does for its
+''' caller.
+''' </summary>
+Public Class FormsTablesTests
+    Implements IDisposable
+
+    Public Sub New()
+        TestHelp.OpenNewSet()
+        ' The read connection, as FrmMain opens it after the log in.
+        SysVar.TCon = DBFOpen.ReturnConn(SysVar.TCon, "R")
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        SysVar.TCon.Close()
+        TestHelp.CloseSet()
+    End Sub
+
+    Private Shared Function Ctl(Of T As Control)(ByVal f As Form, ByVal cName As String) As T
+        Return CType(f.Controls.Find(cName, True)(0), T)
+    End Function
+
+    ''' <summary>Clicks the button of a message box or dialog whose text is one of cTexts.</summary>
+    Private Shared Sub Press(ByVal f As Form, ParamArray cTexts() As String)
+        For Each b As Button In f.Controls.OfType(Of Button)()
+            If cTexts.Contains(b.Text.Replace("&", "")) Then b.PerformClick() : Exit Sub
+        Next
+        f.Close()
+    End Sub
+
+    Private Shared Function Count(ByVal cSql As String) As Long
+        Dim ds As New DataSet
+        Using da As New VistaDBDataAdapter(cSql, SysVar.TCon)
+            da.Fill(ds, "N")
+        End Using
+        Return CLng(ds.Tables("N").Rows(0)(0))
+    End Function
+
+    <Fact>
+    Public Sub FrmTruck_ShowsTruckAddedThroughTruckEdit()
+        Using f As New FrmTruck
+            f.Show()
+            TestHelp.Answer(Sub() Ctl(Of Button)(f, "btnAdd").PerformClick(),
+                            Sub(d)
+                                Ctl(Of TextBox)(d, "txtUnitNo").Text = "T100"
+                                Ctl(Of TextBox)(d, "txtVIN").Text = "VIN100"
+                                Ctl(Of Button)(d, "btnSave").PerformClick()
+                            End Sub)
+            Assert.Equal("T100", SysVar.iRetVal)
+            Dim g = Ctl(Of C1.Win.C1TrueDBGrid.C1TrueDBGrid)(f, "DbGTruck")
+            Assert.Equal("T100", g(g.Row, 0).ToString.Trim)
+            Assert.Equal("VIN100", g(g.Row, 1).ToString.Trim)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub LookCust_ReturnsPickedCode()
+        With SysVar.TCustomerTable
+            .Insert() : .PutString("Cust_Code", "ACME") : .PutString("Company", "ACME LTD") : .Post()
+            .Insert() : .PutString("Cust_Code", "BETA") : .PutString("Company", "BETA INC") : .Post()
+        End With
+        SysVar.iStrData = " "
+        Using f As New LookCust("BE")
+            Dim r As DialogResult
+            TestHelp.Answer(Sub() r = f.ShowDialog(), Sub(d) Ctl(Of Button)(d, "btnSelect").PerformClick())
+            Assert.Equal(DialogResult.OK, r)
+        End Using
+        Assert.Equal("BETA", SysVar.iStrData)
+    End Sub
+
+    <Fact>
+    Public Sub CustChg_RenamesCodeInEveryTable()
+        With SysVar.TCustomerTable
+            .Insert() : .PutString("Cust_Code", "OLD") : .PutString("Company", "OLD CO") : .Post()
+        End With
+        With SysVar.TInvoiceTable
+            .Insert() : .PutInt64("Invoice", 1) : .PutString("Cust_Code", "OLD") : .Post()
+        End With
+        With SysVar.TBookingTable
+            .Insert() : .PutString("Booking", "B1") : .PutString("Cust_Code", "X") : .PutString("ShipperId", "OLD") : .Post()
+        End With
+        With SysVar.TTransTable
+            .Insert() : .PutInt64("TransNo", 1) : .PutString("CustCode", "OLD") : .Post()
+        End With
+        Using f As New CustChg
+            f.Show()
+            Ctl(Of TextBox)(f, "txtFromCustCode").Text = "OLD"
+            Ctl(Of TextBox)(f, "txtToCustCode").Text = "NEW"
+            TestHelp.Answer(Sub() Ctl(Of Button)(f, "btnChg").PerformClick(), Sub(d) Press(d, "Yes", "OK"))
+        End Using
+        Assert.Equal(0L, Count("SELECT COUNT(*) FROM CUSTOMER WHERE CUST_CODE = 'OLD'"))
+        Assert.Equal(1L, Count("SELECT COUNT(*) FROM CUSTOMER WHERE CUST_CODE = 'NEW'"))
+        Assert.Equal(1L, Count("SELECT COUNT(*) FROM INVOICE WHERE CUST_CODE = 'NEW'"))
+        Assert.Equal(1L, Count("SELECT COUNT(*) FROM BOOKING WHERE SHIPPERID = 'NEW'"))
+        Assert.Equal(1L, Count("SELECT COUNT(*) FROM TRANS WHERE CUSTCODE = 'NEW'"))
+    End Sub
+
+    <Fact>
+    Public Sub CustChg_RefusesCodeAlreadyOnFile()
+        With SysVar.TCustomerTable
+            .Insert() : .PutString("Cust_Code", "OLD") : .Post()
+            .Insert() : .PutString("Cust_Code", "NEW") : .Post()
+        End With
+        Dim cMsg As String = ""
+        Using f As New CustChg
+            f.Show()
+            Ctl(Of TextBox)(f, "txtFromCustCode").Text = "OLD"
+            Ctl(Of TextBox)(f, "txtToCustCode").Text = "NEW"
+            TestHelp.Answer(Sub() Ctl(Of Button)(f, "btnChg").PerformClick(),
+                            Sub(d)
+                                cMsg &= d.Text & ";"
+                                Press(d, "OK")
+                            End Sub)
+        End Using
+        Assert.Equal("Customer Code Validation;", cMsg)
+        Assert.Equal(1L, Count("SELECT COUNT(*) FROM CUSTOMER WHERE CUST_CODE = 'OLD'"))
+    End Sub
+End Class

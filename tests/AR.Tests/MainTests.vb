@@ -1,0 +1,149 @@
+Imports System.IO
+Imports C1.Win.C1TrueDBGrid
+Imports C1.Win.C1Preview
+
+''' <summary>
+''' Issue 15: the events the main window and the job editor now handle, each through the job it
+''' carries.
+''' </summary>
+Public Class MainTests
+    Implements IDisposable
+
+    Public Sub New()
+        TestHelp.OpenNewSet()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        TestHelp.CloseSet()
+    End Sub
+
+    Private Shared Function Ctl(Of T As Control)(ByVal f As Form, ByVal cName As String) As T
+        Return CType(f.Controls.Find(cName, True)(0), T)
+    End Function
+
+    ''' <summary>Clicks the button captioned cText (without its "&amp;") of a message box.</summary>
+    Private Shared Sub Press(ByVal w As Form, ByVal cText As String)
+        Dim lst As New List(Of Button)
+        Dim oStack As New Stack(Of Control)
+        oStack.Push(w)
+        While oStack.Count > 0
+            Dim c As Control = oStack.Pop()
+            If TypeOf c Is Button Then lst.Add(CType(c, Button))
+            For Each k As Control In c.Controls
+                oStack.Push(k)
+            Next
+        End While
+        Dim btn As Button = lst.FirstOrDefault(Function(b) b.Text.Replace("&", "") = cText)
+        If btn Is Nothing Then w.Close() Else btn.PerformClick()
+    End Sub
+
+    <Fact>
+    Public Sub EditJob_SaveWritesTheNewJobAndFrmJobListsIt()
+        With SysVar.TCustomerTable
+            .Insert() : .PutString("Cust_Code", "CUST1") : .PutString("Company", "FIRST HAULAGE") : .PutString("Currency", "CDN") : .Post()
+        End With
+        SysVar.iRetVal = ""
+        Dim nResult As DialogResult = DialogResult.None
+        ' Opened as Jobs opens it for a new job; the fields are filled and Save clicked in the dialog.
+        Using frm As New EditJob(" ", True, False)
+            TestHelp.Answer(Sub() nResult = frm.ShowDialog(),
+                            Sub(w)
+                                If w Is frm Then
+                                    Ctl(Of TextBox)(frm, "txtCust_Code").Text = "CUST1"
+                                    Ctl(Of TextBox)(frm, "txtContainer").Text = "ABCU1234567"
+                                    Ctl(Of Button)(frm, "btnSave").PerformClick()
+                                Else
+                                    w.Close()
+                                End If
+                            End Sub)
+        End Using
+        Assert.Equal(DialogResult.OK, nResult)
+        Dim cJob As String = SysVar.iRetVal.ToString.Trim
+        Assert.StartsWith("J", cJob)
+        Assert.True(SysVar.TJobNoTable.Find("JOBNO:" & SysFunc.PrepareStr(SysFunc.FillInSpace(cJob, 10)), "JOBNO_JOBNO", False, False))
+        Assert.Equal("CUST1", DBFOpen.GetStrData(SysVar.TJobNoTable, "Cust_Code").ToString.Trim)
+        Assert.Equal("ABCU1234567", DBFOpen.GetStrData(SysVar.TJobNoTable, "Container").ToString.Trim)
+
+        ' The job search list shows it.
+        Using f As New FrmJob(cJob, "JOBNO_ID")
+            TestHelp.Answer(Sub() f.Show())
+            Dim g As C1TrueDBGrid = Ctl(Of C1TrueDBGrid)(f, "DbGJob")
+            Assert.Equal(1, g.Splits(0).Rows.Count)
+            Assert.Equal(cJob, g.Item(0, 0).ToString.Trim)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub FrmMain_DispatchMenuOpensTheDispatchBoard()
+        Using fMain As New FrmMain
+            TestHelp.Answer(Sub() fMain.mnuDispatch.PerformClick())
+            Dim frm As Dispatch = Application.OpenForms.OfType(Of Dispatch).FirstOrDefault
+            Assert.NotNull(frm)
+            TestHelp.Answer(Sub() frm.Close())
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub PrBadDebt_ListsOnlyBadDebtsOfTheCurrencyWithBalanceFromTrans()
+        With SysVar.TCustomerTable
+            .Insert() : .PutString("Cust_Code", "CUST1") : .PutString("Company", "FIRST HAULAGE") : .Post()
+        End With
+        ' 101 and 102 are CDN bad debts, 103 a USD bad debt, 104 an ordinary CDN invoice.
+        With SysVar.TInvoiceTable
+            .Insert() : .PutInt64("Invoice", 101) : .PutString("Cust_Code", "CUST1") : .PutString("Currency", "CDN")
+            .PutBoolean("BadDebt", True) : .PutDateTime("AsOfBD", New Date(2026, 3, 1)) : .PutDouble("Total", 100.0) : .Post()
+            .Insert() : .PutInt64("Invoice", 102) : .PutString("Cust_Code", "CUST1") : .PutString("Currency", "CDN")
+            .PutBoolean("BadDebt", True) : .PutDateTime("AsOfBD", New Date(2026, 3, 2)) : .PutDouble("Total", 50.25) : .Post()
+            .Insert() : .PutInt64("Invoice", 103) : .PutString("Cust_Code", "CUST1") : .PutString("Currency", "USD")
+            .PutBoolean("BadDebt", True) : .PutDateTime("AsOfBD", New Date(2026, 3, 3)) : .PutDouble("Total", 999.0) : .Post()
+            .Insert() : .PutInt64("Invoice", 104) : .PutString("Cust_Code", "CUST1") : .PutString("Currency", "CDN")
+            .PutBoolean("BadDebt", False) : .PutDouble("Total", 777.0) : .Post()
+        End With
+        ' 101 was invoiced for 100.00 and 40.00 of it paid: 60.00 is still owed.
+        With SysVar.TTransTable
+            .Insert() : .PutInt64("TransNo", 1) : .PutInt64("Invoice", 101) : .PutString("CustCode", "CUST1")
+            .PutString("TransType", "I") : .PutDouble("Total", 100.0) : .PutString("Currency", "CDN") : .Post()
+            .Insert() : .PutInt64("TransNo", 2) : .PutInt64("Invoice", 101) : .PutString("CustCode", "CUST1")
+            .PutString("TransType", "P") : .PutDouble("Total", -40.0) : .PutString("Currency", "CDN") : .Post()
+        End With
+        Dim cText As String = Nothing
+        Using f As New PrBadDebt
+            f.Show()
+            Ctl(Of ComboBox)(f, "CmbCurrency").SelectedIndex = 0
+            TestHelp.Answer(Sub() Ctl(Of Button)(f, "btnPreview").PerformClick(),
+                            Sub(w)
+                                If TypeOf w Is PreviewNew Then cText = CType(w.Controls.Find("C1PInv", True)(0), C1PrintPreviewControl).PreviewPane.Text
+                                w.Close()
+                            End Sub)
+        End Using
+        Assert.NotNull(cText)
+        Assert.Contains("BAD DEBT LIST - CURRENCY: CDN", cText)
+        Assert.Contains("101", cText)
+        Assert.Contains("102", cText)
+        Assert.DoesNotContain("103", cText)
+        Assert.DoesNotContain("104", cText)
+        Assert.Contains("$60.00", cText)
+        ' Totals: 100.00 + 50.25 invoiced, 60.00 + 0.00 still owed.
+        Assert.Contains("$150.25", cText)
+        Assert.True(cText.IndexOf("TOTAL BAD DEBTS:") < cText.LastIndexOf("$60.00"))
+    End Sub
+
+    <Fact>
+    Public Sub FrmMain_ResetGridLayoutRemovesOnlyTheUsersLayoutsAndFiles()
+        Dim cFile As String = SysFunc.ReturnUserDataPath() & "MAINTEST.txt"
+        File.WriteAllText(cFile, "JOBNO|Job|80")
+        SysFunc.SaveGridLayOut("MAINTEST")
+        With SysVar.TGrLayoutTable
+            .Insert() : .PutString("UserId", "OTHER") : .PutString("GridName", "MAINTEST") : .Post()
+        End With
+        Assert.True(SysFunc.ExistGridLayout("MAINTEST"))
+
+        Using fMain As New FrmMain
+            TestHelp.Answer(Sub() fMain.mnuSystemGridLayout.PerformClick(), Sub(w) Press(w, "Yes"))
+        End Using
+        Assert.False(File.Exists(cFile))
+        Assert.False(SysFunc.ExistGridLayout("MAINTEST"))
+        Assert.True(SysVar.TGrLayoutTable.Find("USERID:" & SysFunc.PrepareStr(SysFunc.FillInSpace("OTHER", 10)), "GRLAYOUT_USERGR", False, False))
+    End Sub
+
+End Class
