@@ -416,9 +416,9 @@ VALUES ('NEW COMPANY', '', '', '', '', '', '', '', '', '', 'CDN',
   X'424D3A000000000000003600000028000000010000000100000001001800000000000400000000000000000000000000000000000000FFFFFF00',
   '', '', 0, 0, 0, '', '', '', 25, 0);
 
--- The shipped user ADMIN, password ADMIN, with write and view rights on every screen group.
+-- The shipped user ADMINSYS, password ADMINSYS (as NewSet tells the user), with write and view rights on every screen group.
 INSERT INTO PASSWD (LOGINID, PASSWORD, USERNAME, EMAIL, RIGHTS)
-VALUES ('ADMIN', 'ADMIN', 'ADMINISTRATOR', '', '1=WV;2=WV;3=WV;4=WV;5=WV;6=WV;7=WV;8=WV;9=WV;10=WV');
+VALUES ('ADMINSYS', 'ADMINSYS', 'ADMINISTRATOR', '', '1=WV;2=WV;3=WV;4=WV;5=WV;6=WV;7=WV;8=WV;9=WV;10=WV');
 
 -- Rows the screens need to start from: a pay type for cheques, an invoice line type, a maintenance type.
 INSERT INTO PAYTYPE (PAYTYPE) VALUES ('CHEQUE');

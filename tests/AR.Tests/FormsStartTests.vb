@@ -59,14 +59,14 @@ Public Class FormsStartTests
         SysVar.iUserId = ""
         Using f As New FrmPass
             f.Show()
-            Ctl(Of TextBox)(f, "txtUserId").Text = "admin"
+            Ctl(Of TextBox)(f, "txtUserId").Text = "adminsys"
             Ctl(Of TextBox)(f, "txtPassword").Text = "WRONG"
             Click(f, "btnLogin")
             Assert.False(SysVar.iLoginSuccess)
-            Ctl(Of TextBox)(f, "txtPassword").Text = "admin"
+            Ctl(Of TextBox)(f, "txtPassword").Text = "adminsys"
             Click(f, "btnLogin")
             Assert.True(SysVar.iLoginSuccess)
-            Assert.Equal("ADMIN", SysVar.iUserId)
+            Assert.Equal("ADMINSYS", SysVar.iUserId)
             Assert.Equal("ADMINISTRATOR", SysVar.iUserName)
             Assert.Equal(DialogResult.OK, f.DialogResult)
         End Using
@@ -76,7 +76,7 @@ Public Class FormsStartTests
     Public Sub FrmUser_RightsReachScrAccess()
         Using f As New FrmUser
             f.Show()
-            Assert.Equal("ADMIN", Ctl(Of TextBox)(f, "txtLoginId").Text)
+            Assert.Equal("ADMINSYS", Ctl(Of TextBox)(f, "txtLoginId").Text)
             ' Group 8 (jobs): view only.
             Ctl(Of DataGridView)(f, "DgvRights").Rows(7).Cells(2).Value = False
             Click(f, "btnSave")

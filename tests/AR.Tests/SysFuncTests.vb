@@ -49,7 +49,7 @@ Public Class SysFuncTests
         Assert.True(SysFunc.ScrAccess(1, "W"))
         ' View-only on group 2 and nothing on group 3: writes and other groups are refused with
         ' a message.
-        SysVar.TPasswdTable.Find("LOGINID:" & SysFunc.PrepareStr(SysFunc.FillInSpace("ADMIN", 10)), "LOGINID", False, False)
+        SysVar.TPasswdTable.Find("LOGINID:" & SysFunc.PrepareStr(SysFunc.FillInSpace("ADMINSYS", 10)), "LOGINID", False, False)
         SysVar.TPasswdTable.PutString("Rights", "2=V")
         SysVar.TPasswdTable.Post()
         Assert.True(SysFunc.ScrAccess(2, "VW"))

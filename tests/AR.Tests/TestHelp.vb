@@ -19,7 +19,7 @@ Public Module TestHelp
         SysVar.iDataFilePath = cDir
         SysVar.iDataFileName = "TEST.VDB5"
         DBFOpen.OpenAllDbf()
-        SysVar.iUserId = "ADMIN"
+        SysVar.iUserId = "ADMINSYS"
         SysVar.iLoginSuccess = True
         SysFunc.LoadDefaults()
         SysVar.TCon.Close()
@@ -56,7 +56,8 @@ Public Module TestHelp
                 For Each f As Form In Application.OpenForms.Cast(Of Form).ToList
                     If f.Modal AndAlso Not seen.Contains(f) Then
                         seen.Add(f)
-                        If answerer Is Nothing Then f.Close() Else answerer(f)
+                        ' Posted, so that a window the answer itself opens is answered too.
+                        If answerer Is Nothing Then f.BeginInvoke(New Action(AddressOf f.Close)) Else f.BeginInvoke(New Action(Sub() answerer(f)))
                     End If
                 Next
             End Sub

@@ -57,7 +57,7 @@ Public Class VistaDbTests
             Assert.Equal(10L, DBFOpen.GetInt64Data(SysVar.TSysValueTable, "SysUpdate"))
             Assert.IsType(Of Date)(SysVar.TSysValueTable.Get("FiscalStart").Value)
             Assert.True(SysFunc.ScrAccess(1, "W"))
-            Assert.Equal("ADMIN     ", DBFOpen.GetStrData(SysVar.TPasswdTable, "LoginId"))
+            Assert.Equal("ADMINSYS  ", DBFOpen.GetStrData(SysVar.TPasswdTable, "LoginId"))
 
             ' ReIndex and Backup open the file alone: refused while the set is open.
             Dim ex As VistaDBException = Assert.Throws(Of VistaDBException)(
