@@ -1,6 +1,7 @@
 Imports C1.Win.C1Sizer
 Imports C1.Win.C1Input
 Imports C1.C1Preview
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class PrInvOpen
     Inherits System.Windows.Forms.Form
 
