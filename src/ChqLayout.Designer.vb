@@ -22,6 +22,9 @@ Partial Class ChqLayout
     Friend WithEvents colLeft As System.Windows.Forms.ColumnHeader
     Friend WithEvents colTop As System.Windows.Forms.ColumnHeader
     Friend WithEvents btnExit As System.Windows.Forms.Button
+    Friend WithEvents btnSave As System.Windows.Forms.Button
+    Friend WithEvents NudLeft As System.Windows.Forms.NumericUpDown
+    Friend WithEvents NudTop As System.Windows.Forms.NumericUpDown
     Friend WithEvents ToolTip As System.Windows.Forms.ToolTip
 
     'NOTE: The following procedure is required by the Windows Form Designer
@@ -39,6 +42,9 @@ Partial Class ChqLayout
         Me.colLeft = New System.Windows.Forms.ColumnHeader()
         Me.colTop = New System.Windows.Forms.ColumnHeader()
         Me.btnExit = New System.Windows.Forms.Button()
+        Me.btnSave = New System.Windows.Forms.Button()
+        Me.NudLeft = New System.Windows.Forms.NumericUpDown()
+        Me.NudTop = New System.Windows.Forms.NumericUpDown()
         Me.ToolTip = New System.Windows.Forms.ToolTip(Me.components)
         Me.SuspendLayout()
         '
@@ -104,12 +110,38 @@ Partial Class ChqLayout
         Me.btnExit.AccessibleName = ""
         Me.btnExit.BackColor = System.Drawing.SystemColors.ButtonHighlight
         Me.btnExit.ImeMode = System.Windows.Forms.ImeMode.NoControl
-        Me.btnExit.Location = New System.Drawing.Point(232, 270)
+        Me.btnExit.Location = New System.Drawing.Point(451, 270)
         Me.btnExit.Name = "btnExit"
         Me.btnExit.Size = New System.Drawing.Size(85, 27)
-        Me.btnExit.TabIndex = 2
+        Me.btnExit.TabIndex = 5
         Me.btnExit.Text = "E&xit"
         Me.btnExit.UseVisualStyleBackColor = False
+        '
+        'NudLeft
+        '
+        Me.NudLeft.Location = New System.Drawing.Point(184, 272)
+        Me.NudLeft.Maximum = New Decimal(New Integer() {20000, 0, 0, 0})
+        Me.NudLeft.Name = "NudLeft"
+        Me.NudLeft.Size = New System.Drawing.Size(80, 21)
+        Me.NudLeft.TabIndex = 2
+        '
+        'NudTop
+        '
+        Me.NudTop.Location = New System.Drawing.Point(272, 272)
+        Me.NudTop.Maximum = New Decimal(New Integer() {20000, 0, 0, 0})
+        Me.NudTop.Name = "NudTop"
+        Me.NudTop.Size = New System.Drawing.Size(80, 21)
+        Me.NudTop.TabIndex = 3
+        '
+        'btnSave
+        '
+        Me.btnSave.BackColor = System.Drawing.SystemColors.ButtonHighlight
+        Me.btnSave.Location = New System.Drawing.Point(360, 270)
+        Me.btnSave.Name = "btnSave"
+        Me.btnSave.Size = New System.Drawing.Size(85, 27)
+        Me.btnSave.TabIndex = 4
+        Me.btnSave.Text = "&Save"
+        Me.btnSave.UseVisualStyleBackColor = False
         '
         'ChqLayout
         '
@@ -120,6 +152,9 @@ Partial Class ChqLayout
         Me.Controls.Add(Me.lblFile)
         Me.Controls.Add(Me.lstReports)
         Me.Controls.Add(Me.lvFields)
+        Me.Controls.Add(Me.NudLeft)
+        Me.Controls.Add(Me.NudTop)
+        Me.Controls.Add(Me.btnSave)
         Me.Controls.Add(Me.btnExit)
         Me.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog

@@ -38,6 +38,23 @@ Public Class MainTests
     End Sub
 
     <Fact>
+    Public Sub ChequeLayout_SavesAFieldPosition()
+        Dim cFile As String = SysVar.iDataFilePath & "CHEQ_JALDANIX.XML"
+        Using frm As New ChqLayout
+            TestHelp.Answer(Sub()
+                                frm.Show()
+                                Dim lv As ListView = Ctl(Of ListView)(frm, "lvFields")
+                                lv.Items(3).Selected = True
+                                Ctl(Of NumericUpDown)(frm, "NudLeft").Value = 1000
+                                Ctl(Of Button)(frm, "btnSave").PerformClick()
+                            End Sub)
+        End Using
+        Dim oRep As New C1.C1Report.C1Report
+        oRep.Load(cFile, "CHEQUE_DATE")
+        Assert.Equal(1000.0, oRep.Fields("PAYEE").Left)
+    End Sub
+
+    <Fact>
     Public Sub EditJob_SaveWritesTheNewJobAndFrmJobListsIt()
         With SysVar.TCustomerTable
             .Insert() : .PutString("Cust_Code", "CUST1") : .PutString("Company", "FIRST HAULAGE") : .PutString("Currency", "CDN") : .Post()
