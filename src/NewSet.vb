@@ -66,7 +66,7 @@ Public Class NewSet
         'Show Default Data File Locations to the User
         cPath = cPath.ToString.Trim
         ' cSysPath always ends in a backslash, so the settings files can be appended directly,
-        ' e.g. "...\PATH.TXT".
+        ' e.g. "...\Path.Txt".
         cSysPath = cPath.ToString & "\"
         TmpPath = Me.GetDataPath(cPath.ToString)
         If TmpPath.ToString.Trim.Length = 0 Then
