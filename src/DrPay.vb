@@ -111,7 +111,7 @@ Public Class DrPay
                 cJobNo = FillInSpace(cJobNo.ToString, 10)
             End If
             If TJobNoTable.Find("JOBNO:" & PrepareStr(cJobNo.ToString), "JOBNO_JOBNO", False, False) Then
-                ChkDispatched.Checked = GetBooleanData(TJobNoTable, "Dispatched")
+                ChkDispatched.Checked = GetBooleanData(TJobNoTable, "Complete")
                 ' If the job already has a pay record, this one is treated as a later leg. Pickup
                 ' is the job's drop location, delivery is the return-dock terminal, the date comes
                 ' from DropDate, and the load comes from DropLoad. Otherwise pickup and delivery
@@ -258,7 +258,7 @@ Public Class DrPay
                 C1NHourlyRate.Visible = False
             End If
             If TJobNoTable.Find("JOBNO:" & PrepareStr(cJobNo.ToString), "JOBNO_JOBNO", False, False) Then
-                ChkDispatched.Checked = GetBooleanData(TJobNoTable, "Dispatched")
+                ChkDispatched.Checked = GetBooleanData(TJobNoTable, "Complete")
                 txtContainer.Text = GetStrData(TJobNoTable, "Container").ToString.Trim
                 txtContainer2.Text = GetStrData(TJobNoTable, "Container2").ToString.Trim
                 cContainer1 = GetStrData(TJobNoTable, "Container").ToString.Trim

@@ -273,7 +273,7 @@ Partial Public Class EditJob
                         txtReferenceNum.Text = DBFOpen.GetStrData(SysVar.TBookingTable, "Reference").ToString.Trim
                     End If
                     If DBFOpen.GetStrData(SysVar.TBookingTable, "ShippingLine").ToString.Trim.Length > 0 Then
-                        txtSteamShip.Text = DBFOpen.GetStrData(SysVar.TBookingTable, "VesselName").ToString.Trim
+                        txtSteamShip.Text = DBFOpen.GetStrData(SysVar.TBookingTable, "ShippingLine").ToString.Trim
                     End If
                 End If
                 nContainerCount = 0

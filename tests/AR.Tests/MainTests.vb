@@ -163,4 +163,49 @@ Public Class MainTests
         Assert.True(SysVar.TGrLayoutTable.Find("USERID:" & SysFunc.PrepareStr(SysFunc.FillInSpace("OTHER", 10)), "GRLAYOUT_USERGR", False, False))
     End Sub
 
+    <Fact>
+    Public Sub DrPay_SavingMovesKeepsTheJobOnTheDispatchBoardUntilDispatchComplete()
+        ' J1 has one move: it is dispatched, not complete.
+        With SysVar.TJobNoTable
+            .Insert() : .PutString("JobNo", "J1") : .PutInt64("Id", 1) : .PutString("Cust_Code", "CUST1")
+            .PutBoolean("Complete", False) : .PutBoolean("Dispatched", True) : .PutInt64("Invoice", 0)
+            .PutDateTime("CutOffDate", Today) : .Post()
+        End With
+        With SysVar.TDrAmtTable
+            .Insert() : .PutInt64("DrAmtNum", 1) : .PutString("JobNo", "J1") : .PutString("DriverId", "D1")
+            .PutDateTime("DrDate", Today) : .PutString("InvType", "I") : .Post()
+        End With
+        Using fMain As New FrmMain
+            TestHelp.Answer(Sub() fMain.mnuDispatch.PerformClick())
+            Dim frm As Dispatch = Application.OpenForms.OfType(Of Dispatch).FirstOrDefault
+            Dim g As C1TrueDBGrid = Ctl(Of C1TrueDBGrid)(frm, "DbGJobs")
+            ' The move dialog is saved by its driver, "Dispatch Complete" ticked or not; the other
+            ' questions are answered No.
+            Dim Save = Sub(cBtn As String, lComplete As Boolean)
+                           TestHelp.Answer(Sub() Ctl(Of Button)(frm, cBtn).PerformClick(),
+                                           Sub(w)
+                                               If TypeOf w Is DrPay Then
+                                                   Ctl(Of TextBox)(w, "txtDriverId").Text = "D2"
+                                                   If lComplete Then Ctl(Of CheckBox)(w, "ChkDispatched").Checked = True
+                                                   Ctl(Of Button)(w, "btnSave").PerformClick()
+                                               Else
+                                                   Press(w, "No")
+                                               End If
+                                           End Sub)
+                       End Sub
+            Assert.Equal(1, g.Splits(0).Rows.Count)
+            Save("btnDispatch", False)
+            Save("BtnEditDispatch", False)
+            Assert.Equal(2L, SysVar.TDrAmtTable.RowCount)
+            Assert.Equal(1, g.Splits(0).Rows.Count)
+            Assert.True(SysVar.TJobNoTable.Find("JOBNO:" & SysFunc.PrepareStr(SysFunc.FillInSpace("J1", 10)), "JOBNO_JOBNO", False, False))
+            Assert.False(DBFOpen.GetBooleanData(SysVar.TJobNoTable, "Complete"))
+            Save("BtnEditDispatch", True)
+            Assert.Equal(0, g.Splits(0).Rows.Count)
+            TestHelp.Answer(Sub() frm.Close())
+        End Using
+        Assert.True(SysVar.TJobNoTable.Find("JOBNO:" & SysFunc.PrepareStr(SysFunc.FillInSpace("J1", 10)), "JOBNO_JOBNO", False, False))
+        Assert.True(DBFOpen.GetBooleanData(SysVar.TJobNoTable, "Complete"))
+    End Sub
+
 End Class
