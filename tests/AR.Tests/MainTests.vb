@@ -90,6 +90,30 @@ Public Class MainTests
         End Using
     End Sub
 
+    ''' <summary>Issue 21: a job saved in EditJob (which writes no COMPLETE) is listed by To Dispatch.</summary>
+    <Fact>
+    Public Sub EditJob_SavedJobIsListedToDispatch()
+        SysVar.iRetVal = ""
+        Using frm As New EditJob(" ", True, False)
+            TestHelp.Answer(Sub() frm.ShowDialog(),
+                            Sub(w)
+                                If w Is frm Then
+                                    Ctl(Of TextBox)(frm, "txtCust_Code").Text = "CUST1"
+                                    Ctl(Of Button)(frm, "btnSave").PerformClick()
+                                Else
+                                    w.Close()
+                                End If
+                            End Sub)
+        End Using
+        Dim cJob As String = SysVar.iRetVal.ToString.Trim
+        Using f As New ToDispatch(cJob)
+            f.Show()
+            Dim g As C1TrueDBGrid = Ctl(Of C1TrueDBGrid)(f, "DbGJob")
+            Assert.Equal(1, g.Splits(0).Rows.Count)
+            Assert.Equal(cJob, g.Item(0, 0).ToString.Trim)
+        End Using
+    End Sub
+
     <Fact>
     Public Sub FrmMain_DispatchMenuOpensTheDispatchBoard()
         Using fMain As New FrmMain
