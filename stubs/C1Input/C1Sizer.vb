@@ -1,5 +1,6 @@
 ' Stand-in for ComponentOne C1SizerLight (namespace C1.Win.C1Sizer): SetAutoResize(form, True)
-' scales the form's controls (bounds and font) with the form when the form is resized.
+' scales the form's controls (bounds and font) with the form when the form is resized after it is
+' shown, from the layout it is shown with (its font autoscaling done).
 Imports System.ComponentModel
 
 Namespace C1.Win.C1Sizer
@@ -18,13 +19,15 @@ Namespace C1.Win.C1Sizer
         End Sub
 
         ''' <summary>Turns scaling on or off for the form. The designer calls it before it adds the
-        ''' controls, so the layout is taken at EndInit.</summary>
+        ''' controls and before the form autoscales, so the layout is taken when the form is shown.</summary>
         Public Sub SetAutoResize(ByVal form As Form, ByVal value As Boolean)
             If mForm IsNot Nothing Then RemoveHandler mForm.Resize, AddressOf FormResize
+            If mForm IsNot Nothing Then RemoveHandler mForm.Shown, AddressOf FormShown
             mForm = Nothing
             If value Then
                 mForm = form
                 AddHandler mForm.Resize, AddressOf FormResize
+                AddHandler mForm.Shown, AddressOf FormShown
             End If
         End Sub
 
@@ -32,14 +35,16 @@ Namespace C1.Win.C1Sizer
         End Sub
 
         Public Sub EndInit() Implements ISupportInitialize.EndInit
-            If mForm Is Nothing Then Exit Sub
+        End Sub
+
+        Private Sub FormShown(ByVal sender As Object, ByVal e As EventArgs)
             mBaseSize = mForm.ClientSize
             mBounds.Clear()
             mFontSizes.Clear()
             TakeLayout(mForm)
         End Sub
 
-        ''' <summary>Remembers the design bounds and font size of each placed control, inside
+        ''' <summary>Remembers the shown bounds and font size of each placed control, inside
         ''' group boxes, panels and tab pages too.</summary>
         Private Sub TakeLayout(ByVal parent As Control)
             For Each c As Control In parent.Controls
