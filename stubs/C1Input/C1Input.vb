@@ -5,7 +5,8 @@
 '    characters without the mask's literals ("(604) 555-1234" gives "6045551234").
 '  - C1DateEdit.Value is a Date, or DBNull when the box is empty; its Text is the date as shown,
 '    in a pattern that CDate reads back. A button opens a month calendar.
-'  - C1NumericEdit.Value is a number of DataType (Double unless set); an empty box gives 0.
+'  - C1NumericEdit.Value is a number of DataType (Double unless set); an empty box gives 0. A Percent
+'    box shows the Value x 100 ("5.00 %" for 0.05) and reads typed text / 100 ("5 %" gives 0.05).
 '  - Typed text becomes the Value when the box is validated or the Value is read; text that does not
 '    parse leaves the last Value, which is shown again.
 Imports System.ComponentModel
@@ -364,7 +365,7 @@ Namespace C1.Win.C1Input
                 Case FormatTypeEnum.Integer
                     Return nValue.ToString("0", mCulture)
                 Case FormatTypeEnum.Percent
-                    Return nValue.ToString("0.00##########", mCulture) & " %"
+                    Return (nValue * 100).ToString("0.00##########", mCulture) & " %"
                 Case Else
                     Return nValue.ToString(mCulture)
             End Select
@@ -373,6 +374,7 @@ Namespace C1.Win.C1Input
         Protected Overrides Function ParseText(ByVal text As String, ByRef value As Object) As Boolean
             Dim nValue As Double
             If Double.TryParse(text.Replace("%", ""), NumberStyles.Any, mCulture, nValue) Then
+                If mFormatType = FormatTypeEnum.Percent Then nValue /= 100
                 value = ToValue(nValue)
                 Return True
             End If

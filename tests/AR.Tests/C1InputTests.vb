@@ -38,6 +38,32 @@ Public Class C1InputTests
         End Try
     End Sub
 
+    ''' <summary>Sales Tax Defaults shows the shipped GST rate 0.05 as 5 %, and 7 typed as the PST
+    ''' rate is saved as 0.07.</summary>
+    <Fact>
+    Public Sub TaxDefaultShowsAndSavesPercent()
+        TestHelp.OpenNewSet()
+        Try
+            Dim frm As New TaxDefault
+            TestHelp.Answer(
+                Sub()
+                    frm.Show()
+                    Application.DoEvents()
+                    Assert.Equal("5.00 %", frm.C1NGstRate.Text)
+                    TypeInto(frm.C1NPSTRate, "7")
+                    frm.txtGstNo.Focus()
+                    Application.DoEvents()
+                    frm.btnSave.PerformClick()
+                    Application.DoEvents()
+                End Sub)
+
+            SysVar.TSysValueTable.First()
+            Assert.Equal(0.07, DBFOpen.GetDoubleData(SysVar.TSysValueTable, "PstRate"))
+        Finally
+            TestHelp.CloseSet()
+        End Try
+    End Sub
+
     ''' <summary>Focuses the box, selects what it shows and types the text key by key
     ''' (WM_CHAR), as the keyboard does.</summary>
     Private Shared Sub TypeInto(ByVal ctl As TextBoxBase, ByVal cText As String)
