@@ -147,6 +147,7 @@ Public Class DrvEdit
                 ChkLineHaul.Checked = DBFOpen.GetBooleanData(SysVar.TDriverTable, "LineHaul")
                 ChkLocHaul.Checked = DBFOpen.GetBooleanData(SysVar.TDriverTable, "LocHaul")
                 ChkOwnerOp.Checked = DBFOpen.GetBooleanData(SysVar.TDriverTable, "OwnerOp")
+                ChkInActive.Checked = DBFOpen.GetBooleanData(SysVar.TDriverTable, "InActive")
 
                 ' Each date is read only when the column is not null. A null column clears the
                 ' control, which EmptyAsNull turns back into NULL on save.

@@ -75,9 +75,9 @@ Public Class EqMaint
                 C1NOtherTax.Value = DBFOpen.GetDoubleData(SysVar.TEqMaintTable, "OtherTax")
                 C1NTotal.Value = DBFOpen.GetDoubleData(SysVar.TEqMaintTable, "Total")
                 '
+                ChkCalcTax.Checked = DBFOpen.GetBooleanData(SysVar.TEqMaintTable, "CalcTax")
                 ChkChgGst.Checked = DBFOpen.GetBooleanData(SysVar.TEqMaintTable, "ChgGst")
                 ChkChgPst.Checked = DBFOpen.GetBooleanData(SysVar.TEqMaintTable, "ChgPst")
-                ChkCalcTax.Checked = DBFOpen.GetBooleanData(SysVar.TEqMaintTable, "CalcTax")
                 txtVendor.Text = DBFOpen.GetStrData(SysVar.TEqMaintTable, "Vendor").ToString.Trim
                 '
                 If (SysVar.TEqMaintTable.Get("ServiceDate")).IsNull Then

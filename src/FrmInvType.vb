@@ -374,6 +374,7 @@ Public Class FrmInvType
     Private Sub txtInvType_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtInvType.Validating
         Dim cValidStr As String
 
+        If txtInvType.Enabled = False Then Exit Sub
         cValidStr = txtInvType.Text.ToString.Trim.ToUpper
         lAddErr = False
 

@@ -372,6 +372,7 @@ Public Class FrmVendor
     Private Sub txtVendor_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtVendor.Validating
         Dim cValidStr As String
 
+        If txtVendor.Enabled = False Then Exit Sub
         cValidStr = txtVendor.Text.ToString.Trim.ToUpper
         lAddErr = False
 

@@ -85,9 +85,9 @@ Public Class OeqMEdit
                 C1NOtherTax.Value = DBFOpen.GetDoubleData(SysVar.TOtherMaintTable, "OtherTax")
                 C1NTotal.Value = DBFOpen.GetDoubleData(SysVar.TOtherMaintTable, "Total")
                 txtVendor.Text = DBFOpen.GetStrData(SysVar.TOtherMaintTable, "Vendor").ToString.Trim()
+                ChkCalcTax.Checked = DBFOpen.GetBooleanData(SysVar.TOtherMaintTable, "CalcTax")
                 ChkChgPst.Checked = DBFOpen.GetBooleanData(SysVar.TOtherMaintTable, "ChgPst")
                 ChkChgGst.Checked = DBFOpen.GetBooleanData(SysVar.TOtherMaintTable, "ChgGst")
-                ChkCalcTax.Checked = DBFOpen.GetBooleanData(SysVar.TOtherMaintTable, "ManTax")
 
                 ' With a null date, dServDate stays at today, so tax names use today's.
                 If SysVar.TOtherMaintTable.Get("ServiceDate").IsNull Then
@@ -270,11 +270,11 @@ Public Class OeqMEdit
         dAmount = C1NAmount.Value
 
         If ChkCalcTax.Checked = 0 Then
-            If ChkChgGst.Checked = 1 Then
+            If ChkChgGst.Checked Then
                 dGst = dAmount * SysFunc.GetGSTPercent(dServD.Date)
                 dGst = Round(dGst, 2)
             End If
-            If ChkChgPst.Checked = 1 Then
+            If ChkChgPst.Checked Then
                 dPst = dAmount * SysFunc.GetPSTPercent(dServD.Date)
                 dPst = Round(dPst, 2)
             End If
@@ -313,8 +313,8 @@ Public Class OeqMEdit
 
         If C1NAmount.Value = 0 Then
             If ChkCalcTax.Checked = 0 Then
-                If ChkChgGst.Checked = 1 Then dTax = SysFunc.GetGSTPercent(dServD.Date)
-                If ChkChgPst.Checked = 1 Then dTax = dTax + SysFunc.GetPSTPercent(dServD.Date)
+                If ChkChgGst.Checked Then dTax = SysFunc.GetGSTPercent(dServD.Date)
+                If ChkChgPst.Checked Then dTax = dTax + SysFunc.GetPSTPercent(dServD.Date)
                 ' Turns the summed tax rate into a divisor. A combined rate of 0.12 becomes 1.12,
                 ' so a total of 112.00 gives a pre-tax cost of 100.00. With no rate added, the
                 ' divisor is 1 and the cost equals the total.
@@ -324,11 +324,11 @@ Public Class OeqMEdit
                 dTax = Round(dTax, 2)
                 C1NAmount.Value = dTax
                 dAmount = dTax
-                If ChkChgGst.Checked = 1 Then
+                If ChkChgGst.Checked Then
                     dGst = dAmount * SysFunc.GetGSTPercent(dServD.Date)
                     dGst = Round(dGst, 2)
                 End If
-                If ChkChgPst.Checked = 1 Then
+                If ChkChgPst.Checked Then
                     dPst = dAmount * SysFunc.GetPSTPercent(dServD.Date)
                     dPst = Round(dPst, 2)
                 End If

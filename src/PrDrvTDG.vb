@@ -261,8 +261,8 @@ Public Class PrDrvTDG
                     RtAR.Cells(A1C, 8).Text = Format(SysVar.TDriverTable.Get("TDGAbs").Value, "MMM dd, yyyy")
                 End If
                 RtAR.Rows(A1C).Style.Font = New Drawing.Font("TIMES NEW ROMAN", 9, FontStyle.Bold)
-                ' The Addr1/WCB row is added only when Addr2 or WcbNum is non-blank.
-                If DBFOpen.GetStrData(SysVar.TDriverTable, "Addr2").ToString().Trim().Length > 0 Or DBFOpen.GetStrData(SysVar.TDriverTable, "WcbNum").ToString().Trim.Length > 0 Then
+                ' The Addr1/WCB row is added only when Addr1 or WcbNum is non-blank.
+                If DBFOpen.GetStrData(SysVar.TDriverTable, "Addr1").ToString().Trim().Length > 0 Or DBFOpen.GetStrData(SysVar.TDriverTable, "WcbNum").ToString().Trim.Length > 0 Then
                     A1C += 1
                     RtAR.Cells(A1C, 1).Text = DBFOpen.GetStrData(SysVar.TDriverTable, "Addr1").ToString().Trim()
                     RtAR.Cells(A1C, 7).Text = DBFOpen.GetStrData(SysVar.TDriverTable, "WcbNum").ToString().Trim

@@ -279,8 +279,8 @@ Public Class PrEqInsExp
             RecNum = RecNum + 1
             '--- Rendering Table Rows Data.
             Rtable1.Cells(RecCnt, 0).Text = DBFOpen.GetStrData(SysVar.TTrailerTable, "UniTno").ToString.Trim
-            Rtable1.Cells(RecCnt, 1).Text = DBFOpen.GetStrData(SysVar.TTrailerTable, "Make").ToString.Trim
-            Rtable1.Cells(RecCnt, 2).Text = DBFOpen.GetStrData(SysVar.TTrailerTable, "Model").ToString.Trim
+            Rtable1.Cells(RecCnt, 1).Text = DBFOpen.GetStrData(SysVar.TTrailerTable, "Model").ToString.Trim
+            Rtable1.Cells(RecCnt, 2).Text = DBFOpen.GetStrData(SysVar.TTrailerTable, "Make").ToString.Trim
             Rtable1.Cells(RecCnt, 3).Text = DBFOpen.GetStrData(SysVar.TTrailerTable, "Vin").ToString.Trim
             Rtable1.Cells(RecCnt, 4).Text = DBFOpen.GetStrData(SysVar.TTrailerTable, "RegNo").ToString.Trim
             Rtable1.Cells(RecCnt, 5).Text = DBFOpen.GetInt32Data(SysVar.TTrailerTable, "ModelYear")

@@ -84,11 +84,11 @@ Public Class TrMEdit
                 C1NOtherTax.Value = DBFOpen.GetDoubleData(SysVar.TTrMaintTable, "OtherTax")
                 C1NTotal.Value = DBFOpen.GetDoubleData(SysVar.TTrMaintTable, "Total")
                 txtVendor.Text = DBFOpen.GetStrData(SysVar.TTrMaintTable, "Vendor").ToString.Trim
+                ChkCalcTax.Checked = DBFOpen.GetBooleanData(SysVar.TTrMaintTable, "CalcTax")
                 ' Setting these boxes raises CheckedChanged, which runs TotAmount on the values
                 ' just loaded, before the service date below is set.
                 ChkChgPst.Checked = DBFOpen.GetBooleanData(SysVar.TTrMaintTable, "ChgPst")
                 ChkChgGst.Checked = DBFOpen.GetBooleanData(SysVar.TTrMaintTable, "ChgGst")
-                ChkCalcTax.Checked = DBFOpen.GetBooleanData(SysVar.TTrMaintTable, "ManTax")
                 If SysVar.TTrMaintTable.Get("ServiceDate").IsNull Then
                     C1DServiceDate.Clear()
                 Else

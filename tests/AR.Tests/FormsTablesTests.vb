@@ -117,4 +117,41 @@ Public Class FormsTablesTests
         Assert.Equal("Customer Code Validation;", cMsg)
         Assert.Equal(1L, Count("SELECT COUNT(*) FROM CUSTOMER WHERE CUST_CODE = 'OLD'"))
     End Sub
+
+    ''' <summary>Other equipment maintenance: "Apply GST" on 300.00 charges GST 15.00, and a record
+    ''' with manual taxes reopens with its flag and amounts and saves them unchanged.</summary>
+    <Fact>
+    Public Sub OeqMEdit_ChargesGstAndKeepsManualTaxes()
+        OeqEdit(0, True, Sub(f) f.C1NAmount.Value = 300)
+        Assert.Equal(15.0, DBFOpen.GetDoubleData(SysVar.TOtherMaintTable, "GST"))
+        Assert.Equal(315.0, DBFOpen.GetDoubleData(SysVar.TOtherMaintTable, "Total"))
+
+        OeqEdit(0, True, Sub(f)
+                             f.ChkCalcTax.Checked = True
+                             f.C1NAmount.Value = 300
+                             f.C1NGST.Value = 1
+                         End Sub)
+        Dim nId As Long = CLng(SysVar.iRetVal)
+        OeqEdit(nId, False, Sub(f) Assert.True(f.ChkCalcTax.Checked))
+        Assert.Equal(1.0, DBFOpen.GetDoubleData(SysVar.TOtherMaintTable, "GST"))
+        Assert.Equal(301.0, DBFOpen.GetDoubleData(SysVar.TOtherMaintTable, "Total"))
+        Assert.True(DBFOpen.GetBooleanData(SysVar.TOtherMaintTable, "CalcTax"))
+    End Sub
+
+    ''' <summary>Opens OeqMEdit for unit E1, lets fill set its boxes, leaves the last box (which
+    ''' recalculates the taxes) and saves.</summary>
+    Private Shared Sub OeqEdit(ByVal nId As Long, ByVal lNew As Boolean, ByVal fill As Action(Of OeqMEdit))
+        Using f As New OeqMEdit(nId, "E1", lNew)
+            TestHelp.Answer(Sub()
+                                f.Show()
+                                Application.DoEvents()
+                                f.C1NAmount.Focus()
+                                fill(f)
+                                f.C1NGST.Focus()
+                                f.C1NOtherTax.Focus()
+                                Application.DoEvents()
+                                f.btnSave.PerformClick()
+                            End Sub)
+        End Using
+    End Sub
 End Class
