@@ -19,11 +19,11 @@ Public Class ApRev
     Private Sub LoadData()
         Dim fFlag As Boolean = True
         Dim lVendor As String = txtSchVendor.Text.ToString.Trim.ToUpper
-        ' After each error message the query is tried again, and the loop only ends once the fill
-        ' succeeds.
+        ' After each error message the query can be tried again or cancelled, and the loop ends
+        ' once the fill succeeds or the user cancels.
         Do While fFlag = True
+            Dim pDa As New VistaDBDataAdapter
             Try
-                Dim pDa As New VistaDBDataAdapter
                 ' Newest payments come first because the rows are ordered by PAYTRANS descending.
                 pDa.SelectCommand = New VistaDBCommand("SELECT * FROM PAYCASH WHERE VENDOR = @Vendor ORDER BY PAYTRANS DESC", SysVar.TCon)
                 pDa.SelectCommand.Parameters.AddWithValue("@Vendor", lVendor.ToString)
@@ -31,9 +31,11 @@ Public Class ApRev
                 pDa.Fill(dsPayCash, "PAYCASH")
                 Me.DbGPayCash.SetDataBinding(dsPayCash, "PAYCASH", True)
                 fFlag = False
-                pDa.Dispose()
             Catch ex As Exception
-                MsgBox(ex.Message, MsgBoxStyle.Critical, "Paybale Payments Database Connection - SQL Error")
+                If MsgBox(ex.Message, MsgBoxStyle.RetryCancel Or MsgBoxStyle.Critical, "Paybale Payments Database Connection - SQL Error") = MsgBoxResult.Cancel Then fFlag = False
+            Finally
+                If pDa.SelectCommand IsNot Nothing Then pDa.SelectCommand.Dispose()
+                pDa.Dispose()
             End Try
         Loop
         fFlag = False
@@ -97,12 +99,18 @@ Public Class ApRev
                     Dim fFlag As Boolean = True
                     ' Each pass deletes the detail line it found, so the next Find on the same
                     ' PAYTRANS reaches the next remaining line. The loop ends when no detail line
-                    ' for this payment is left.
+                    ' for this payment is left, or stops early when a line or its invoice is
+                    ' locked by another user.
                     Do While fFlag = True
                         If SysVar.TPayDetTable.Find("PAYTRANS:" & lPayTransNo, "PAYDET_PAYTRANS", False, False) Then
                             If DBFOpen.LockRecord(SysVar.TPayDetTable, "Payable Payment Detail Record") = True Then
                                 lPayId = DBFOpen.GetInt64Data(SysVar.TPayDetTable, "PayId")
                                 fPayAmt = DBFOpen.GetDoubleData(SysVar.TPayDetTable, "Amount")
+                                If SysVar.TPayableTable.Find("PAYID:" & lPayId, "PAYABLE_PAYID", False, False) = True AndAlso DBFOpen.LockRecord(SysVar.TPayableTable, "Payable Invoice Record") = False Then
+                                    SysVar.TPayDetTable.Unlock(SysVar.TPayDetTable.CurrentRow.RowId)
+                                    MsgBox("Payable Invoice locked by Another User. Reversal stopped; reverse again once the lock is released.", MsgBoxStyle.Critical, "Reverse Payable Payment")
+                                    Exit Do
+                                End If
                                 SysVar.TPayDetTable.Delete()
                                 SysVar.TPayDetTable.Post()
                                 SysVar.TPayDetTable.Unlock(SysVar.TPayDetTable.CurrentRow.RowId)
@@ -132,6 +140,9 @@ Public Class ApRev
                                     SysVar.TPayableTable.Post()
                                     SysVar.TPayableTable.Unlock(SysVar.TPayableTable.CurrentRow.RowId)
                                 End If
+                            Else
+                                MsgBox("Payable Payment Detail locked by Another User. Reversal stopped; reverse again once the lock is released.", MsgBoxStyle.Critical, "Reverse Payable Payment")
+                                Exit Do
                             End If
                         Else
                             fFlag = False
@@ -140,11 +151,13 @@ Public Class ApRev
                     Loop
                     ' The header row found and locked at the start is deleted only after all of
                     ' its detail lines are gone.
-                    SysVar.TPayCashTable.Delete()
-                    SysVar.TPayCashTable.Post()
+                    If fFlag = False Then
+                        SysVar.TPayCashTable.Delete()
+                        SysVar.TPayCashTable.Post()
+                    End If
                     SysVar.TPayCashTable.Unlock(SysVar.TPayCashTable.CurrentRow.RowId)
                     Cursor.Current = Cursors.Default
-                    MsgBox("Payable Payment Reversed", MsgBoxStyle.OkOnly, "Reverse Highlighted Payable Payment")
+                    If fFlag = False Then MsgBox("Payable Payment Reversed", MsgBoxStyle.OkOnly, "Reverse Highlighted Payable Payment")
                     btnReverse.Enabled = True
                     btnView.Enabled = True
                     Me.DbGPayCash.Enabled = True
