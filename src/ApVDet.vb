@@ -22,26 +22,27 @@ Partial Public Class ApVDet
     Private Sub OpenDatabases()
         Dim fOK As Boolean = True
 
-        ' Retries with no limit: the loop ends only once both the fill and the grid binding
-        ' succeed, so each failure shows a message and runs the query again.
+        ' The loop ends once both the fill and the grid binding succeed, or the user cancels;
+        ' each failure shows a message and, on Retry, runs the query again.
         While fOK = True
             Try
 
                 ' A transaction with no detail rows binds an empty grid, not an error.
-                Dim cmd As New VistaDBCommand("SELECT * FROM PayDet Where PAYTRANS = @PAYTRANS", SysVar.TCon)
-                cmd.Parameters.AddWithValue("@PAYTRANS", nTransNo)
-                Dim dad As New VistaDBDataAdapter()
-                dad.SelectCommand = cmd
-                Dim ds As New DataSet
-                dad.Fill(ds, "PAYDET")
+                Using cmd As New VistaDBCommand("SELECT * FROM PayDet Where PAYTRANS = @PAYTRANS", SysVar.TCon)
+                    cmd.Parameters.AddWithValue("@PAYTRANS", nTransNo)
+                    Using dad As New VistaDBDataAdapter()
+                        dad.SelectCommand = cmd
+                        Dim ds As New DataSet
+                        dad.Fill(ds, "PAYDET")
 
-                DbGPayDet.SetDataBinding(ds, "PAYDET", True)
-                fOK = False
-                dad.Dispose()
+                        DbGPayDet.SetDataBinding(ds, "PAYDET", True)
+                        fOK = False
+                    End Using
+                End Using
 
             Catch ex As Exception         '----- catch the errors, if any.
-                MsgBox(ex.Message, MsgBoxStyle.Critical, "Payable Invoice payment Database Connection - SQL Error")
-            End Try                        '----- continue looping until operation completes.
+                If MsgBox(ex.Message, MsgBoxStyle.Critical Or MsgBoxStyle.RetryCancel, "Payable Invoice payment Database Connection - SQL Error") = MsgBoxResult.Cancel Then fOK = False
+            End Try                        '----- continue looping until operation completes or is cancelled.
         End While
 
         fOK = False
