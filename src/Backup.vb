@@ -29,17 +29,20 @@ Public Class Backup
         'Check for System Master file First
         Try
             ' Only an exclusive open proves that no other user holds the database. ErrorId 117 is
-            ' the one case treated as the file being in use; any other VistaDB error is swallowed
-            ' here.
+            ' the one case treated as the file being in use; any other VistaDB error is reported
+            ' and also closes the screen.
             SysVar.VDatabase = VistaDBEngine.Connections.OpenDDA.OpenDatabase(SysVar.iDataFilePath.ToString + SysVar.iDataFileName.ToString, VistaDBDatabaseOpenMode.ExclusiveReadWrite, Nothing)
         Catch Vexception As VistaDBException
             If Vexception.ErrorId = 117 Then
                 MsgBox("CANNOT Open Database in exclusive Mode. Log all the users out of the system before proceeding.", MsgBoxStyle.Critical, "System Data File Access")
                 lFoundFilee = True
+            Else
+                MsgBox("CANNOT Open Database. " + Vexception.Message, MsgBoxStyle.Critical, "System Data File Access")
+                lFoundFilee = True
             End If
         End Try
         ' The lock is only a check, so it is released at once and File.Copy can read the file.
-        SysVar.VDatabase.Close()
+        If Not SysVar.VDatabase Is Nothing Then SysVar.VDatabase.Close()
         If lFoundFilee = True Then
             ' Setting DialogResult closes the form when it was shown with ShowDialog, so the
             ' screen shuts when others are using the data.
@@ -52,9 +55,9 @@ Public Class Backup
     End Sub
     Private Sub btnBackup_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBackup.Click
         Cursor.Current = Cursors.WaitCursor
-        ' This only catches an exact match of the full data file path, case ignored; txtPath
+        ' This catches the data folder itself or the full data file path, case ignored; txtPath
         ' already forces upper case.
-        If SysVar.iDataFilePath.ToString.Trim.ToUpper + SysVar.iDataFileName.ToString.Trim = txtPath.Text.ToString.Trim.ToUpper Then
+        If SysVar.iDataFilePath.ToString.Trim.TrimEnd("\"c).ToUpper = txtPath.Text.ToString.Trim.TrimEnd("\"c).ToUpper Or (SysVar.iDataFilePath.ToString.Trim + SysVar.iDataFileName.ToString.Trim).ToUpper = txtPath.Text.ToString.Trim.ToUpper Then
             MsgBox("Cannot backup Data File Name to drive / Folder Name.  Error in Selection or entry of either name!", MsgBoxStyle.Critical, "Folder and File Name Validation")
             Exit Sub
         End If
@@ -78,7 +81,17 @@ Public Class Backup
             Refresh()
             ' Overwrite is True, so an earlier backup with the same name is replaced without
             ' asking.
-            File.Copy(SysVar.iDataFilePath.ToString.Trim + SysVar.iDataFileName.ToString.Trim, cFile.ToString, True)
+            Try
+                File.Copy(SysVar.iDataFilePath.ToString.Trim + SysVar.iDataFileName.ToString.Trim, cFile.ToString, True)
+            Catch excpt As Exception
+                Cursor.Current = Cursors.Default
+                lblMsg.Visible = False
+                btnBackup.Enabled = True
+                btnBrowse.Enabled = True
+                btnExit.Enabled = True
+                MsgBox("Backup Failed: " + excpt.Message, MsgBoxStyle.Critical, "Backup System Data File")
+                Exit Sub
+            End Try
             Cursor.Current = Cursors.Default
             MsgBox("Backup Complete", MsgBoxStyle.Information, "Backup System Data File")
             Me.DialogResult = Windows.Forms.DialogResult.OK
