@@ -1,6 +1,6 @@
 ' Stand-in for VistaDB's ADO.NET provider (VistaDB.Provider): connection, connection string
-' builder, command and data adapter over the same SQLite file the DDA handles use (Storage.vb).
-' SQL text runs as written on SQLite; parameters are @names.
+' builder, transaction, command and data adapter over the same SQLite file the DDA handles use
+' (Storage.vb). SQL text runs as written on SQLite; parameters are @names.
 
 Imports System.Data.Common
 Imports Mono.Data.Sqlite
@@ -123,6 +123,38 @@ Namespace VistaDB.Provider
             Return Inner
         End Function
 
+        ''' <summary>Starts a transaction: what the connection's commands write from here on is
+        ''' kept by Commit and undone by Rollback.</summary>
+        Public Function BeginTransaction() As VistaDBTransaction
+            Return New VistaDBTransaction(Me, Opened().BeginTransaction())
+        End Function
+
+    End Class
+
+    Public Class VistaDBTransaction
+        Implements IDisposable
+
+        Private ReadOnly oConn As VistaDBConnection
+        Friend ReadOnly Inner As SqliteTransaction
+
+        Friend Sub New(ByVal oConnection As VistaDBConnection, ByVal oInner As SqliteTransaction)
+            oConn = oConnection
+            Inner = oInner
+        End Sub
+
+        Public Sub Commit()
+            Inner.Commit()
+            Changed(oConn.FilePath)
+        End Sub
+
+        Public Sub Rollback()
+            Inner.Rollback()
+        End Sub
+
+        Public Sub Dispose() Implements IDisposable.Dispose
+            Inner.Dispose()
+        End Sub
+
     End Class
 
     ''' <summary>An SQL statement on a connection. Each run prepares it anew and finalizes it, so no
@@ -145,10 +177,13 @@ Namespace VistaDB.Provider
             End Get
         End Property
 
+        Public Property Transaction As VistaDBTransaction
+
         ''' <summary>A new driver command on the connection as it is now (it may have been
         ''' reopened since).</summary>
         Friend Function Bound() As SqliteCommand
             Dim oCmd As New SqliteCommand(cSql, oConn.Opened())
+            If Transaction IsNot Nothing Then oCmd.Transaction = Transaction.Inner
             For Each oParam As KeyValuePair(Of String, Object) In oParams.Values
                 oCmd.Parameters.AddWithValue(oParam.Key, oParam.Value)
             Next
