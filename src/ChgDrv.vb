@@ -174,17 +174,21 @@ Public Class ChgDrv
         txtToDrId.Enabled = False
 
         Dim DaUpdate As VistaDBDataAdapter
-        Dim DBCon As VistaDBConnection
+        Dim DBCon As VistaDBConnection = Nothing
+        Dim DbTran As VistaDBTransaction = Nothing
+        Dim bOk As Boolean = False
 
         Try
 
             DBCon = New VistaDBConnection()
             DBCon.ConnectionString = ConStr("W")
             DBCon.Open()
+            DbTran = DBCon.BeginTransaction()
 
             'Update DRAMT File
             DaUpdate = New VistaDBDataAdapter()
             DaUpdate.UpdateCommand = New VistaDBCommand("UPDATE DRAMT SET DRIVERID = @ToDrId WHERE DRIVERID = @DrId", DBCon)
+            DaUpdate.UpdateCommand.Transaction = DbTran
             DaUpdate.UpdateCommand.Parameters.AddWithValue("@ToDrId", ToDrId.ToString)
             DaUpdate.UpdateCommand.Parameters.AddWithValue("@DrId", DrId.ToString)
             DaUpdate.UpdateCommand.ExecuteNonQuery()
@@ -192,6 +196,7 @@ Public Class ChgDrv
             'Update DRIVER File
             DaUpdate = New VistaDBDataAdapter()
             DaUpdate.UpdateCommand = New VistaDBCommand("UPDATE DRIVER SET ID = @ToDrId WHERE ID = @DrId", DBCon)
+            DaUpdate.UpdateCommand.Transaction = DbTran
             DaUpdate.UpdateCommand.Parameters.AddWithValue("@ToDrId", ToDrId.ToString)
             DaUpdate.UpdateCommand.Parameters.AddWithValue("@DrId", DrId.ToString)
             DaUpdate.UpdateCommand.ExecuteNonQuery()
@@ -201,6 +206,7 @@ Public Class ChgDrv
             ' Only payment rows with PAIDTYPE 'D' are moved. Rows with another paid type that hold
             ' the same PAIDTO value are left as they are.
             DaUpdate.UpdateCommand = New VistaDBCommand("UPDATE DRPAY SET PAIDTO = @ToDrId WHERE PAIDTO = @DrId AND PAIDTYPE = 'D'", DBCon)
+            DaUpdate.UpdateCommand.Transaction = DbTran
             DaUpdate.UpdateCommand.Parameters.AddWithValue("@ToDrId", ToDrId.ToString)
             DaUpdate.UpdateCommand.Parameters.AddWithValue("@DrId", DrId.ToString)
             DaUpdate.UpdateCommand.ExecuteNonQuery()
@@ -209,6 +215,7 @@ Public Class ChgDrv
             DaUpdate = New VistaDBDataAdapter()
             ' Uses the same PAIDTYPE 'D' filter as DRPAY, so header and detail rows move together.
             DaUpdate.UpdateCommand = New VistaDBCommand("UPDATE DRPAYHEAD SET PAIDTO = @ToDrId WHERE PAIDTO = @DrId AND PAIDTYPE = 'D'", DBCon)
+            DaUpdate.UpdateCommand.Transaction = DbTran
             DaUpdate.UpdateCommand.Parameters.AddWithValue("@ToDrId", ToDrId.ToString)
             DaUpdate.UpdateCommand.Parameters.AddWithValue("@DrId", DrId.ToString)
             DaUpdate.UpdateCommand.ExecuteNonQuery()
@@ -216,6 +223,7 @@ Public Class ChgDrv
             'Update TEXTMSG FILE
             DaUpdate = New VistaDBDataAdapter()
             DaUpdate.UpdateCommand = New VistaDBCommand("UPDATE TXTMSG SET DRIVERID = @ToDrId WHERE DRIVERID = @DrId", DBCon)
+            DaUpdate.UpdateCommand.Transaction = DbTran
             DaUpdate.UpdateCommand.Parameters.AddWithValue("@ToDrId", ToDrId.ToString)
             DaUpdate.UpdateCommand.Parameters.AddWithValue("@DrId", DrId.ToString)
             DaUpdate.UpdateCommand.ExecuteNonQuery()
@@ -223,10 +231,13 @@ Public Class ChgDrv
             'Update HOURLY FILE
             DaUpdate = New VistaDBDataAdapter()
             DaUpdate.UpdateCommand = New VistaDBCommand("UPDATE HOURLY SET DRIVERID = @ToDrId WHERE DRIVERID = @DrId", DBCon)
+            DaUpdate.UpdateCommand.Transaction = DbTran
             DaUpdate.UpdateCommand.Parameters.AddWithValue("@ToDrId", ToDrId.ToString)
             DaUpdate.UpdateCommand.Parameters.AddWithValue("@DrId", DrId.ToString)
             DaUpdate.UpdateCommand.ExecuteNonQuery()
 
+            DbTran.Commit()
+            bOk = True
             DBCon.Close()
 
             'Free up Memory
@@ -234,9 +245,17 @@ Public Class ChgDrv
             DBCon.Dispose()
 
         Catch ex As Exception
-            ' On an error, any updates that already ran are not reversed here. Execution then
+            ' On an error, any updates that already ran are rolled back here. Execution then
             ' continues below.
+            If DbTran IsNot Nothing AndAlso Not bOk Then
+                Try
+                    DbTran.Rollback()
+                Catch
+                End Try
+            End If
             MsgBox(ex.Message, MsgBoxStyle.Critical, "Driver Database Connection - SQL Error")
+        Finally
+            If DBCon IsNot Nothing Then DBCon.Dispose()
         End Try
 
         ' The steps from here on run whether or not an error was caught, so the form is always
@@ -246,7 +265,7 @@ Public Class ChgDrv
         DaUpdate = Nothing
         DBCon = Nothing
 
-        MsgBox("Driver ID Change Complete", MsgBoxStyle.OkOnly, "Change Driver ID")
+        If bOk Then MsgBox("Driver ID Change Complete", MsgBoxStyle.OkOnly, "Change Driver ID")
         btnChg.Enabled = True
         btnExit.Enabled = True
         txtDriverId.Enabled = True
