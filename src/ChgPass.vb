@@ -30,6 +30,9 @@ Public Class ChgPass
                 MsgBox("New Password does not match Re-Type Password", MsgBoxStyle.Critical, "Change Password")
                 Exit Sub
             End If
+        Else
+            MsgBox("New Password cannot be blank", MsgBoxStyle.Critical, "Change Password")
+            Exit Sub
         End If
 
 
