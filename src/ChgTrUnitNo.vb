@@ -156,17 +156,21 @@ Public Class ChgTrUnitNo
             txtTrUnitNo.Enabled = False
             txtToUnitNo.Enabled = False
 
-            Dim DBC As VistaDBConnection
+            Dim DBC As VistaDBConnection = Nothing
+            Dim Trans As VistaDBTransaction = Nothing
+            Dim Changed As Boolean = False
             Try
                 DBC = New VistaDBConnection()
                 DBC.ConnectionString = ConStr("W")
                 DBC.Open()
+                Trans = DBC.BeginTransaction()
 
                 Dim DataAdapter As New VistaDBDataAdapter()
                 ' Unit numbers are matched padded to 12 characters, as the caller checked them.
                 ' DRAMT and HOURLY hold the trailer in TRUNITNO, while EQMAINT and TRAILER use
                 ' UNITNO.
                 DataAdapter.UpdateCommand = New VistaDBCommand("UPDATE DRAMT SET TRUNITNO = @NEWUNITNO WHERE TRUNITNO = @OLDUNITNO", DBC)
+                DataAdapter.UpdateCommand.Transaction = Trans
                 DataAdapter.UpdateCommand.Parameters.AddWithValue("@NEWUNITNO", toUnitNo.ToString)
                 DataAdapter.UpdateCommand.Parameters.AddWithValue("@OLDUNITNO", fromUnitNo.ToString)
                 DataAdapter.UpdateCommand.ExecuteNonQuery()
@@ -175,12 +179,14 @@ Public Class ChgTrUnitNo
                 ' directly; no data is filled.
                 DataAdapter = New VistaDBDataAdapter()
                 DataAdapter.UpdateCommand = New VistaDBCommand("UPDATE HOURLY SET TRUNITNO = @NEWUNITNO WHERE TRUNITNO = @OLDUNITNO", DBC)
+                DataAdapter.UpdateCommand.Transaction = Trans
                 DataAdapter.UpdateCommand.Parameters.AddWithValue("@NEWUNITNO", toUnitNo.ToString)
                 DataAdapter.UpdateCommand.Parameters.AddWithValue("@OLDUNITNO", fromUnitNo.ToString)
                 DataAdapter.UpdateCommand.ExecuteNonQuery()
 
                 DataAdapter = New VistaDBDataAdapter()
                 DataAdapter.UpdateCommand = New VistaDBCommand("UPDATE EQMAINT SET UNITNO = @NEWUNITNO WHERE UNITNO = @OLDUNITNO", DBC)
+                DataAdapter.UpdateCommand.Transaction = Trans
                 DataAdapter.UpdateCommand.Parameters.AddWithValue("@NEWUNITNO", toUnitNo.ToString)
                 DataAdapter.UpdateCommand.Parameters.AddWithValue("@OLDUNITNO", fromUnitNo.ToString)
                 DataAdapter.UpdateCommand.ExecuteNonQuery()
@@ -189,31 +195,39 @@ Public Class ChgTrUnitNo
                 ' The trailer record itself is renamed last, after all linked amount, hourly and
                 ' maintenance rows.
                 DataAdapter.UpdateCommand = New VistaDBCommand("UPDATE TRAILER SET UNITNO = @NEWUNITNO WHERE UNITNO = @OLDUNITNO", DBC)
+                DataAdapter.UpdateCommand.Transaction = Trans
                 DataAdapter.UpdateCommand.Parameters.AddWithValue("@NEWUNITNO", toUnitNo.ToString)
                 DataAdapter.UpdateCommand.Parameters.AddWithValue("@OLDUNITNO", fromUnitNo.ToString)
                 DataAdapter.UpdateCommand.ExecuteNonQuery()
 
+                Trans.Commit()
+                Changed = True
                 DBC.Close()
                 DataAdapter.Dispose()
                 DBC.Dispose()
 
             Catch ex As Exception
                 MsgBox(ex.Message, MsgBoxStyle.Critical, "Trailer Database Connection - SQL Error")
+            Finally
+                If Trans IsNot Nothing Then Trans.Dispose()
+                If DBC IsNot Nothing Then DBC.Dispose()
             End Try
 
             fromUnitNo = Nothing
             toUnitNo = Nothing
             DBC = Nothing
 
-            MsgBox("Trailer Unit Number Change Complete", MsgBoxStyle.OkOnly, "Change Trailer Unit Number")
+            If Changed Then MsgBox("Trailer Unit Number Change Complete", MsgBoxStyle.OkOnly, "Change Trailer Unit Number")
             btnChg.Enabled = True
             btnExit.Enabled = True
             txtTrUnitNo.Enabled = True
             txtToUnitNo.Enabled = True
             ' Cleared so the next rename starts from empty boxes and no trailer caption.
-            txtTrUnitNo.Clear()
-            txtToUnitNo.Clear()
-            lblTrailer.ResetText()
+            If Changed Then
+                txtTrUnitNo.Clear()
+                txtToUnitNo.Clear()
+                lblTrailer.ResetText()
+            End If
             lblMsg.Visible = False
             GC.Collect()
             Windows.Forms.Cursor.Current = Cursors.Default
