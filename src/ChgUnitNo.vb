@@ -149,11 +149,14 @@ Public Class ChgUnitNo
             ' started again while the updates run.
             btnChg.Enabled = False : btnExit.Enabled = False : txtUnitNo.Enabled = False : txtToUnitNo.Enabled = False
 
-            Dim myCon As VistaDBConnection
+            Dim myCon As VistaDBConnection = Nothing
+            Dim myTrans As VistaDBTransaction = Nothing
+            Dim bDone As Boolean = False
             Try
                 myCon = New VistaDBConnection
                 myCon.ConnectionString = DBFOpen.ConStr("W")
                 myCon.Open()
+                myTrans = myCon.BeginTransaction()
 
                 'DRAMT file
                 Dim DbCommand As New VistaDBDataAdapter
@@ -161,6 +164,7 @@ Public Class ChgUnitNo
                     ' The linked tables are updated before TRUCK. If an earlier statement throws,
                     ' the remaining statements are skipped and the truck keeps its old number.
                     .UpdateCommand = New VistaDBCommand("UPDATE DRAMT SET UNITNO = @ToUnitNo WHERE UNITNO = @UnitNo", myCon)
+                    .UpdateCommand.Transaction = myTrans
                     .UpdateCommand.Parameters.AddWithValue("@ToUnitNo", iToUnitNo.ToString)
                     .UpdateCommand.Parameters.AddWithValue("@UnitNo", iUnitNo.ToString)
                     .UpdateCommand.ExecuteNonQuery()
@@ -170,6 +174,7 @@ Public Class ChgUnitNo
                 DbCommand = New VistaDBDataAdapter
                 With DbCommand
                     .UpdateCommand = New VistaDBCommand("UPDATE HOURLY SET UNITNO = @ToUnitNo WHERE UNITNO = @UnitNo", myCon)
+                    .UpdateCommand.Transaction = myTrans
                     .UpdateCommand.Parameters.AddWithValue("@ToUnitNo", iToUnitNo.ToString)
                     .UpdateCommand.Parameters.AddWithValue("@UnitNo", iUnitNo.ToString)
                     .UpdateCommand.ExecuteNonQuery()
@@ -179,6 +184,7 @@ Public Class ChgUnitNo
                 DbCommand = New VistaDBDataAdapter
                 With DbCommand
                     .UpdateCommand = New VistaDBCommand("UPDATE TRMAINT SET UNITNO = @ToUnitNo WHERE UNITNO = @UnitNo", myCon)
+                    .UpdateCommand.Transaction = myTrans
                     .UpdateCommand.Parameters.AddWithValue("@ToUnitNo", iToUnitNo.ToString)
                     .UpdateCommand.Parameters.AddWithValue("@UnitNo", iUnitNo.ToString)
                     .UpdateCommand.ExecuteNonQuery()
@@ -188,6 +194,7 @@ Public Class ChgUnitNo
                 DbCommand = New VistaDBDataAdapter
                 With DbCommand
                     .UpdateCommand = New VistaDBCommand("UPDATE TRUCK SET UNITNO = @ToUnitNo WHERE UNITNO = @UnitNo", myCon)
+                    .UpdateCommand.Transaction = myTrans
                     .UpdateCommand.Parameters.AddWithValue("@ToUnitNo", iToUnitNo.ToString)
                     .UpdateCommand.Parameters.AddWithValue("@UnitNo", iUnitNo.ToString)
                     .UpdateCommand.ExecuteNonQuery()
@@ -195,17 +202,24 @@ Public Class ChgUnitNo
 
                 ' Only reached when every update succeeds; errors go to the Catch and show the SQL
                 ' message.
+                myTrans.Commit()
+                bDone = True
                 myCon.Close()
                 DbCommand.Dispose()
                 myCon.Dispose()
             Catch ex As Exception
                 MsgBox(ex.Message, MsgBoxStyle.Critical, "Truck Database Connection - SQL Error")
+                Try
+                    If myTrans IsNot Nothing And Not bDone Then myTrans.Rollback()
+                Catch
+                End Try
+                If myCon IsNot Nothing Then myCon.Close() : myCon.Dispose()
             End Try
             iUnitNo = Nothing : iToUnitNo = Nothing
             myCon = Nothing
 
             '-------------------------------------------------------------------------- Completed
-            MsgBox("Truck Unit Number Change Complete", MsgBoxStyle.OkOnly, "Change Truck Unit Number")
+            If bDone Then MsgBox("Truck Unit Number Change Complete", MsgBoxStyle.OkOnly, "Change Truck Unit Number")
 
             btnChg.Enabled = True : btnExit.Enabled = True : txtUnitNo.Enabled = True : txtToUnitNo.Enabled = True
 
