@@ -165,61 +165,80 @@ Public Class CustMerge
             Me.lblMsg.Refresh()
             Cursor.Current = Cursors.Hand
             Me.btnMerge.Enabled = False
+            Dim cnLocal As New VistaDB.Provider.VistaDBConnection
+            Dim tx As VistaDB.Provider.VistaDBTransaction = Nothing
             Try
-                ' The seven UPDATEs run one after another on this connection with no rollback
-                ' here. If one throws, the later ones are skipped while the earlier tables already
-                ' hold the target code.
-                Dim cnLocal As New VistaDB.Provider.VistaDBConnection
+                ' The seven UPDATEs run one after another on this connection in one transaction.
+                ' If one throws, the transaction is rolled back so no table takes the target code.
                 cnLocal.ConnectionString = DBFOpen.ConStr("W")
                 cnLocal.Open()
+                tx = cnLocal.BeginTransaction()
                 Dim daca As New VistaDB.Provider.VistaDBDataAdapter
                 daca.UpdateCommand = New VistaDB.Provider.VistaDBCommand("UPDATE CASH SET CUSTCODE = @tocust WHERE CUSTCODE = @fromcust", cnLocal)
                 daca.UpdateCommand.Parameters.AddWithValue("@tocust", tocust.ToString)
                 daca.UpdateCommand.Parameters.AddWithValue("@fromcust", fromcust.ToString)
+                daca.UpdateCommand.Transaction = tx
                 daca.UpdateCommand.ExecuteNonQuery()
+                daca.Dispose()
                 Dim dain As New VistaDB.Provider.VistaDBDataAdapter
                 dain.UpdateCommand = New VistaDB.Provider.VistaDBCommand("UPDATE INVOICE SET CUST_CODE = @tocust WHERE CUST_CODE = @fromcust", cnLocal)
                 dain.UpdateCommand.Parameters.AddWithValue("@tocust", tocust.ToString)
                 dain.UpdateCommand.Parameters.AddWithValue("@fromcust", fromcust.ToString)
+                dain.UpdateCommand.Transaction = tx
                 dain.UpdateCommand.ExecuteNonQuery()
+                dain.Dispose()
                 Dim dano As New VistaDB.Provider.VistaDBDataAdapter
                 dano.UpdateCommand = New VistaDB.Provider.VistaDBCommand("UPDATE JOBNO SET CUST_CODE = @tocust WHERE CUST_CODE = @fromcust", cnLocal)
                 dano.UpdateCommand.Parameters.AddWithValue("@tocust", tocust.ToString)
                 dano.UpdateCommand.Parameters.AddWithValue("@fromcust", fromcust.ToString)
+                dano.UpdateCommand.Transaction = tx
                 dano.UpdateCommand.ExecuteNonQuery()
+                dano.Dispose()
                 Dim daba As New VistaDB.Provider.VistaDBDataAdapter
                 daba.UpdateCommand = New VistaDB.Provider.VistaDBCommand("UPDATE BOOKING SET CUST_CODE = @tocust WHERE CUST_CODE = @fromcust", cnLocal)
                 daba.UpdateCommand.Parameters.AddWithValue("@tocust", tocust.ToString)
                 daba.UpdateCommand.Parameters.AddWithValue("@fromcust", fromcust.ToString)
+                daba.UpdateCommand.Transaction = tx
                 daba.UpdateCommand.ExecuteNonQuery()
+                daba.Dispose()
                 ' BOOKING stores a customer code in two columns, so SHIPPERID is moved separately
                 ' from CUST_CODE.
                 Dim daba1 As New VistaDB.Provider.VistaDBDataAdapter
                 daba1.UpdateCommand = New VistaDB.Provider.VistaDBCommand("UPDATE BOOKING SET SHIPPERID = @tocust WHERE SHIPPERID = @fromcust", cnLocal)
                 daba1.UpdateCommand.Parameters.AddWithValue("@tocust", tocust.ToString)
                 daba1.UpdateCommand.Parameters.AddWithValue("@fromcust", fromcust.ToString)
+                daba1.UpdateCommand.Transaction = tx
                 daba1.UpdateCommand.ExecuteNonQuery()
+                daba1.Dispose()
                 Dim datra As New VistaDB.Provider.VistaDBDataAdapter
                 datra.UpdateCommand = New VistaDB.Provider.VistaDBCommand("UPDATE TRANS SET CUSTCODE = @tocust WHERE CUSTCODE = @fromcust", cnLocal)
                 datra.UpdateCommand.Parameters.AddWithValue("@tocust", tocust.ToString)
                 datra.UpdateCommand.Parameters.AddWithValue("@fromcust", fromcust.ToString)
+                datra.UpdateCommand.Transaction = tx
                 datra.UpdateCommand.ExecuteNonQuery()
+                datra.Dispose()
                 Dim daof As New VistaDB.Provider.VistaDBDataAdapter
                 daof.UpdateCommand = New VistaDB.Provider.VistaDBCommand("UPDATE OFFSET SET CUSTCODE = @tocust WHERE CUSTCODE = @fromcust", cnLocal)
                 daof.UpdateCommand.Parameters.AddWithValue("@tocust", tocust.ToString)
                 daof.UpdateCommand.Parameters.AddWithValue("@fromcust", fromcust.ToString)
+                daof.UpdateCommand.Transaction = tx
                 daof.UpdateCommand.ExecuteNonQuery()
+                tx.Commit()
+                tx = Nothing
                 cnLocal.Close()
                 daof.Dispose()
                 cnLocal.Dispose()
+                MsgBox("Merge Complete", MsgBoxStyle.OkOnly, "Merge Customer Code")
             Catch ex As Exception
                 ' Any failure, from opening the connection or from a single UPDATE, ends the
                 ' sequence here and shows only the exception message.
+                If tx IsNot Nothing Then tx.Rollback()
                 MsgBox(ex.Message, MsgBoxStyle.Critical, "Customer Database Connection - SQL Error")
+            Finally
+                cnLocal.Dispose()
             End Try
             fromcust = Nothing
             tocust = Nothing
-            MsgBox("Merge Complete", MsgBoxStyle.OkOnly, "Merge Customer Code")
             Me.btnMerge.Enabled = True
             Me.lblMsg.Visible = False
             Cursor.Current = Cursors.Default
