@@ -127,13 +127,10 @@ Module DBFOpen
         Try
             tTable.Lock(tTable.CurrentRow.RowId)
         Catch ex As VistaDBException
-            ' Only ErrorId 164 returns False and shows a message. Any other VistaDBException is
-            ' caught and the function returns True.
-            If ex.ErrorId = 164 Then
-                bReturn = False
-
-                MsgBox(ex.Message & " Lock failed", MsgBoxStyle.Critical, "Record lock failed")
-            End If
+            ' Any VistaDBException (ErrorId 164 when another user holds the row) returns False and
+            ' shows a message.
+            bReturn = False
+            MsgBox(ex.Message & " Lock failed", MsgBoxStyle.Critical, "Record lock failed")
         End Try
         Return bReturn
     End Function
@@ -245,6 +242,7 @@ Module DBFOpen
         SysVar.TCellProvTable.Close()
         SysVar.TTxtMsgTable.Close()
         SysVar.TCInvDocTable.Close()
+        SysVar.TAddrTable.Close()
         VistaDBConnection.ClearAllPools()
         SysVar.VDatabase.Close()
     End Function
@@ -466,6 +464,7 @@ Module DBFOpen
             Cursor.Current = Cursors.WaitCursor
             Dim frmFiscal As New FrmFiscalDates
             frmFiscal.ShowDialog()
+            frmFiscal.Dispose()
             Cursor.Current = Cursors.Default
         End If
 
