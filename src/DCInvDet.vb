@@ -26,6 +26,10 @@ Public Class DCInvDet
     ''' field.
     ''' </summary>
     Dim nFs As Double
+    ''' <summary>
+    ''' Net amount last written to C1NAdjAmt by its validating split.
+    ''' </summary>
+    Dim nAdjNet As Double
     ' CREDIT / DEBIT NOTE
     Dim cWhich As String
 
@@ -274,6 +278,7 @@ Public Class DCInvDet
         Dim nTotAdj As Double = 0
         Dim nApp As Double = 0
         Dim nOther As Double = 0
+        If MsgBox("Save Adjustment Entered?", vbYesNo, "Save Adjustement") = vbNo Then Exit Sub
         '... if it is a credit note then multiply by -1
         If cWhich = "CREDIT" Then
             ' For a credit note the entered values are negated and written back to the fields so
@@ -305,7 +310,6 @@ Public Class DCInvDet
             nOther = C1NOtherChargesAdj.Value
             nTotAdj = C1NTotAdj.Value
         End If
-        If MsgBox("Save Adjustment Entered?", vbYesNo, "Save Adjustement") = vbNo Then Exit Sub
         Dim nTNum As Long = 0
         Dim bValid As Boolean = True
         ' One transaction number is taken per save and shared by the transaction row and every
@@ -520,7 +524,7 @@ Public Class DCInvDet
         Dim dDate As Date = Now.Date
         If C1DTransDate.ValueIsDbNull = False Then dDate = C1DTransDate.Value
         '... check the GST percentage and set the value into nGstamt
-        If nTransAdj <> 0 Then
+        If nTransAdj <> 0 AndAlso nTransAdj <> nAdjNet Then
             If nInvGst <> 0 Then
                 ' The gross figure typed here is split into net, GST and fuel surcharge. GST is
                 ' backed out first, for example 113.00 at 13% gives 113 / 1.13 = 100.00 net and
@@ -562,12 +566,13 @@ Public Class DCInvDet
             ' The field is overwritten with the net part, so after validating it no longer holds
             ' the gross amount that was typed.
             C1NAdjAmt.Value = nTransAdj
+            nAdjNet = nTransAdj
             C1NGstAdj.Value = nGstAdj
             C1NFSAmtAdj.Value = nFsAdj
             C1NTotAdj.Value = nTotAdj
         Else
-            ' With a zero amount nothing is split, and the total is just the rounded sum of the
-            ' five parts as they stand.
+            ' With a zero or already split amount nothing is split, and the total is just the
+            ' rounded sum of the five parts as they stand.
             C1NTotAdj.Value = Math.Round(C1NGstAdj.Value + C1NFSAmtAdj.Value + C1NAdjAmt.Value + C1NOtherChargesAdj.Value + C1NApptChargeAdj.Value, 2)
         End If
         nTransAdj = 0
