@@ -6,6 +6,7 @@ Public Class DbCrDet
     Private nFsPer As Double
     Private cWhich As String
     Private cCust As String
+    Private nAdjNet As Double
     Public Sub New()
         ' This call is required by the Windows Form Designer.
         InitializeComponent()
@@ -315,6 +316,12 @@ Public Class DbCrDet
             iAgain = Nothing
             Cursor.Current = Cursors.Default
             Me.DialogResult = Windows.Forms.DialogResult.OK
+        ElseIf cWhich = "CREDIT" Then
+            C1NAdjAmt.Value = dAdjAmt
+            C1NGstAdj.Value = dGst
+            C1NFSAmtAdj.Value = dFsAmt
+            C1NApptChargeAdj.Value = dApptCharge
+            C1NTotAdj.Value = dTot
         End If
     End Sub
     Private Sub btnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancel.Click
@@ -351,8 +358,8 @@ Public Class DbCrDet
             dDate = C1DTransDate.Value
         End If
         nAmt = C1NAdjAmt.Value
-        ' A zero entry leaves the GST, surcharge and total fields as they are.
-        If nAmt <> 0 Then
+        ' A zero entry, or the amount already split, leaves the GST, surcharge and total fields as they are.
+        If nAmt <> 0 And nAmt <> nAdjNet Then
             ' GST is split out only when the invoice line itself carried GST.
             If C1NGst.Value <> 0 Then
                 nTotPc = 1 + SysFunc.GetGSTPercent(dDate.Date)
@@ -382,6 +389,7 @@ Public Class DbCrDet
             nTot = nAmt + nGst + nFsAmt + C1NApptChargeAdj.Value
             nTot = Math.Round(nTot, 2)
             C1NAdjAmt.Value = nAmt
+            nAdjNet = nAmt
             C1NGstAdj.Value = nGst
             C1NFSAmtAdj.Value = nFsAmt
             C1NTotAdj.Value = nTot
