@@ -361,7 +361,7 @@ Partial Class DetInvJobs
         Me.C1DBolDate.Calendar.MinDate = New Date(1980, 1, 1, 0, 0, 0, 0)
         Me.C1DBolDate.EmptyAsNull = True
         Me.C1DBolDate.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.C1DBolDate.FormatType = C1.Win.C1Input.FormatTypeEnum.LongTime
+        Me.C1DBolDate.FormatType = C1.Win.C1Input.FormatTypeEnum.ShortDate
         Me.SyraLioHelpProvider.SetHelpKeyword(Me.C1DBolDate, "AR_Form_DetInvJobs.htm#DetInvJobs_C1DBolDate")
         Me.SyraLioHelpProvider.SetHelpNavigator(Me.C1DBolDate, System.Windows.Forms.HelpNavigator.Topic)
         Me.C1DBolDate.ImagePadding = New System.Windows.Forms.Padding(0)
