@@ -203,22 +203,25 @@ Public Class DetInvJobs
                     lblChg.Text = lblChg.Text.ToString.Trim & "  " & Format(SysVar.TInvDetTable.Get("ChgDate").Value, "MMM dd,yyyy hh:mm:ss tt")
                 End If
                 If cMode = "VIEW" Then
-                    C1NHours.ReadOnly = False
-                    txtBooking.ReadOnly = False
-                    txtJobNo.ReadOnly = False
-                    txtDescription.ReadOnly = False
-                    txtCustRef.ReadOnly = False
-                    C1DBolDate.ReadOnly = False
-                    C1NHourRate.ReadOnly = False
-                    C1NTotal.ReadOnly = False
-                    C1NGst.ReadOnly = False
-                    C1NFSAMT.ReadOnly = False
+                    C1NHours.ReadOnly = True
+                    txtBooking.ReadOnly = True
+                    txtJobNo.ReadOnly = True
+                    txtDescription.ReadOnly = True
+                    txtCustRef.ReadOnly = True
+                    C1DBolDate.ReadOnly = True
+                    C1NHourRate.ReadOnly = True
+                    C1NTotal.ReadOnly = True
+                    C1NGst.ReadOnly = True
+                    C1NFSAMT.ReadOnly = True
                     C1CInvType.Enabled = False
-                    C1NAmount.ReadOnly = False
-                    C1NSubTot.ReadOnly = False
-                    C1NApptCharge.ReadOnly = False
-                    C1NOtherCharges.ReadOnly = False
-                    C1NContainers.ReadOnly = False
+                    C1NAmount.ReadOnly = True
+                    C1NSubTot.ReadOnly = True
+                    C1NApptCharge.ReadOnly = True
+                    C1NOtherCharges.ReadOnly = True
+                    C1NContainers.ReadOnly = True
+                    ChkGstYn.Enabled = False
+                    ChkFuelSurCharge.Enabled = False
+                    ChkChgAppt.Enabled = False
                     btnSave.Visible = False
                     btnCancel.Text = "E&xit"
                     ToolTip.SetToolTip(btnCancel, "Close and Exit Invoice Hourly Detail")
@@ -442,6 +445,7 @@ btnSave_Click_Exit:
     ''' those boxes.
     ''' </summary>
     Private Sub TotalAll()
+        If cMode = "VIEW" Then Exit Sub
         Dim nTotal As Double = 0
         Dim nGst As Double = 0
         Dim nAmount As Double = 0
