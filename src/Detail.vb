@@ -238,25 +238,28 @@ Public Class Detail
                 End If
                 ' Without edit rights the Save button is hidden and Cancel becomes Exit.
                 If Not lEdit Then
-                    txtBolNumber.ReadOnly = False
-                    txtContainer2.ReadOnly = False
-                    txtBooking.ReadOnly = False
-                    txtJobNo.ReadOnly = False
-                    txtDescription.ReadOnly = False
-                    txtCustRef.ReadOnly = False
-                    C1DBolDate.ReadOnly = False
-                    C1DJobDate.ReadOnly = False
-                    C1NTotal.ReadOnly = False
-                    C1NGst.ReadOnly = False
-                    C1NFSAMT.ReadOnly = False
+                    txtBolNumber.ReadOnly = True
+                    txtContainer2.ReadOnly = True
+                    txtBooking.ReadOnly = True
+                    txtJobNo.ReadOnly = True
+                    txtDescription.ReadOnly = True
+                    txtCustRef.ReadOnly = True
+                    C1DBolDate.ReadOnly = True
+                    C1DJobDate.ReadOnly = True
+                    C1NTotal.ReadOnly = True
+                    C1NGst.ReadOnly = True
+                    C1NFSAMT.ReadOnly = True
                     C1CInvType.Enabled = False
 
-                    C1NAmount.ReadOnly = False
-                    C1NOtherCharges.ReadOnly = False         '07/08/2011
-                    C1NSubTot.ReadOnly = False               '07/08/2011
-                    C1NApptCharge.ReadOnly = False           '07/08/2011
+                    C1NAmount.ReadOnly = True
+                    C1NOtherCharges.ReadOnly = True          '07/08/2011
+                    C1NSubTot.ReadOnly = True                '07/08/2011
+                    C1NApptCharge.ReadOnly = True            '07/08/2011
 
-                    C1NContainers.ReadOnly = False
+                    C1NContainers.ReadOnly = True
+                    ChkGstYn.Enabled = False
+                    ChkFuelSurCharge.Enabled = False
+                    ChkChgAppt.Enabled = False
                     btnSave.Visible = False
                     btnCancel.Text = "E&xit"
                     ToolTip.SetToolTip(btnCancel, "Close and Exit Invoice Detail")
@@ -476,6 +479,7 @@ Public Class Detail
     ''' Reservation 25.00: fuel is 60.00, tax is 27.50, sub-total is 550.00 and total is 662.50.
     ''' </summary>
     Private Sub TotalAll()
+        If Not lEdit Then Exit Sub
         Dim C1NTotal1 As Double = 0
         Dim nAmt As Double = 0
         Dim nGst As Double = 0
@@ -570,6 +574,7 @@ Public Class Detail
                 If cJ.ToString.Trim.ToUpper = cJobNo.ToString.Trim.ToUpper Then
                     lAddErr = False
                 Else
+                    cJ = FillFieldSpace(cJ.ToString, 10)
                     If TInvDetTable.Find("JOBNO:" + PrepareStr(cJ.ToString), "INVDET_JOBNO", False, False) Then
                         MsgBox("Job Number Already on File (Invoiced).  DUPLICATE Entered.", MsgBoxStyle.Critical, "Job Number Validation")
                         txtJobNo.Clear()
