@@ -52,8 +52,8 @@ Public Class Dispatch
         End If
         'Try the connection process
         While lError
+            Dim sCmd As New VistaDB.Provider.VistaDBDataAdapter
             Try
-                Dim sCmd As New VistaDB.Provider.VistaDBDataAdapter
                 sCmd.SelectCommand = New VistaDB.Provider.VistaDBCommand(cQuery.ToString, SysVar.TCon)
                 dsCont = New DataSet
                 sCmd.Fill(dsCont, "JOBNO")
@@ -74,7 +74,8 @@ Public Class Dispatch
                 OpenMoveTable()
 
             Catch myerror As System.Exception
-                MsgBox(myerror.Message & " " & myerror.StackTrace, MsgBoxStyle.Critical, "Container Database Connection - SQL Error")
+                If MsgBox(myerror.Message & " " & myerror.StackTrace, MsgBoxStyle.RetryCancel Or MsgBoxStyle.Critical, "Container Database Connection - SQL Error") = MsgBoxResult.Cancel Then lError = False
+                sCmd.Dispose()
             End Try
         End While
 
@@ -129,7 +130,7 @@ Public Class Dispatch
                 lError = False
                 sCmd.Dispose()
             Catch myerror As System.Exception
-                MsgBox(myerror.Message & " " & myerror.StackTrace, MsgBoxStyle.Critical, "Container Moves Database Connection - SQL Error")
+                If MsgBox(myerror.Message & " " & myerror.StackTrace, MsgBoxStyle.RetryCancel Or MsgBoxStyle.Critical, "Container Moves Database Connection - SQL Error") = MsgBoxResult.Cancel Then lError = False
             End Try
         End While
         lError = False
@@ -155,7 +156,7 @@ Public Class Dispatch
                 lError = False
                 sCmd.Dispose()
             Catch myerror As System.Exception
-                MsgBox(myerror.Message & " " & myerror.StackTrace, MsgBoxStyle.Critical, "Truck Moves Database Connection - SQL Error")
+                If MsgBox(myerror.Message & " " & myerror.StackTrace, MsgBoxStyle.RetryCancel Or MsgBoxStyle.Critical, "Truck Moves Database Connection - SQL Error") = MsgBoxResult.Cancel Then lError = False
             End Try
         End While
         lError = False
@@ -174,7 +175,7 @@ Public Class Dispatch
         End If
 
         dsCont.Dispose()
-        dsMove.Dispose()
+        If dsMove IsNot Nothing Then dsMove.Dispose()
         DbGTruck.Dispose()
         DbGDrAmt.Dispose()
         DbGJobs.Dispose()
@@ -186,8 +187,8 @@ Public Class Dispatch
     End Sub
 
     Private Sub Dispatch_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
-        ' KeyPreview is on, so Enter anywhere on the form moves focus like Tab.
-        If e.KeyCode = Keys.Enter Then
+        ' KeyPreview is on, so Enter anywhere on the form except the job grid moves focus like Tab.
+        If e.KeyCode = Keys.Enter AndAlso Not DbGJobs.ContainsFocus Then
             e.Handled = True
             SendKeys.Send("{Tab}")
         End If
@@ -613,6 +614,7 @@ Public Class Dispatch
             Dim TFrm As MsgScr
             TFrm = (New MsgScr())
             TFrm.ShowDialog()
+            TFrm.Dispose()
             TSet.Start()
         End If
     End Sub
@@ -623,6 +625,7 @@ Public Class Dispatch
             Dim TFrm As ViewTrLoc
             TFrm = (New ViewTrLoc())
             TFrm.ShowDialog()
+            TFrm.Dispose()
             TSet.Start()
         End If
     End Sub
