@@ -137,14 +137,14 @@ Public Class DrPay
                             txtDropAt.Text = GetStrData(TTerminalTable, "TerminalName").ToString.Trim
                             txtDropAddr.Text = GetStrData(TTerminalTable, "Addr1").ToString.Trim
                             txtDropCity.Text = GetStrData(TTerminalTable, "City").ToString.Trim
-                            If GetStrData(TJobNoTable, "DropLoad").ToString.Trim.ToUpper = "FULL" Then
-                                cPickLoad = "LOADED"
-                                cDropLoad = "LOADED"
-                            Else
-                                cPickLoad = "EMPTY"
-                                cDropLoad = "EMPTY"
-                            End If
                         End If
+                    End If
+                    If GetStrData(TJobNoTable, "DropLoad").ToString.Trim.ToUpper = "FULL" Then
+                        cPickLoad = "LOADED"
+                        cDropLoad = "LOADED"
+                    Else
+                        cPickLoad = "EMPTY"
+                        cDropLoad = "EMPTY"
                     End If
                     cDock = Nothing
                 Else
@@ -646,6 +646,7 @@ Public Class DrPay
             If MsgBox("Send Message to Driver?", MsgBoxStyle.YesNo, "Text Driver") = MsgBoxResult.Yes Then
                 Dim TxtFrm As New FrmText(txtDriverId.Text.ToString, cTxtMsg.ToString)
                 TxtFrm.ShowDialog()
+                TxtFrm.Dispose()
             End If
         End If
     End Sub
@@ -671,7 +672,7 @@ Public Class DrPay
                 If txtDropAt.Text.ToString.Trim.Length >= 2 Then
                     If LockRecord(TDriverTable, "Set Location for Driver") Then
                         cLoct = txtDropAt.Text.ToString.Trim & "  " & txtDropCity.Text.ToString.Trim
-                        If C1DDrDate.ValueIsDbNull Then
+                        If Not C1DDrDate.ValueIsDbNull Then
                             If Not TDriverTable.Get("LastMove").IsNull Then
                                 cDateCurr = TDriverTable.Get("LastMove").Value
                             End If
@@ -681,7 +682,7 @@ Public Class DrPay
                             End If
                         Else
                             TDriverTable.PutString("CurrLoc", cLoct.ToString.Trim)
-                            TDriverTable.PutDateTime("LastMove", C1DDrDate.Value)
+                            TDriverTable.PutNull("LastMove")
                         End If
                         TDriverTable.Post()
                         TDriverTable.Unlock(TDriverTable.CurrentRow.RowId)
@@ -701,7 +702,7 @@ Public Class DrPay
                 If txtDropAt.Text.ToString.Trim.Length >= 2 Then
                     If LockRecord(TTruckTable, "Set Location for Truck") Then
                         cLoct = txtDropAt.Text.ToString.Trim & "  " & txtDropCity.Text.ToString.Trim
-                        If C1DDrDate.ValueIsDbNull Then
+                        If Not C1DDrDate.ValueIsDbNull Then
                             If Not TTruckTable.Get("LastMove").IsNull Then
                                 cDateCurr = TTruckTable.Get("LastMove").Value
                             End If
@@ -711,7 +712,7 @@ Public Class DrPay
                             End If
                         Else
                             TTruckTable.PutString("CurrLoc", cLoct.ToString.Trim)
-                            TTruckTable.PutDateTime("LastMove", C1DDrDate.Value)
+                            TTruckTable.PutNull("LastMove")
                         End If
                         TTruckTable.Post()
                         TTruckTable.Unlock(TTruckTable.CurrentRow.RowId)
@@ -730,7 +731,7 @@ Public Class DrPay
                 If txtCurrLoc.Text.ToString.Trim.Length >= 2 Then
                     If LockRecord(TTrailerTable, "Set Location for Truck") Then
                         cLoct = txtCurrLoc.Text.ToString.Trim
-                        If C1DDrDate.ValueIsDbNull Then
+                        If Not C1DDrDate.ValueIsDbNull Then
                             If Not TTrailerTable.Get("LastMove").IsNull Then
                                 cDateCurr = TTrailerTable.Get("LastMove").Value
                             End If
@@ -740,7 +741,7 @@ Public Class DrPay
                             End If
                         Else
                             TTrailerTable.PutString("CurrLoc", cLoct.ToString.Trim)
-                            TTrailerTable.PutDateTime("LastMove", C1DDrDate.Value)
+                            TTrailerTable.PutNull("LastMove")
                         End If
                         TTrailerTable.Post()
                         TTrailerTable.Unlock(TTrailerTable.CurrentRow.RowId)
