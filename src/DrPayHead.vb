@@ -160,6 +160,7 @@ Public Class DrPayHead
             MsgBox("Error in Transactions Date Range!", MsgBoxStyle.OkOnly, "Transactions Date Range Validation")
             Exit Sub
         End If
+        TotalPayAmt()
         ' This also refuses a period whose "D" items equal or exceed the rest.
         If CDbl(C1NCheqAmt.Value) <= 0 Then
             MsgBox("Pay Amount <= 0. Cannot post 0 or negative amount as pay", MsgBoxStyle.Critical, "Pay amount Validation")
@@ -187,8 +188,7 @@ Public Class DrPayHead
             SysVar.TDrPayHeadTable.PutString("CheqNo", txtCheqNo.Text.ToString.Trim)
             SysVar.TDrPayHeadTable.PutString("Notes", txtDescription.Text.ToString.Trim)
             SysVar.TDrPayHeadTable.PutString("Currency", SysFunc.GetDefaultCurrency)
-            ' CheqAmt is whatever the box holds, last set when To Date was validated. Save does
-            ' not recount, so changing only From Date keeps the earlier total.
+            ' CheqAmt is whatever the box holds, recounted above for the current date range.
             SysVar.TDrPayHeadTable.PutDouble("CheqAmt", CDbl(C1NCheqAmt.Value))
             ' An empty pay date is stored as today, while an empty cheque date is stored as null.
             If Not C1DPayDate.ValueIsDbNull Then
@@ -221,7 +221,7 @@ Public Class DrPayHead
                     bAdd = True
                     If DBFOpen.GetStrData(SysVar.TDrAmtTable, "DrStatus").ToString.Trim.ToUpper <> "OPEN" Then bAdd = False
                     If DBFOpen.GetBooleanData(SysVar.TDrAmtTable, "Pay") = False Then bAdd = False
-                    If bAdd Then
+                    If bAdd AndAlso DBFOpen.LockRecord(SysVar.TDrAmtTable, "Driver Payment Record") Then
                         SysVar.TDrPayTable.Insert()
                         SysVar.TDrPayTable.PutInt64("DrPayNum", nPayNum)
                         SysVar.TDrPayTable.PutString("PaidType", "O")
@@ -248,7 +248,7 @@ Public Class DrPayHead
                         SysVar.TDrPayTable.Post()
                         SysVar.TDrPayTable.Unlock(SysVar.TDrPayTable.CurrentRow.RowId)
 
-                        If DBFOpen.LockRecord(SysVar.TDrAmtTable, "Driver Payment Record") Then
+                        If bAdd Then
                             ' The whole Amount is recorded as paid and Outstand is zeroed, so no
                             ' partial balance is kept. DrPayNum on the item links it back to this
                             ' payment's header.
@@ -278,7 +278,7 @@ Public Class DrPayHead
                     bAdd = True
                     If DBFOpen.GetStrData(SysVar.TDrAmtTable, "DrStatus").ToString.Trim.ToUpper <> "OPEN" Then bAdd = False
                     If DBFOpen.GetBooleanData(SysVar.TDrAmtTable, "Pay") = False Then bAdd = False
-                    If bAdd Then
+                    If bAdd AndAlso DBFOpen.LockRecord(SysVar.TDrAmtTable, "Driver Payment Record") Then
                         SysVar.TDrPayTable.Insert()
                         SysVar.TDrPayTable.PutInt64("DrPayNum", nPayNum)
                         SysVar.TDrPayTable.PutString("PaidType", "D")
@@ -303,7 +303,7 @@ Public Class DrPayHead
                         SysVar.TDrPayTable.Post()
                         SysVar.TDrPayTable.Unlock(SysVar.TDrPayTable.CurrentRow.RowId)
 
-                        If DBFOpen.LockRecord(SysVar.TDrAmtTable, "Driver Payment Record") Then
+                        If bAdd Then
                             SysVar.TDrAmtTable.PutDouble("AmtPaid", DBFOpen.GetDoubleData(SysVar.TDrAmtTable, "Amount"))
                             SysVar.TDrAmtTable.PutDouble("Outstand", 0.0)
                             SysVar.TDrAmtTable.PutString("DrStatus", "CLEARED")
@@ -336,8 +336,8 @@ Public Class DrPayHead
 
 #Region "WHEN LOST FOCUS"
     ''' <summary>
-    ''' This is the only place the pay amount is recalculated. The event is never cancelled, so
-    ''' focus moves on even after an error message.
+    ''' The pay amount is recalculated here, before a cheque is printed and on save. The event is
+    ''' never cancelled, so focus moves on even after an error message.
     ''' </summary>
     Private Sub C1DToDate_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles C1DToDate.Validating
         Cursor.Current = Cursors.WaitCursor
@@ -448,6 +448,7 @@ Public Class DrPayHead
                 System.IO.File.Copy(Application.StartupPath & "\CHEQ_JALDANIX.XML", SysVar.iDataFilePath & "CHEQ_JALDANIX.XML")
             End If
 
+            TotalPayAmt()
             PrintCheque()
             Application.DoEvents() 'dont delete need this so that the preview is getting hit
             ' The cheque is previewed before saving. The save still asks for confirmation and
