@@ -296,7 +296,7 @@ Partial Class DrvEdit
         Me.C1DPubAbs.Name = "C1DPubAbs"
         Me.C1DPubAbs.Size = New System.Drawing.Size(130, 19)
         Me.C1DPubAbs.TabIndex = 25
-        Me.C1DPubAbs.Tag = "NATABS"
+        Me.C1DPubAbs.Tag = "PUBABS"
         '
         'C1DNatAbs
         '
@@ -408,7 +408,7 @@ Partial Class DrvEdit
         '
         'TdbSINNo
         '
-        Me.TdbSINNo.DisplayFormat.CustomFormat = "(999) 999-9999"
+        Me.TdbSINNo.DisplayFormat.CustomFormat = "999-999-999"
         Me.TdbSINNo.DisplayFormat.FormatType = C1.Win.C1Input.FormatTypeEnum.CustomFormat
         Me.TdbSINNo.DisplayFormat.Inherit = C1.Win.C1Input.FormatInfoInheritFlags.None
         Me.TdbSINNo.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
