@@ -135,14 +135,16 @@ Public Class EMail
         End If
 
         Dim msg As New MailMessage()
-        ' These are built before the Try, so an exception here is not reported by the message box
-        ' below. A missing attachment file or a malformed From address throws at this point.
-        Dim attachFile As New Attachment(txtAttach.Text.ToString.Trim)
+        ' The attachment and From address are built inside the Try, so a missing attachment file
+        ' or a malformed From address is reported by the message box below.
+        Dim attachFile As Attachment = Nothing
         Dim SMTPServer As New SmtpClient(cEMailServer.ToString, lPortNbr)
 
-        Dim fromAddress As New MailAddress(cSendFrom.ToString)
+        Dim fromAddress As MailAddress = Nothing
 
         Try
+            attachFile = New Attachment(txtAttach.Text.ToString.Trim)
+            fromAddress = New MailAddress(cSendFrom.ToString)
 
             With msg
                 .To.Add(txtEMailTo.Text.ToString.Trim)
@@ -159,7 +161,7 @@ Public Class EMail
                     Do While lMoreToMails
 
                         If InStr(cCcTo.ToString, ";") > 0 Then
-                            .CC.Add(Mid(cCcTo.ToString, 1, InStr(cCcTo.ToString, ";") - 1))
+                            If Mid(cCcTo.ToString, 1, InStr(cCcTo.ToString, ";") - 1).Trim.Length > 0 Then .CC.Add(Mid(cCcTo.ToString, 1, InStr(cCcTo.ToString, ";") - 1))
                         Else
                             lMoreToMails = False
                             Exit Do
@@ -200,12 +202,14 @@ Public Class EMail
         End Try
 
         'Deallocate Memory
+        msg.Dispose()
         msg = Nothing
         cEMailServer = Nothing
         cSendFrom = Nothing
         ' Disposing the attachment releases its open file stream, so the generated file is not
         ' left locked.
-        attachFile.Dispose()
+        If attachFile IsNot Nothing Then attachFile.Dispose()
+        SMTPServer.Dispose()
         SMTPServer = Nothing
         fromAddress = Nothing
         cPassword = Nothing
