@@ -216,6 +216,8 @@ Public Class EditBook
                 ' as edit.
                 If cMode = "VIEW" Then
                     txtCust_Code.Enabled = False
+                    txtBooking.Enabled = False
+                    txtCustPO.Enabled = False
                     txtComments.Enabled = False
                     txtDestination.Enabled = False
                     txtDockCode.Enabled = False
@@ -518,10 +520,12 @@ Public Class EditBook
 
         If C1NContainers1.Value < 0 Then
             MsgBox("Error in Number of Containers. Cannot be a negative number", MsgBoxStyle.Critical, "Number of Container Validation")
+            C1NContainers1.Value = nOldCont1
 
         End If
         If C1NContainers2.Value < 0 Then
             MsgBox("Error in Number of Containers. Cannot be a negative number", MsgBoxStyle.Critical, "Number of Container Validation")
+            C1NContainers2.Value = nOldCont2
 
         End If
 
@@ -569,7 +573,7 @@ Public Class EditBook
             If SysVar.TBookingTable.Find("BOOKING:" & SysFunc.PrepareStr(cBooking.ToString), "BOOKING_BOOKING") = True Then
                 lAddErr = True
                 MsgBox("Booking Number Already on File. Please Enter a Unique Booking Number!", MsgBoxStyle.Critical, "Booking Number Validation")
-                txtCust_Code.Text = ""
+                txtBooking.Text = ""
                 e.Cancel = True
             End If
         Else
