@@ -146,6 +146,7 @@ Public Class EditHDet
             '-------
         End If
 
+        Try
         SysVar.THDetTable.PutString("PickFrom", Me.txtPickFrom.Text.ToString.Trim)
         SysVar.THDetTable.PutString("DropAt", Me.txtDropAt.Text.ToString.Trim)
         SysVar.THDetTable.PutString("DropCity", Me.txtDropCity.Text.ToString.Trim)
@@ -166,8 +167,10 @@ Public Class EditHDet
         ' positioned here.
         SysVar.THDetTable.Post()
 
+        Finally
         '-------
         SysVar.THDetTable.Unlock(SysVar.THDetTable.CurrentRow.RowId)
+        End Try
 
         Me.DialogResult = Windows.Forms.DialogResult.OK
         '------------------
