@@ -265,7 +265,7 @@ Public Class EditHHead
         End If
         SysVar.THourlyTable.PutString("Booking", txtBooking.Text.ToString.Trim)            'Booking
         SysVar.THourlyTable.PutDouble("Hours", C1NHours.Value)                           'Hours
-        SysVar.THourlyTable.PutString("HourlyRate", C1NHourlyRate.Value)                            'HourlyRate
+        SysVar.THourlyTable.PutDouble("HourlyRate", C1NHourlyRate.Value)                            'HourlyRate
         SysVar.THourlyTable.PutString("Reference", txtReference.Text.ToString.Trim)        'Reference
         SysVar.THourlyTable.PutString("Notes", txtNotes.Text.ToString.Trim)                'Notes
         SysVar.THourlyTable.PutString("DriverId", txtDriverId.Text.ToString.Trim)          'DriverId
