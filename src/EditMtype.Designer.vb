@@ -61,6 +61,7 @@ Partial Class EditMtype
         Me.btnCancel.AccessibleDescription = ""
         Me.btnCancel.AccessibleName = ""
         Me.btnCancel.BackColor = System.Drawing.SystemColors.ButtonHighlight
+        Me.btnCancel.CausesValidation = False
         Me.SyraLioHelpProvider.SetHelpKeyword(Me.btnCancel, "AR_Form_EditMtype.htm#EditMtype_btnCancel")
         Me.SyraLioHelpProvider.SetHelpNavigator(Me.btnCancel, System.Windows.Forms.HelpNavigator.Topic)
         Me.btnCancel.ImeMode = System.Windows.Forms.ImeMode.NoControl
