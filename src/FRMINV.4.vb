@@ -79,6 +79,12 @@ Partial Public Class FrmInv
                                         SysVar.TOffSetTable.Delete()
                                         SysVar.TOffSetTable.Post()
                                         SysVar.TOffSetTable.Unlock(SysVar.TOffSetTable.CurrentRow.RowId)
+                                    Else
+                                        SysVar.TTransTable.Unlock(SysVar.TTransTable.CurrentRow.RowId)
+                                        SysVar.TInvoiceTable.Unlock(SysVar.TInvoiceTable.CurrentRow.RowId)
+                                        Cursor.Current = Cursors.Default
+                                        MsgBox("A/R Transaction Detail Record locked by another user. Cannot Re-Open", MsgBoxStyle.Critical, "Re-Open Posted Invoice")
+                                        Exit Sub
                                     End If
                                 Else
                                     bHaveOff = False
@@ -88,6 +94,11 @@ Partial Public Class FrmInv
                             SysVar.TTransTable.Delete()
                             SysVar.TTransTable.Post()
                             SysVar.TTransTable.Unlock(SysVar.TTransTable.CurrentRow.RowId)
+                        Else
+                            SysVar.TInvoiceTable.Unlock(SysVar.TInvoiceTable.CurrentRow.RowId)
+                            Cursor.Current = Cursors.Default
+                            MsgBox("A/R Transaction Record locked by another user. Cannot Re-Open", MsgBoxStyle.Critical, "Re-Open Posted Invoice")
+                            Exit Sub
                         End If
                     Else
                         bHaveTrans = False
