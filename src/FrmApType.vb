@@ -3,22 +3,23 @@ Public Class FrmApType
     Private lDClick As Boolean
     Private Sub OpenDatabases()
         Dim lDataFnd As Boolean = True
-        Dim cnnTemp As New DataSet
-        ' Retries until the fill succeeds. Each failure shows the error and tries again, so this
-        ' does not return while the query keeps failing.
+        ' Retries until the fill succeeds or the user cancels. Each failure shows the error and,
+        ' on Retry, tries again; Cancel leaves the grid as it was.
         Do While lDataFnd = True
             Try
-                Dim cmdTemp As New VistaDBCommand("SELECT * FROM APTYPE ORDER BY APCODE", SysVar.TCon)
-                Dim adpTemp = New VistaDBDataAdapter With
+                Dim cnnTemp As New DataSet
+                Using cmdTemp As New VistaDBCommand("SELECT * FROM APTYPE ORDER BY APCODE", SysVar.TCon)
+                    Using adpTemp As New VistaDBDataAdapter With
                           {
                               .SelectCommand = cmdTemp
                           }
-                adpTemp.Fill(cnnTemp, "APTYPE")
-                DbGPType.SetDataBinding(cnnTemp, "APTYPE", True)
-                lDataFnd = False
-                adpTemp.Dispose()
+                        adpTemp.Fill(cnnTemp, "APTYPE")
+                        DbGPType.SetDataBinding(cnnTemp, "APTYPE", True)
+                        lDataFnd = False
+                    End Using
+                End Using
             Catch ex As Exception
-                MsgBox(ex.Message, MsgBoxStyle.Critical, "Payables Type Database Connection - SQL Error")
+                If MsgBox(ex.Message, MsgBoxStyle.RetryCancel Or MsgBoxStyle.Critical, "Payables Type Database Connection - SQL Error") = MsgBoxResult.Cancel Then lDataFnd = False
             End Try
         Loop
         lDataFnd = False
@@ -38,7 +39,7 @@ Public Class FrmApType
     End Sub
 
     Private Sub FrmApType_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
-        If e.KeyCode = Keys.Enter Then
+        If e.KeyCode = Keys.Enter AndAlso Not DbGPType.ContainsFocus Then
             e.Handled = True
             SendKeys.Send("{Tab}")
         End If
@@ -133,7 +134,7 @@ Public Class FrmApType
         Dim EditApCode As EditApCode
         Dim objResult As DialogResult
 
-        If SysFunc.ScrAccess(10, "W") Then
+        If SysFunc.ScrAccess(10, "W") AndAlso DbGPType.Bookmark >= 0 Then
             Dim cDesc As String = ""
             cDesc = DbGPType(DbGPType.Bookmark, 0).ToString.Trim.ToUpper()
             If cDesc.ToString.Length < 20 Then cDesc = SysFunc.FillInSpace(cDesc.ToString, 20)
@@ -183,6 +184,7 @@ Public Class FrmApType
 
     Private Sub HighlightRec(ByVal cCode As String)
         Dim iRowCount As Integer = DbGPType.Splits(0).Rows.Count
+        If iRowCount = 0 Then Exit Sub
         Dim iCurRow As Integer = DbGPType.Row
         ' The search starts on the row after the current one and wraps with Mod, so every other
         ' row is checked once. With 5 rows and current row 3 it checks 4, 0, 1, 2 and then stops
