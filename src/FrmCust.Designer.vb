@@ -255,7 +255,7 @@ Partial Class FrmCust
         '
         'TBarSCust
         '
-        Me.SyraLioHelpProvider.SetHelpKeyword(Me.TBarSCust, "Invoicing_Form_FrmCust.htm#FrmCust_TBarSCust")
+        Me.SyraLioHelpProvider.SetHelpKeyword(Me.TBarSCust, "AR_Form_FrmCust.htm#FrmCust_TBarSCust")
         Me.SyraLioHelpProvider.SetHelpNavigator(Me.TBarSCust, System.Windows.Forms.HelpNavigator.Topic)
         Me.TBarSCust.ImageScalingSize = New System.Drawing.Size(20, 20)
         Me.TBarSCust.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.TBBalance, Me.TBBadDebt, Me.TBEnvelope, Me.TBExit})
