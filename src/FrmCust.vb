@@ -33,14 +33,15 @@ Public Class FrmCust
         ' 0.
         Dim cSelect1 As String = "CUST_CODE, COMPANY, ADDR1, CITY, PHONE, CONTACT, EMAIL, CUSTFROM"
 
-        Dim TADataSet As DataSet = New DataSet ' Do not change DataSet name!!!
-        cTempSeek = cSearch.ToString.Trim.ToUpper
         lAns = True
-        ' lAns is cleared only after a successful fill and bind, so any exception shows its
-        ' message and runs the whole query again.
+        ' lAns is cleared after a successful fill and bind, or when Cancel is chosen; otherwise
+        ' an exception shows its message and Retry runs the whole query again.
         Do While lAns
+            Dim TADataSet As DataSet = New DataSet ' Do not change DataSet name!!!
+            cTempSeek = cSearch.ToString.Trim.ToUpper
+            Dim TAdapt As VistaDBDataAdapter = Nothing
             Try
-                Dim TAdapt As VistaDBDataAdapter = New VistaDBDataAdapter
+                TAdapt = New VistaDBDataAdapter
 
                 'Build SQL SELECT Statement using Temp Seek variable
                 If cTempSeek.ToString.Trim.Length > 0 Then
@@ -77,10 +78,18 @@ Public Class FrmCust
                 Me.DbGCust.SetDataBinding(TADataSet, "CUSTOMER", True)
 
                 lAns = False ' Exit Do
-                TAdapt.Dispose()
 
             Catch ex As Exception
-                MsgBox(ex.Message, MsgBoxStyle.Critical, "Customer Database Connection - SQL Error")
+                If MsgBox(ex.Message, MsgBoxStyle.Critical Or MsgBoxStyle.RetryCancel, "Customer Database Connection - SQL Error") = MsgBoxResult.Cancel Then
+                    lAns = False
+                End If
+            Finally
+                If TAdapt IsNot Nothing Then
+                    If TAdapt.SelectCommand IsNot Nothing Then
+                        TAdapt.SelectCommand.Dispose()
+                    End If
+                    TAdapt.Dispose()
+                End If
             End Try
         Loop
         'Destroy variable
@@ -121,9 +130,9 @@ Public Class FrmCust
     End Sub
     Private Sub FrmCust_KeyDown(ByVal sender As Object, _
             ByVal e As KeyEventArgs) Handles MyBase.KeyDown
-        ' KeyPreview is on, so Enter moves focus from any control; leaving a search box this way
-        ' fires its Validating handler and runs the search.
-        If e.KeyCode = Keys.Enter Then
+        ' KeyPreview is on, so Enter moves focus from any control but the grid; leaving a search
+        ' box this way fires its Validating handler and runs the search.
+        If e.KeyCode = Keys.Enter AndAlso Not DbGCust.ContainsFocus Then
             e.Handled = True
             SendKeys.Send("{Tab}")
         End If
@@ -300,12 +309,13 @@ Public Class FrmCust
                     'Lock customer record
                     If LockRecord(TCustomerTable, "Customer Record") Then
                         'Delete Selected record
+                        Dim nLockRowId As Long = TCustomerTable.CurrentRow.RowId
                         TCustomerTable.Delete()
                         ' Delete and Post run only while the lock from LockRecord is held, and the
                         ' unlock follows them.
                         TCustomerTable.Post()
                         'Unlock customer record
-                        TCustomerTable.Unlock(TCustomerTable.CurrentRow.RowId)
+                        TCustomerTable.Unlock(nLockRowId)
                         lDeleted = True
                     Else
                         MsgBox("Customer Record Locked by Another User. Cannot Delete!", MsgBoxStyle.Critical, "Delete Customer Record")
