@@ -508,6 +508,12 @@ Partial Public Class FrmInv
                     MsgBox("Invoice Record locked by another user. Cannot Post", MsgBoxStyle.Critical, "Post Invoice")
                     Exit Do
                 End If
+                If DBFOpen.GetBooleanData(SysVar.TInvoiceTable, "Posted") Then
+                    SysVar.TInvoiceTable.Unlock(SysVar.TInvoiceTable.CurrentRow.RowId)
+                    Cursor.Current = Cursors.Default
+                    MsgBox("Invoice Already Posted!", MsgBoxStyle.Critical, "Post Open Invoice")
+                    Exit Do
+                End If
                 ' A null invoice date leaves dPostDate2 at its last value. That is today's date
                 ' from form load, or the date of an invoice posted earlier in this form.
                 If Not SysVar.TInvoiceTable.Get("InvDate").IsNull Then dPostDate2 = SysVar.TInvoiceTable.Get("InvDate").Value
