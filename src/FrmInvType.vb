@@ -40,7 +40,13 @@ Public Class FrmInvType
                 TSql.Dispose()
                 TSql = Nothing
             Catch tErr As Exception
-                MsgBox(tErr.Message, MsgBoxStyle.Critical, "Invoice Detail Type Database Connection - SQL Error")
+                If TSql IsNot Nothing Then
+                    TSql.Dispose()
+                    TSql = Nothing
+                End If
+                If MsgBox(tErr.Message, MsgBoxStyle.Critical Or MsgBoxStyle.RetryCancel, "Invoice Detail Type Database Connection - SQL Error") <> MsgBoxResult.Retry Then
+                    lRetry = False
+                End If
             End Try
         Loop
         cSrchStr = Nothing
@@ -165,7 +171,7 @@ Public Class FrmInvType
                 ' still using this code blocks the delete.
                 If SysVar.TInvDetTable.Find("INVTYPE:" & PrepareStr(cSearchType.ToString), "INVDET_INVTYPE", False, False) = True Then
                     MsgBox("Invoice Detail Type Linked to Invoice Records. Cannot Delete!", MsgBoxStyle.Critical, "Delete Invoice Detail Type Record")
-                    BtnSet(True)
+                    BtnSet(False)
                     Return
                 End If
 
