@@ -32,7 +32,7 @@ Public Class FrmJob
 
         Dim lTrapBPSCustomersDetailsShw As Boolean = True
         Dim cShowFieldList As String, cStatement As String, cSearchStr As String
-        Dim VDA As VistaDBDataAdapter
+        Dim VDA As VistaDBDataAdapter = Nothing
         Dim Ds As New DataSet
         Dim cStartDate As String = ""
 
@@ -47,8 +47,8 @@ Public Class FrmJob
         cShowFieldList = "JOBNO, CUST_CODE, BOOKING, REFERENCENUM, JOBNO.CONTAINER, CONTAINER2, PICKFROM, DROPNAME, PICKUPDATE, JOBSTATUS, INVOICE, CURRENCY, CUTOFFDATE, COMPLETE"
         cSearchStr = cSearch.ToString.Trim.ToUpper
 
-        ' Repeats the query after each error message and leaves only once Fill and binding have
-        ' both succeeded.
+        ' Repeats the query after each error message until Fill and binding have both succeeded
+        ' or the user cancels.
         While lTrapBPSCustomersDetailsShw = True
             Try
                 VDA = New VistaDBDataAdapter
@@ -58,7 +58,7 @@ Public Class FrmJob
                 ' " " to get this listing.
                 If cSearchStr.ToString.Trim.Length > 0 Then
                     ' Prefix match, so "AB12" becomes "AB12%".
-                    cSearchStr = cSearchStr.ToString.Trim & "%"
+                    cSearchStr = cSearch.ToString.Trim.ToUpper & "%"
 
                     If cWhich = "JOBNO" Then
                         cStatement = cStatement.ToString & " WHERE JOBNO Like @SEARCH ORDER BY JOBNO"
@@ -94,14 +94,20 @@ Public Class FrmJob
                     VDA.SelectCommand.Parameters.AddWithValue("@SEARCH", cSearchStr.ToString)
                     VDA.SelectCommand.Parameters.AddWithValue("@SEARCH2", cSearchStr.ToString)
                 End If
+                Ds.Clear()
                 VDA.Fill(Ds, "JOBNO")
                 DbGJob.SetDataBinding(Ds, "JOBNO", True)
 
                 lTrapBPSCustomersDetailsShw = False
-                VDA.Dispose()
 
             Catch ex As Exception
-                MsgBox(ex.Message, MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "Jobs Database Connection - SQL Error")
+                If MsgBox(ex.Message, MsgBoxStyle.RetryCancel Or MsgBoxStyle.Critical, "Jobs Database Connection - SQL Error") = MsgBoxResult.Cancel Then lTrapBPSCustomersDetailsShw = False
+            Finally
+                If VDA IsNot Nothing Then
+                    If VDA.SelectCommand IsNot Nothing Then VDA.SelectCommand.Dispose()
+                    VDA.Dispose()
+                    VDA = Nothing
+                End If
             End Try
         End While
         lTrapBPSCustomersDetailsShw = Nothing
@@ -136,9 +142,9 @@ Public Class FrmJob
     End Sub
 
     Private Sub FrmJob_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
-        ' KeyPreview is set, so Enter anywhere acts as Tab. Leaving a search box raises its
+        ' KeyPreview is set, so Enter outside the grid acts as Tab. Leaving a search box raises its
         ' Validating handler, which runs the search.
-        If e.KeyCode = Keys.Enter Then
+        If e.KeyCode = Keys.Enter AndAlso Not DbGJob.ContainsFocus Then
             e.Handled = True
             SendKeys.Send("{Tab}")
         End If
@@ -151,7 +157,7 @@ Public Class FrmJob
         ToolTip.SetToolTip(txtSchBooking, "Enter Booking Number you are looking for")
         ToolTip.SetToolTip(txtSchJobNo, "Enter Job Number you are looking for")
         ToolTip.SetToolTip(txtSchCont, "Enter Container Number you are looking for")
-        ToolTip.SetToolTip(txtSchCont, "Enter Cut-Off Date to display records from")
+        ToolTip.SetToolTip(C1DCutOffDate, "Enter Cut-Off Date to display records from")
         ToolTip.SetToolTip(C1DCutOffDate, "Search for Containers with Cut-Off Date equal or greater then date displayed / entered")
 
         ToolTip.SetToolTip(btnSelect, "Select Highlighted record and Exit to Jobs screen")
