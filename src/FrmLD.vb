@@ -8,25 +8,24 @@ Public Class FrmLD
         Dim SqlStr As String
         Dim cSQLField As String
         Dim sqlrstds As DataSet
-        Dim SqlDa As VistaDB.Provider.VistaDBDataAdapter
+        Dim SqlDa As VistaDB.Provider.VistaDBDataAdapter = Nothing
 
-        sqlrstds = New DataSet
         cSQLField = "NAME, ADDRESS, CITY, PROVINCE, CONTACT, TELEPHONE, LDID"
         ' A single space trims to empty, so callers pass " " to load every row.
         SqlStr = cSearch.ToString.Trim.ToUpper
-        ' Repeats until a fill and bind both succeed. Each failure shows the error and tries the
-        ' same query again.
+        ' Repeats until a fill and bind both succeed. Each failure shows the error and, if Retry is
+        ' chosen, tries the same query again; Cancel stops trying.
         While X = 0
             Try
                 SqlDa = New VistaDB.Provider.VistaDBDataAdapter
+                sqlrstds = New DataSet
                 If SqlStr.ToString.Trim.Length > 0 Then
                     ' Prefix match on the upper-cased name, so "AB" becomes "AB%" and matches "ABC
                     ' LTD".
-                    SqlStr = SqlStr.ToString.Trim & "%"
                     SqlDa.SelectCommand = New VistaDB.Provider.VistaDBCommand("SELECT " & cSQLField & _
                                                  " FROM ADDR Where Upper(NAME) Like @NAME ORDER BY NAME", _
                                                   SysVar.TCon)
-                    SqlDa.SelectCommand.Parameters.AddWithValue("@NAME", SqlStr)
+                    SqlDa.SelectCommand.Parameters.AddWithValue("@NAME", SqlStr & "%")
                 Else
                     SqlDa.SelectCommand = New VistaDB.Provider.VistaDBCommand("SELECT " & cSQLField & _
                                                 " FROM ADDR ORDER BY NAME", SysVar.TCon)
@@ -34,10 +33,17 @@ Public Class FrmLD
                 SqlDa.Fill(sqlrstds, "ADDR")
                 DbGLD.SetDataBinding(sqlrstds, "ADDR", True)
                 X = 1
-                SqlDa.Dispose()
             Catch e As Exception
-                MsgBox(e.Message, MsgBoxStyle.Critical, _
-                    "Load/Drop Database Connection - SQL Error")
+                If MsgBox(e.Message, MsgBoxStyle.Critical Or MsgBoxStyle.RetryCancel, _
+                    "Load/Drop Database Connection - SQL Error") = MsgBoxResult.Cancel Then
+                    Exit While
+                End If
+            Finally
+                If SqlDa IsNot Nothing Then
+                    If SqlDa.SelectCommand IsNot Nothing Then SqlDa.SelectCommand.Dispose()
+                    SqlDa.Dispose()
+                    SqlDa = Nothing
+                End If
             End Try
         End While
         SqlStr = Nothing
@@ -68,7 +74,7 @@ Public Class FrmLD
     End Sub
 
     Private Sub FrmLD_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
-        If e.KeyCode = Keys.Enter Then
+        If e.KeyCode = Keys.Enter AndAlso Not DbGLD.ContainsFocus Then
             e.Handled = True
             ' Enter moves focus on, so in the search box it fires Validated and runs the search.
             SendKeys.Send("{Tab}")
@@ -129,10 +135,11 @@ Public Class FrmLD
                         ' The row must be locked before Delete; if another user holds it, nothing
                         ' is removed.
                         If LockRecord(TAddrTable, "Load/Drop Address Record") Then
+                            Dim nRowId As Long = TAddrTable.CurrentRow.RowId
                             TAddrTable.Delete()
                             TAddrTable.Post()
-                            ' Unlock uses the row id left current after Post.
-                            TAddrTable.Unlock(TAddrTable.CurrentRow.RowId)
+                            ' Unlock uses the row id saved before Delete.
+                            TAddrTable.Unlock(nRowId)
                             lDeleted = True
                         Else
                             MsgBox("Load/Drop Address Record Locked by Another User. Cannot Delete!", MsgBoxStyle.Critical, "Delete Load/Drop Address Record")
@@ -219,6 +226,7 @@ Public Class FrmLD
 
     Private Sub HighlightRec(ByVal nCode As Long)
         Dim nRecCnt As Integer = DbGLD.Splits(0).Rows.Count
+        If nRecCnt = 0 Then Exit Sub
         Dim nCurRow As Integer = DbGLD.Row
         ' Searches circularly from the row after the current one and wraps. With 5 rows and
         ' current row 3 it tests 4, 0, 1, 2 and stops on 3, so the current row is kept both when
