@@ -11,8 +11,8 @@ Public Class FrmMType
     ' Connection to Maintenance Type Table
     Private Sub OpenDatabases()
         Dim lRetry As Boolean = True
-        ' Loops until the fill succeeds. Each failure shows the error and tries again, so this
-        ' only returns once the grid has been loaded.
+        ' Loops until the fill succeeds. Each failure shows the error and offers to try again,
+        ' so this returns once the grid has been loaded or the user cancels.
         While lRetry = True
             Try
                 Dim objDA As New VistaDBDataAdapter With {.SelectCommand = New VistaDBCommand("SELECT * FROM MTYPE ORDER BY MAINTTYPE", SysVar.TCon)}
@@ -25,7 +25,7 @@ Public Class FrmMType
                 lRetry = False
                 objDA.Dispose()
             Catch ex As Exception
-                MsgBox(ex.Message, MsgBoxStyle.Critical, "Maintenance Type Database Connection - SQL Error")
+                If MsgBox(ex.Message, MsgBoxStyle.Critical Or MsgBoxStyle.RetryCancel, "Maintenance Type Database Connection - SQL Error") = MsgBoxResult.Cancel Then lRetry = False
             End Try
         End While
         lRetry = False
@@ -97,10 +97,11 @@ Public Class FrmMType
                         ' is never locked or deleted. If the Find fails, nothing is deleted and
                         ' lChange stays False.
                         If DBFOpen.LockRecord(SysVar.TMTypeTable, "Maintenance Type Record") = True Then
+                            Dim lRowId = SysVar.TMTypeTable.CurrentRow.RowId
                             SysVar.TMTypeTable.Delete()
                             SysVar.TMTypeTable.Post()
-                            ' Release the lock taken above, using the current row's id.
-                            SysVar.TMTypeTable.Unlock(SysVar.TMTypeTable.CurrentRow.RowId)
+                            ' Release the lock taken above, using the deleted row's id.
+                            SysVar.TMTypeTable.Unlock(lRowId)
                             lChange = True
                             MsgBox("Maintenance Type Record Deleted!", MsgBoxStyle.Critical, "Delete Maintenance Type Record")
                         Else
