@@ -315,7 +315,8 @@ Partial Public Class FrmMain
         If SysFunc.ScrAccess(1, "W") = True Then
             System.Windows.Forms.Cursor.Current = Cursors.WaitCursor
             Dim frmSys As New SysValue
-            frmSys.Show()
+            frmSys.ShowDialog(Me)
+            frmSys.Dispose()
             System.Windows.Forms.Cursor.Current = Cursors.Default
             ' Defaults are reloaded here so that the title bar, status bar and tax caption below
             ' reflect the values held after this call.
@@ -360,6 +361,7 @@ Partial Public Class FrmMain
     Private Sub mnuSystemChangePassword_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuSystemChangePassword.Click
         Dim cPassword As New ChgPass
         cPassword.ShowDialog(Me)
+        cPassword.Dispose()
     End Sub
 
     Private Sub mnuInvoicing_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuInvoicing.Click
@@ -585,6 +587,7 @@ Partial Public Class FrmMain
             System.Windows.Forms.Cursor.Current = Cursors.WaitCursor
             Dim Test As New PrEqMaint
             Test.Show()
+            System.Windows.Forms.Cursor.Current = Cursors.Default
 
         End If
 
