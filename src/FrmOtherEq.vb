@@ -20,28 +20,27 @@ Public Class FrmOtherEq
         ' The search text is upper-cased here. VIN and SIXID compare against Upper(column), while
         ' UNITNO is compared as stored.
         cFilter = cSearch.ToString.Trim.ToUpper
-        ' Repeats until the fill succeeds. Each failure shows its message and then runs the query
-        ' again.
+        ' Repeats until the fill succeeds or the user cancels. Each failure shows its message and
+        ' offers to run the query again.
         While lRetry
+            Dim DaUnit As New VistaDBDataAdapter
             Try
-                Dim DaUnit As New VistaDBDataAdapter
                 If cFilter.ToString.Trim.Length > 0 Then
                     ' A trailing % makes this a prefix match. For example, "AB12" becomes "AB12%"
                     ' and matches "AB123" but not "XAB12".
-                    cFilter = cFilter.ToString.Trim + "%"
                     If cWhich = "UNIT" Then
                         DaUnit.SelectCommand = New VistaDBCommand("SELECT * FROM OTHEREQ Where UNITNO Like @Filter ORDER BY UNITNO", TCon)
-                        DaUnit.SelectCommand.Parameters.AddWithValue("@Filter", cFilter)
+                        DaUnit.SelectCommand.Parameters.AddWithValue("@Filter", cFilter + "%")
                         lFound = True
                     End If
                     If cWhich = "VIN" Then
                         DaUnit.SelectCommand = New VistaDBCommand("SELECT * FROM OtherEq Where Upper(VIN) Like @Filter ORDER BY VIN", TCon)
-                        DaUnit.SelectCommand.Parameters.AddWithValue("@Filter", cFilter)
+                        DaUnit.SelectCommand.Parameters.AddWithValue("@Filter", cFilter + "%")
                         lFound = True
                     End If
                     If cWhich = "SIXID" Then
                         DaUnit.SelectCommand = New VistaDBCommand("SELECT * FROM OtherEq Where Upper(SIXID) Like @Filter ORDER BY VIN", TCon)
-                        DaUnit.SelectCommand.Parameters.AddWithValue("@Filter", cFilter)
+                        DaUnit.SelectCommand.Parameters.AddWithValue("@Filter", cFilter + "%")
                         lFound = True
                     End If
                 Else
@@ -57,9 +56,10 @@ Public Class FrmOtherEq
                 DaUnit.Fill(MyDataSet, "OTHEREQ")
                 DbGOEq.SetDataBinding(MyDataSet, "OTHEREQ", True)
                 lRetry = False
-                DaUnit.Dispose()
             Catch ex As Exception
-                MsgBox(ex.Message, MsgBoxStyle.Critical, "Truck Database Connection - SQL Error")
+                lRetry = (MsgBox(ex.Message, MsgBoxStyle.Critical Or MsgBoxStyle.RetryCancel, "Truck Database Connection - SQL Error") = MsgBoxResult.Retry)
+            Finally
+                DaUnit.Dispose()
             End Try
         End While
         cFilter = Nothing
@@ -206,9 +206,10 @@ Public Class FrmOtherEq
                         ' The record is deleted only under a lock. Unlock follows Post on the same
                         ' row.
                         If LockRecord(TOtherEqTable, "Other Equipment Record") = True Then
+                            Dim nRowId As Long = TOtherEqTable.CurrentRow.RowId
                             TOtherEqTable.Delete()
                             TOtherEqTable.Post()
-                            TOtherEqTable.Unlock(TOtherEqTable.CurrentRow.RowId)
+                            TOtherEqTable.Unlock(nRowId)
                             lReturn = True
                             MsgBox("Other Equipment Record Deleted!", MsgBoxStyle.Critical, "Delete Other Equipment Record")
                         Else
@@ -298,6 +299,7 @@ Public Class FrmOtherEq
     ''' </summary>
     Private Sub HighlightRec(ByVal cCode As String)
         Dim xRows As Integer = DbGOEq.Splits(0).Rows.Count
+        If xRows = 0 Then Exit Sub
         Dim iRow As Integer = DbGOEq.Row, iRetVal As Integer = 0
         iRetVal = (iRow + 1) Mod xRows
         Do While iRetVal <> iRow
