@@ -15,8 +15,7 @@ Public Class FrmOwn
         Dim lExitLoop As Boolean = True
         Dim cSqlStr, cFieldList As String
         Dim lSetSrch As Boolean = False
-        Dim OwnerDa As VistaDB.Provider.VistaDBDataAdapter
-        Dim OwnerDs As DataSet = New DataSet
+        Dim OwnerDa As VistaDB.Provider.VistaDBDataAdapter = Nothing
 
         cFieldList = "" & _
                      "OWNID, " & _
@@ -27,11 +26,12 @@ Public Class FrmOwn
                      "CONTACT, " & _
                      "EMAIL"
 
-        ' Callers pass " " to mean no filter, which trims to empty and lists every owner.
-        cSqlStr = cSearch.ToString.Trim.ToUpper
-        ' The loop ends only after Fill and binding succeed. Each failure shows the message, and
-        ' the query is built and run again.
+        ' The loop ends after Fill and binding succeed. Each failure shows the message, and Retry
+        ' builds and runs the query again while Cancel leaves the loop.
         Do While lExitLoop
+            ' Callers pass " " to mean no filter, which trims to empty and lists every owner.
+            cSqlStr = cSearch.ToString.Trim.ToUpper
+            Dim OwnerDs As DataSet = New DataSet
             Try
                 OwnerDa = New VistaDB.Provider.VistaDBDataAdapter
                 If cSqlStr.ToString.Trim.Length > 0 Then
@@ -66,7 +66,11 @@ Public Class FrmOwn
                 lExitLoop = False
                 OwnerDa.Dispose()
             Catch myException As Exception
-                MsgBox(myException.Message, MsgBoxStyle.Critical, "Truck Owner Database Connection - SQL Error")
+                If MsgBox(myException.Message, MsgBoxStyle.RetryCancel Or MsgBoxStyle.Critical, "Truck Owner Database Connection - SQL Error") = MsgBoxResult.Cancel Then lExitLoop = False
+                If OwnerDa IsNot Nothing Then
+                    If OwnerDa.SelectCommand IsNot Nothing Then OwnerDa.SelectCommand.Dispose()
+                    OwnerDa.Dispose()
+                End If
             End Try
         Loop
         cSqlStr = Nothing
@@ -101,9 +105,9 @@ Public Class FrmOwn
     End Sub
 
     Private Sub FrmOwn_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
-        ' Because KeyPreview is on, Enter acts as Tab on every control. Leaving a search box this
-        ' way raises its Validating search.
-        If e.KeyCode = System.Windows.Forms.Keys.Enter Then
+        ' Because KeyPreview is on, Enter acts as Tab on every control except the grid. Leaving a
+        ' search box this way raises its Validating search.
+        If e.KeyCode = System.Windows.Forms.Keys.Enter AndAlso Not DbGOwn.ContainsFocus Then
             e.Handled = True
             System.Windows.Forms.SendKeys.Send("{Tab}")
         End If
@@ -184,11 +188,12 @@ Public Class FrmOwn
                     End If
                     If SysVar.TOwnerTable.Find("OWNID:" & PrepareStr(cString.ToString), "OWNER_OWNID", False, False) Then
                         ' The record is deleted only while this user holds its lock. Post commits
-                        ' the delete, then the lock is released by row id.
+                        ' the delete, then the lock is released by the deleted row's id.
                         If LockRecord(SysVar.TOwnerTable, "Truck Owner Record") Then
+                            Dim nLockRowId As Long = SysVar.TOwnerTable.CurrentRow.RowId
                             SysVar.TOwnerTable.Delete()
                             SysVar.TOwnerTable.Post()
-                            SysVar.TOwnerTable.Unlock(SysVar.TOwnerTable.CurrentRow.RowId)
+                            SysVar.TOwnerTable.Unlock(nLockRowId)
                             iSeek = True
                         Else
                             MsgBox("Truck Owner Record Locked by Another User. Cannot Delete!", MsgBoxStyle.Critical, "Delete Truck Owner Record")
