@@ -22,8 +22,8 @@ Public Class FrmPaidList
         lFDate = SysFunc.RetDBDateFormat(CDate(C1DFromDate.Value))
         lTDate = SysFunc.RetDBDateFormatTime(CDate(C1DToDate.Value))
 
-        ' Only a successful fill and bind clears lRetry. Any exception shows the message and runs
-        ' the same query again.
+        ' A successful fill and bind, or Cancel, clears lRetry. Any exception shows the message and
+        ' runs the same query again if the user chooses Retry.
         While lRetry = True
             Try
                 'Get data from database into dataadapters 
@@ -37,9 +37,14 @@ Public Class FrmPaidList
                 ' order returned by SELECT *.
                 DbGPayList.SetDataBinding(ds, "DRPAYHEAD", True)
                 lRetry = False
-                Sql.Dispose()
             Catch ex As Exception
-                MsgBox(ex.Message & " " & ex.StackTrace, MsgBoxStyle.Critical, "Payment Database Connection - SQL Error")
+                lRetry = (MsgBox(ex.Message & " " & ex.StackTrace, MsgBoxStyle.Critical Or MsgBoxStyle.RetryCancel, "Payment Database Connection - SQL Error") = MsgBoxResult.Retry)
+            Finally
+                If Sql IsNot Nothing Then
+                    If Sql.SelectCommand IsNot Nothing Then Sql.SelectCommand.Dispose()
+                    Sql.Dispose()
+                    Sql = Nothing
+                End If
             End Try
         End While
 
@@ -67,7 +72,7 @@ Public Class FrmPaidList
 
     Private Sub FrmPaidList_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
 
-        If e.KeyCode = Keys.Enter Then
+        If e.KeyCode = Keys.Enter AndAlso Not DbGPayList.ContainsFocus Then
             e.Handled = True
             SendKeys.Send("{Tab}")
         End If
