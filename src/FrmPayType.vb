@@ -5,12 +5,12 @@ Public Class FrmPayType
     Private Sub OpenDatabases()
         Dim MRetry As Boolean = True
 
-        ' This retries until the fill and binding succeed. Each failure shows the error and tries
-        ' again, with no other way out of the loop.
+        ' This retries until the fill and binding succeed. Each failure shows the error and asks
+        ' whether to try again; Cancel leaves the loop.
         Do While MRetry = True
+            Dim SelCmd As New VistaDB.Provider.VistaDBCommand("SELECT * FROM PAYTYPE ORDER BY PAYTYPE", SysVar.TCon)
+            Dim DataAdp As New VistaDB.Provider.VistaDBDataAdapter With {.SelectCommand = SelCmd}
             Try
-                Dim SelCmd As New VistaDB.Provider.VistaDBCommand("SELECT * FROM PAYTYPE ORDER BY PAYTYPE", SysVar.TCon)
-                Dim DataAdp As New VistaDB.Provider.VistaDBDataAdapter With {.SelectCommand = SelCmd}
                 Dim MDtSet As New DataSet
 
                 DataAdp.Fill(MDtSet, "PAYTYPE")
@@ -21,11 +21,12 @@ Public Class FrmPayType
 
                 MRetry = False
 
-                DataAdp.Dispose()
-
             Catch ex As Exception
-                MsgBox(ex.Message, MsgBoxStyle.Critical, "Payment Type Database Connection - SQL Error")
+                MRetry = (MsgBox(ex.Message, MsgBoxStyle.Critical Or MsgBoxStyle.RetryCancel, "Payment Type Database Connection - SQL Error") = MsgBoxResult.Retry)
 
+            Finally
+                SelCmd.Dispose()
+                DataAdp.Dispose()
             End Try
         Loop
 
@@ -166,9 +167,10 @@ Public Class FrmPayType
                 ' The record must be locked before Delete and Post, so a record another user holds
                 ' is never removed.
                 If DBFOpen.LockRecord(SysVar.TPayTypeTable, "Payment Type Record") = True Then
+                    Dim MRowId As Long = SysVar.TPayTypeTable.CurrentRow.RowId
                     SysVar.TPayTypeTable.Delete()
                     SysVar.TPayTypeTable.Post()
-                    SysVar.TPayTypeTable.Unlock(SysVar.TPayTypeTable.CurrentRow.RowId)
+                    SysVar.TPayTypeTable.Unlock(MRowId)
                     MDelSuccess = True
 
                 Else
