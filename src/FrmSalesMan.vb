@@ -19,10 +19,10 @@ Public Class FrmSalesMan
         Dim dsSalesMan As DataSet
 
         cSQLFlds = "SALESID, LASTNAME, FIRSTNAME, ADDR1, CITY, PHONE"
-        cSchfld = cSearch.ToString.Trim.ToUpper
-        ' bLoop is cleared only after the fill and binding succeed; any exception shows its
-        ' message and the query runs again.
+        ' bLoop is cleared after the fill and binding succeed; any exception shows its
+        ' message, and Retry runs the query again while Cancel clears bLoop.
         While bLoop
+            cSchfld = cSearch.ToString.Trim.ToUpper
             Try                
                 Dim oAdapt As New VistaDB.Provider.VistaDBDataAdapter    'get records from salesman table
                 If cSchfld.ToString.Trim.Length > 0 Then
@@ -52,7 +52,7 @@ Public Class FrmSalesMan
                 oAdapt.Dispose()
 
             Catch ex As Exception
-                MsgBox(ex.Message, MsgBoxStyle.Critical, "Salesman Database Connection - SQL Error")
+                If MsgBox(ex.Message, MsgBoxStyle.RetryCancel Or MsgBoxStyle.Critical, "Salesman Database Connection - SQL Error") = MsgBoxResult.Cancel Then bLoop = False
             End Try
         End While
         bLoop = False
@@ -86,8 +86,9 @@ Public Class FrmSalesMan
         GC.Collect()
     End Sub
     Private Sub FrmSalesMan_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
-        ' Enter moves to the next control; this relies on KeyPreview being set on the form.
-        If (e.KeyCode = Keys.Enter) Then
+        ' Enter moves to the next control, except in the grid; this relies on KeyPreview being set
+        ' on the form.
+        If (e.KeyCode = Keys.Enter) AndAlso Not DbGSM.ContainsFocus Then
             e.Handled = True
             SendKeys.Send("{Tab}")
         End If
@@ -158,10 +159,11 @@ Public Class FrmSalesMan
                         ' The row is deleted only if the lock is obtained; the unlock runs after
                         ' Post.
                         If LockRecord(TSalesManTable, "Salesman Record") Then
+                            Dim nLockRowId As Long = TSalesManTable.CurrentRow.RowId
                             TSalesManTable.Delete()
                             TSalesManTable.Post()
                             lDeleted = True
-                            TSalesManTable.Unlock(TSalesManTable.CurrentRow.RowId)
+                            TSalesManTable.Unlock(nLockRowId)
                         Else
                             MsgBox("Salesman Record locked by another user. Cannot Delete!", CType(MsgBoxStyle.OkOnly + MsgBoxStyle.Critical, MsgBoxStyle), "Delete Salesman Record")
                         End If
