@@ -14,17 +14,17 @@ Public Class FrmTerminal
 
         ' A single space, as the callers pass, trims to empty and loads every code.
         cSrch = cSearch.ToString.Trim.ToUpper
-        ' Runs until a fill succeeds. After each error message it retries, so the method only
-        ' returns once the grid is bound to fresh data.
+        ' Runs until a fill succeeds. After an error message Retry runs the query again, while
+        ' Cancel stops and leaves the grid as it was.
         Do While lProcessing = True
             Try
                 mDataAdapter = New VistaDBDataAdapter
+                ds = New DataSet
 
                 If cSrch.ToString.Trim.Length > 0 Then
                     ' Prefix match: "AB" becomes "AB%", which finds AB01 and ABX but not XAB.
-                    cSrch = cSrch.ToString.Trim & "%"
                     mDataAdapter.SelectCommand = New VistaDBCommand("SELECT * FROM TERMINAL WHERE DOCKCODE Like @DockCode ORDER BY DOCKCODE", SysVar.TCon)
-                    mDataAdapter.SelectCommand.Parameters.AddWithValue("@DockCode", cSrch.ToString)
+                    mDataAdapter.SelectCommand.Parameters.AddWithValue("@DockCode", cSrch.ToString & "%")
                 Else
                     mDataAdapter.SelectCommand = New VistaDBCommand("SELECT * FROM TERMINAL ORDER BY DOCKCODE", SysVar.TCon)
                 End If
@@ -34,7 +34,8 @@ Public Class FrmTerminal
                 lProcessing = False
                 mDataAdapter.Dispose()
             Catch exc As Exception
-                MsgBox(exc.Message, MsgBoxStyle.Critical, "Terminal Dock Code Database Connection - SQL Error")
+                If mDataAdapter IsNot Nothing Then mDataAdapter.Dispose()
+                If MsgBox(exc.Message, MsgBoxStyle.RetryCancel Or MsgBoxStyle.Critical, "Terminal Dock Code Database Connection - SQL Error") = MsgBoxResult.Cancel Then lProcessing = False
             End Try
         Loop
         cSrch = Nothing
@@ -58,7 +59,7 @@ Public Class FrmTerminal
     Private Sub FrmTerminal_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         ' With KeyPreview on, Enter moves focus like Tab. Leaving the search box then triggers its
         ' Validating search.
-        If e.KeyCode = Keys.Enter Then
+        If e.KeyCode = Keys.Enter AndAlso Not DbGTerm.ContainsFocus Then
             e.Handled = True
             SendKeys.Send("{Tab}")
         End If
@@ -143,9 +144,10 @@ Public Class FrmTerminal
                         ' The row must be locked before Delete and Post, and it is unlocked
                         ' afterwards. If another user holds the lock, nothing is deleted.
                         If DBFOpen.LockRecord(SysVar.TTerminalTable, "Terminal Dock Record") = True Then
+                            Dim nRowId As Long = SysVar.TTerminalTable.CurrentRow.RowId
                             SysVar.TTerminalTable.Delete()
                             SysVar.TTerminalTable.Post()
-                            SysVar.TTerminalTable.Unlock(SysVar.TTerminalTable.CurrentRow.RowId)
+                            SysVar.TTerminalTable.Unlock(nRowId)
                             lDel = True
                         Else
                             MsgBox("Terminal Dock Code Record Locked by Another User. Cannot Delete!", MsgBoxStyle.Critical, "Delete Terminal - Dock Code Record")
@@ -227,11 +229,12 @@ Public Class FrmTerminal
     ''' Scans the grid circularly, starting after the current row, for a row whose first column
     ''' matches cCode. If no row matches, the loop comes back round and the current row stays
     ''' selected. For example, with 5 rows and the current row 3, it checks rows 4, 0, 1 and 2, then
-    ''' stops at 3. It expects at least one row, because Mod by a zero count throws.
+    ''' stops at 3. With no rows it returns at once, because Mod by a zero count throws.
     ''' </summary>
     Private Sub HighlightRec(ByVal cCode As String)
         Dim iCnt As Integer, iRow As Integer, i As Integer
         iCnt = DbGTerm.Splits(0).Rows.Count 'Total Rows Count
+        If iCnt = 0 Then Exit Sub
         iRow = DbGTerm.Row 'Current Row
 
         i = (iRow + 1) Mod iCnt
