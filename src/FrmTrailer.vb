@@ -25,24 +25,23 @@ Public Class FrmTrailer
         Dim lSet As Boolean = False
 
         cSearchStr = cSearch.ToString.Trim.ToUpper
-        ' The loop ends only after a successful fill. Each failure shows the error and runs the
-        ' same query again, so this never returns without a bound grid.
+        ' The loop ends after a successful fill. A failure shows the error; Retry runs the same
+        ' query again and Cancel leaves the grid bound as it was before.
         While lRetry
+            Dim ODA As New VistaDB.Provider.VistaDBDataAdapter
             Try
-                Dim ODA As New VistaDB.Provider.VistaDBDataAdapter
                 ' Callers pass " " to mean no filter. It trims to empty and falls through to the
                 ' full list ordered by UNITNO.
                 If cSearchStr.ToString.Trim.Length > 0 Then
                     ' A trailing % makes this a prefix match: "AB" becomes "AB%" and finds every
                     ' unit or VIN starting with AB.
-                    cSearchStr = cSearchStr.ToString.Trim & "%"
                     If cWhich = "UNIT" Then
-                        ODA.SelectCommand = New VistaDB.Provider.VistaDBCommand("SELECT * FROM Trailer Where UNITNO Like " & PrepareStr(cSearchStr) & " ORDER BY UNITNO", TCon)
+                        ODA.SelectCommand = New VistaDB.Provider.VistaDBCommand("SELECT * FROM Trailer Where UNITNO Like " & PrepareStr(cSearchStr & "%") & " ORDER BY UNITNO", TCon)
                         lSet = True
                     Else
                         ' The search text is already upper-cased, so only the VIN column is
                         ' wrapped in Upper. The unit number column is compared as stored.
-                        ODA.SelectCommand = New VistaDB.Provider.VistaDBCommand("SELECT * FROM Trailer Where Upper(VIN) Like " & PrepareStr(cSearchStr) & " ORDER BY VIN", TCon)
+                        ODA.SelectCommand = New VistaDB.Provider.VistaDBCommand("SELECT * FROM Trailer Where Upper(VIN) Like " & PrepareStr(cSearchStr & "%") & " ORDER BY VIN", TCon)
                         lSet = True
                     End If
                 Else
@@ -57,9 +56,11 @@ Public Class FrmTrailer
                 ODA.Fill(DS, "TRAILER")
                 DbGTrailer.SetDataBinding(DS, "TRAILER", True)
                 lRetry = False
-                ODA.Dispose()
             Catch ex As Exception
-                MsgBox(ex.Message, MsgBoxStyle.Critical, "Trailer Database Connection - SQL Error")
+                If MsgBox(ex.Message, MsgBoxStyle.RetryCancel Or MsgBoxStyle.Critical, "Trailer Database Connection - SQL Error") = MsgBoxResult.Cancel Then lRetry = False
+            Finally
+                If ODA.SelectCommand IsNot Nothing Then ODA.SelectCommand.Dispose()
+                ODA.Dispose()
             End Try
         End While
         lRetry = False
@@ -155,12 +156,13 @@ Public Class FrmTrailer
                     ' If the unit is not found, nothing is deleted and no message is shown.
                     If TTrailerTable.Find("UNITNO:" & PrepareStr(cTrailerUnit.ToString), "TRAILER_UNITNO", False, False) Then
                         If LockRecord(TTrailerTable, "Trailer Record") Then
+                            Dim nRowId As Long = TTrailerTable.CurrentRow.RowId
                             TTrailerTable.Delete()
                             TTrailerTable.Post()
                             lDelete = True
-                            ' Unlock runs only after Delete and Post, while the deleted row is
-                            ' still the current one.
-                            TTrailerTable.Unlock(TTrailerTable.CurrentRow.RowId)
+                            ' Unlock runs after Delete and Post, by the row id saved before the
+                            ' delete.
+                            TTrailerTable.Unlock(nRowId)
                         Else
                             MsgBox("Trailer Record Locked by Another User. CANNOT DELETE!", MsgBoxStyle.Critical, "Delete Trailer Record")
                         End If
@@ -202,8 +204,8 @@ Public Class FrmTrailer
     End Sub
 
     Private Sub FrmTrailer_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
-        ' KeyPreview is on, so Enter in any control moves focus as Tab does.
-        If e.KeyCode = Keys.Enter Then
+        ' KeyPreview is on, so Enter in any control but the grid moves focus as Tab does.
+        If e.KeyCode = Keys.Enter AndAlso Not DbGTrailer.ContainsFocus Then
             e.Handled = True
             SendKeys.Send("{Tab}")
         End If
@@ -332,12 +334,13 @@ Public Class FrmTrailer
     Private Sub HighlightRec(ByVal cCode As String)
         'Move The Row Pointer
         Dim nTotRows As Integer = DbGTrailer.Splits(0).Rows.Count
+        If nTotRows = 0 Then Exit Sub
 
         Dim nNewRow As Integer = DbGTrailer.Row
         ' The search walks the grid in a circle, starting at the row after the current one and
         ' wrapping with Mod. With 5 rows and current row 3 it checks 4, 0, 1 and 2, then stops
-        ' back at 3. If no row matches, the current row stays selected. It needs at least one row,
-        ' because Mod by a zero row count throws.
+        ' back at 3. If no row matches, the current row stays selected. With no rows it has
+        ' returned above, because Mod by a zero row count throws.
         Dim nNewBook As Integer = (nNewRow + 1) Mod nTotRows
         Dim cCodeTest As String
 
