@@ -111,7 +111,7 @@ Public Class ImpCust
             ' Column 0 is left alone, and columns from 1 onward get spreadsheet-style letters. For
             ' example, cc = 1 gives "A" and cc = 3 gives "C".
             For cc = 1 To C1FCNExcel.Cols.Count - 1
-                C1FCNExcel.Cols.Item(cc).Caption = Chr((64 + cc))
+                C1FCNExcel.Cols.Item(cc).Caption = ColCaption(cc)
             Next
             cc = 0
 
@@ -120,6 +120,15 @@ Public Class ImpCust
         End Try
         Cursor.Current = System.Windows.Forms.Cursors.Default
     End Sub 'BtnLoad_Click
+
+    Private Function ColCaption(ByVal n As Integer) As String
+        Dim s As String = ""
+        Do While n > 0
+            s = Chr(65 + (n - 1) Mod 26) & s
+            n = (n - 1) \ 26
+        Loop
+        Return s
+    End Function 'ColCaption
 
     Private Sub C1FCNExcel_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles C1FCNExcel.KeyDown
         If e.KeyCode = Keys.F2 Then
