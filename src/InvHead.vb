@@ -12,6 +12,11 @@ Public Class InvHead
     Dim nDueDays As Long
     Dim cLastCust As String
     Dim cMode As String
+    ''' <summary>
+    ''' The customer code last loaded or validated; the customer's tax flag is taken only when
+    ''' another code is entered.
+    ''' </summary>
+    Dim cInvCust As String = ""
 
     Public Sub New()
         MyBase.New()
@@ -90,6 +95,8 @@ Public Class InvHead
             ' stays editable.
             If SysVar.TInvoiceTable.Find("INVOICE:" & nInvNum, "INVOICE_INVOICE", False, False) Then
                 txtCust_Code.Text = DBFOpen.GetStrData(SysVar.TInvoiceTable, "Cust_Code").ToString.Trim
+                cInvCust = txtCust_Code.Text
+                txtRemarks.Text = DBFOpen.GetStrData(SysVar.TInvoiceTable, "Remarks").ToString.Trim
                 txtSalesId.Text = DBFOpen.GetStrData(SysVar.TInvoiceTable, "SalesId").ToString.Trim
 
                 If SysVar.TInvoiceTable.Get("InvDate").IsNull Then
@@ -141,7 +148,7 @@ Public Class InvHead
                     lblFax.Text = SysFunc.ReturnPhoneFormat((DBFOpen.GetStrData(SysVar.TCustomerTable, "Fax").ToString))
                     lblContact.Text = DBFOpen.GetStrData(SysVar.TCustomerTable, "Contact").ToString.Trim
                     lblCountry.Text = DBFOpen.GetStrData(SysVar.TCustomerTable, "Country").ToString.Trim
-                    ChkGstYn.Checked = DBFOpen.GetBooleanData(SysVar.TCustomerTable, "Gst")
+                    ChkGstYn.Checked = DBFOpen.GetBooleanData(SysVar.TInvoiceTable, "GSTYN")
                     ' nDueDays is loaded here, but the stored due date is shown unchanged. It is
                     ' only recalculated when a date or the customer is validated.
                     nDueDays = DBFOpen.GetInt64Data(SysVar.TCustomerTable, "Days")
@@ -415,7 +422,8 @@ Public Class InvHead
                 lblFax.Text = SysFunc.ReturnPhoneFormat((DBFOpen.GetStrData(SysVar.TCustomerTable, "Fax").ToString))
                 lblContact.Text = DBFOpen.GetStrData(SysVar.TCustomerTable, "Contact").ToString.Trim
                 lblCountry.Text = DBFOpen.GetStrData(SysVar.TCustomerTable, "Country").ToString.Trim
-                ChkGstYn.Checked = DBFOpen.GetBooleanData(SysVar.TCustomerTable, "Gst")
+                If cCustCode.Trim <> cInvCust Then ChkGstYn.Checked = DBFOpen.GetBooleanData(SysVar.TCustomerTable, "Gst")
+                cInvCust = cCustCode.Trim
                 ' The customer's salesman replaces whatever was typed in txtSalesId.
                 txtSalesId.Text = DBFOpen.GetStrData(SysVar.TCustomerTable, "SalesId").ToString.Trim
 
