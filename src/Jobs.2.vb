@@ -36,6 +36,17 @@ Partial Public Class Jobs
                 lblPhone.Text = SysFunc.ReturnPhoneFormat(DBFOpen.GetStrData(SysVar.TCustomerTable, "Phone").ToString())
                 lblFax.Text = SysFunc.ReturnPhoneFormat(DBFOpen.GetStrData(SysVar.TCustomerTable, "Fax").ToString())
                 lblContact.Text = DBFOpen.GetStrData(SysVar.TCustomerTable, "Contact").ToString().Trim()
+            Else
+                lblCust_Code.Text = ""
+                lblCompany.Text = ""
+                lblAddr1.Text = ""
+                lblAddr2.Text = ""
+                lblCity.Text = ""
+                lblProvince.Text = ""
+                lblPostalCode.Text = ""
+                lblPhone.Text = ""
+                lblFax.Text = ""
+                lblContact.Text = ""
             End If
             If DBFOpen.GetStrData(SysVar.TJobNoTable, "UserId").ToString.Trim.Length > 0 Then
                 lblChg.Text = lblChg.Text.ToString.Trim + "  " + DBFOpen.GetStrData(SysVar.TJobNoTable, "UserId").ToString.Trim
@@ -435,13 +446,13 @@ Partial Public Class Jobs
                         ' Post comes before Unlock, which releases the current row by its RowId.
                         SysVar.TJobNoTable.Post()
                         SysVar.TJobNoTable.Unlock(SysVar.TJobNoTable.CurrentRow.RowId)
+                        ' No reload follows, because the Complete flag is not among the fields
+                        ' this screen shows.
+                        MsgBox("Container Marked as In-Complete - In Dispatch", vbInformation, "Dispatch Status")
                     End If
                 End If
             End If
             cJob = Nothing
-            ' No reload follows, because the Complete flag is not among the fields this screen
-            ' shows.
-            MsgBox("Container Marked as In-Complete - In Dispatch", vbInformation, "Dispatch Status")
         End If
     End Sub
 End Class
