@@ -17,7 +17,9 @@ Public Class Logo
         SysVar.TSysValueTable.GetToFile("Logo", SysFunc.ReturnUserDataPath.ToString + "Logo.Bmp")
         Dim file As New System.IO.FileStream(lPath.ToString + "Logo.Bmp", IO.FileMode.Open, System.IO.FileAccess.Read)
 
-        PBLogo.Image = System.Drawing.Image.FromStream(file)
+        Using lImg As System.Drawing.Image = System.Drawing.Image.FromStream(file)
+            PBLogo.Image = New System.Drawing.Bitmap(lImg)
+        End Using
         file.Close()
         file = Nothing
 
@@ -53,20 +55,25 @@ Public Class Logo
                 If (.ShowDialog() = DialogResult.OK) Then
                     ' Stores the filename in a variable
                     Dim fName As String = .FileName
-                    txtFileName.Text = fName.ToString
 
                     ' Loads the picture box
                     Dim file As New System.IO.FileStream(fName.ToString, IO.FileMode.Open, System.IO.FileAccess.Read)
-                    PBLogo.Image = System.Drawing.Image.FromStream(file)
-                    file.Close()
+                    Try
+                        Using lImg As System.Drawing.Image = System.Drawing.Image.FromStream(file)
+                            PBLogo.Image = New System.Drawing.Bitmap(lImg)
+                        End Using
+                    Finally
+                        file.Close()
+                    End Try
+                    txtFileName.Text = fName.ToString
 
                     PBLogo.Show()
                 End If
 
             End With
         Catch ex As Exception
-            ' An unreadable image is reported here; the preview keeps its previous picture, but
-            ' the file name box already shows the new name.
+            ' An unreadable image is reported here; the preview keeps its previous picture, and
+            ' the file name box keeps its previous name.
             MessageBox.Show(ex.Message, Me.Text)
         End Try
 
@@ -94,9 +101,12 @@ Public Class Logo
             If DBFOpen.LockRecord(SysVar.TSysValueTable, "Logo Record") = True Then
 
                 ' save the bitmap file to sysvaltable
-                SysVar.TSysValueTable.PutFromFile("Logo", lBitmapFile.ToString)
-                SysVar.TSysValueTable.Post()
-                SysVar.TSysValueTable.Unlock(SysVar.TSysValueTable.CurrentRow.RowId)
+                Try
+                    SysVar.TSysValueTable.PutFromFile("Logo", lBitmapFile.ToString)
+                    SysVar.TSysValueTable.Post()
+                Finally
+                    SysVar.TSysValueTable.Unlock(SysVar.TSysValueTable.CurrentRow.RowId)
+                End Try
 
             End If
 
