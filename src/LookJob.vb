@@ -26,10 +26,11 @@ Public Class LookJob
         ' afterwards; trimming again on each reload keeps that padding out of the query.
         cCustStr = cCustId.ToString.Trim.ToUpper
         cCustId = SysFunc.FillFieldSpace(cCustId.ToString, 20)
-        ' Repeats until one fill succeeds; each error shows its message and the query runs again.
+        ' Repeats until one fill succeeds or the error box is cancelled; each error shows its
+        ' message and offers to run the query again.
         Do While bRetry
+            Dim TsY As New VistaDBDataAdapter
             Try
-                Dim TsY As New VistaDBDataAdapter
                 ' The status literal carries trailing spaces to length 8, so only that exact
                 ' padded value matches.
                 TsY.SelectCommand = New VistaDBCommand("SELECT " & cSql.ToString & " " & _
@@ -45,9 +46,11 @@ Public Class LookJob
                 TsY.Fill(objDs, "JOBNO")
                 DbGJob.SetDataBinding(objDs, "JOBNO", True)
                 bRetry = False
-                TsY.Dispose()
             Catch ex As Exception
-                MsgBox(ex.Message, 16, "Job Database Connection - SQL Error")
+                If MsgBox(ex.Message, MsgBoxStyle.RetryCancel Or MsgBoxStyle.Critical, "Job Database Connection - SQL Error") <> MsgBoxResult.Retry Then bRetry = False
+            Finally
+                If TsY.SelectCommand IsNot Nothing Then TsY.SelectCommand.Dispose()
+                TsY.Dispose()
             End Try
         Loop
         cCustStr = Nothing
@@ -64,7 +67,7 @@ Public Class LookJob
     End Sub
 
     Private Sub LookJob_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
-        If e.KeyCode = Keys.Enter Then
+        If e.KeyCode = Keys.Enter AndAlso Not DbGJob.ContainsFocus Then
             e.Handled = True
             SendKeys.Send("{Tab}")
         End If
@@ -132,11 +135,10 @@ Public Class LookJob
 
     Private Sub btnSelect_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSelect.Click
         If DbGJob.Bookmark >= 0 Then
-            ' With no current row, iStrData keeps whatever it held, yet the dialog still returns
-            ' OK.
+            ' With no current row, nothing is chosen and the dialog stays open.
             SysVar.iStrData = DbGJob(DbGJob.Bookmark, 0).ToString.ToString.Trim
+            Me.DialogResult = Windows.Forms.DialogResult.OK
         End If
-        Me.DialogResult = Windows.Forms.DialogResult.OK
     End Sub
 
     Private Sub DbGJob_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles DbGJob.DoubleClick
@@ -167,6 +169,7 @@ Public Class LookJob
         Dim iLastRec, iFirstRec As Integer
         Dim i As Integer
         iLastRec = DbGJob.Splits(0).Rows.Count
+        If iLastRec = 0 Then Exit Sub
         iFirstRec = DbGJob.Row
         ' The search starts one row past the current row and wraps with Mod, so with 5 rows and
         ' current row 3 it checks 4, 0, 1, 2 and stops on reaching 3 again; when nothing matches,
