@@ -19,17 +19,16 @@ Public Class LookLD
 
         cTemp = cSearch.ToString.Trim.ToUpper
 
-        ' The query is retried after every error message; only a successful fill ends the loop.
+        ' The query is retried after an error message until it succeeds or Cancel is chosen.
         While bSuccess
+            Dim sqlDataAdapter1 As New VistaDB.Provider.VistaDBDataAdapter
             Try
-                Dim sqlDataAdapter1 As New VistaDB.Provider.VistaDBDataAdapter
                 ' A blank or all-space search lists every record, which is how View All works.
                 If cTemp.ToString.Trim.Length > 0 Then
                     ' The trailing % turns the text into a prefix match. With NAME upper-cased
                     ' too, "acme" becomes "ACME%" and matches "Acme Freight".
-                    cTemp = cTemp.ToString.Trim + "%"
                     Dim cmdSelect As New VistaDBCommand("SELECT " + sTemp + " FROM ADDR Where Upper(NAME) Like @NAME ORDER BY NAME", TCon)
-                    cmdSelect.Parameters.AddWithValue("@NAME", cTemp.ToString)
+                    cmdSelect.Parameters.AddWithValue("@NAME", cTemp.ToString + "%")
                     sqlDataAdapter1.SelectCommand = cmdSelect
                 Else
                     sqlDataAdapter1.SelectCommand = New VistaDBCommand("SELECT " + sTemp + " FROM ADDR ORDER BY NAME", TCon)
@@ -39,10 +38,14 @@ Public Class LookLD
                 DbGLD.SetDataBinding(dataSet1, "ADDR", True)
 
                 bSuccess = False
-                sqlDataAdapter1.Dispose()
 
             Catch ex As Exception
-                MsgBox(ex.Message, MsgBoxStyle.Critical, "Load/Drop Address List Database Connection - SQL Error")
+                If MsgBox(ex.Message, MsgBoxStyle.Critical Or MsgBoxStyle.RetryCancel, "Load/Drop Address List Database Connection - SQL Error") = MsgBoxResult.Cancel Then
+                    bSuccess = False
+                End If
+            Finally
+                If sqlDataAdapter1.SelectCommand IsNot Nothing Then sqlDataAdapter1.SelectCommand.Dispose()
+                sqlDataAdapter1.Dispose()
             End Try
         End While
 
@@ -71,6 +74,7 @@ Public Class LookLD
     Private Sub LookLD_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         Select Case e.KeyCode
             Case Keys.Enter
+                If DbGLD.ContainsFocus Then Exit Sub
                 e.Handled = True
                 SendKeys.Send("{Tab}")
         End Select
@@ -101,13 +105,14 @@ Public Class LookLD
         DialogResult = Windows.Forms.DialogResult.No
     End Sub
     Private Sub btnSelect_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSelect.Click
-        ' Bookmark is negative when no row is current, and iStrData is then left as it was.
+        ' Bookmark is negative when no row is current; nothing is selected then and the form
+        ' stays open.
         If DbGLD.Bookmark >= 0 Then
             ' Column 6 is LDID, the last field in the select list. Reordering that list changes
             ' which value is returned.
             iStrData = Str(CLng(DbGLD(DbGLD.Bookmark, 6))).ToString.Trim
+            DialogResult = Windows.Forms.DialogResult.OK
         End If
-        DialogResult = Windows.Forms.DialogResult.OK
     End Sub
 
     Private Sub DbGLD_ColMove(ByVal sender As System.Object, ByVal e As C1.Win.C1TrueDBGrid.ColMoveEventArgs) Handles DbGLD.ColMove
