@@ -24,33 +24,32 @@ Public Class LookOe
         cSrchStr = cSearch.ToString().Trim().ToUpper
 
         ' Each pass builds the query and binds the grid; when anything throws, the message is
-        ' shown and the whole step runs again, so the loop ends only after a fill succeeds.
+        ' shown and the user may run the whole step again or cancel it.
         While lTryAgain
+            Dim InvcAdapter As New VistaDBDataAdapter()
             Try
-                Dim InvcAdapter As New VistaDBDataAdapter()
                 If cSrchStr.ToString.Trim.Length > 0 Then
                     ' The trailing "%" makes this a prefix match, so "AB1" finds "AB100"; the text
                     ' goes in as a parameter, not spliced into the SQL.
-                    cSrchStr = cSrchStr.ToString().Trim() + "%"
                     ' Only UNITNO is compared as stored; VIN and SIXID are uppercased on both
                     ' sides.
                     If cWhich = "UNIT" Then
                         InvcAdapter.SelectCommand = New VistaDBCommand("SELECT * FROM OTHEREQ Where UNITNO Like @cSrchStr" _
                                             + " ORDER BY UNITNO", TCon)
-                        InvcAdapter.SelectCommand.Parameters.AddWithValue("@cSrchStr", cSrchStr)
+                        InvcAdapter.SelectCommand.Parameters.AddWithValue("@cSrchStr", cSrchStr + "%")
                         lFound = True
                     End If
                     If cWhich = "VIN" Then
                         InvcAdapter.SelectCommand = New VistaDBCommand("SELECT * FROM OtherEq Where Upper(VIN) Like @cSrchStr" _
                                            + " ORDER BY VIN", TCon)
-                        InvcAdapter.SelectCommand.Parameters.AddWithValue("@cSrchStr", cSrchStr)
+                        InvcAdapter.SelectCommand.Parameters.AddWithValue("@cSrchStr", cSrchStr + "%")
                         lFound = True
                     End If
                     ' Six-digit matches are ordered by VIN, not by SIXID.
                     If cWhich = "SIXID" Then
                         InvcAdapter.SelectCommand = New VistaDBCommand("SELECT * FROM OtherEq Where Upper(SIXID) Like @cSrchStr" _
                                            + " ORDER BY VIN", TCon)
-                        InvcAdapter.SelectCommand.Parameters.AddWithValue("@cSrchStr", cSrchStr)
+                        InvcAdapter.SelectCommand.Parameters.AddWithValue("@cSrchStr", cSrchStr + "%")
                         lFound = True
                     End If
                 Else
@@ -67,10 +66,12 @@ Public Class LookOe
                 'load the data into e DataView
                 DbGOEq.SetDataBinding(InvcDataSet, "OTHEREQ", True)
                 lTryAgain = False
-                InvcAdapter.Dispose()
 
             Catch ex As Exception
-                MsgBox(ex.Message, MsgBoxStyle.Critical, "Truck Database Connection - SQL Error")
+                lTryAgain = (MsgBox(ex.Message, MsgBoxStyle.Critical Or MsgBoxStyle.RetryCancel, "Truck Database Connection - SQL Error") = MsgBoxResult.Retry)
+            Finally
+                If InvcAdapter.SelectCommand IsNot Nothing Then InvcAdapter.SelectCommand.Dispose()
+                InvcAdapter.Dispose()
             End Try
         End While
 
@@ -90,7 +91,7 @@ Public Class LookOe
     End Sub
 
     Private Sub LookOe_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
-        If e.KeyCode = Keys.Enter Then
+        If e.KeyCode = Keys.Enter AndAlso Not DbGOEq.ContainsFocus Then
             e.Handled = True
             ' Enter acts like Tab, so leaving a search box raises its Validating handler, which
             ' runs the search.
@@ -170,11 +171,11 @@ Public Class LookOe
     End Sub
 
     Private Sub btnSelect_Click(sender As Object, e As System.EventArgs) Handles btnSelect.Click
-        ' With no current row the dialog still returns OK and iStrData keeps its previous value.
+        ' With no current row nothing is selected and the dialog stays open.
         If DbGOEq.Bookmark >= 0 Then
             iStrData = ((DbGOEq(DbGOEq.Bookmark, 0).ToString()).ToString()).Trim()
+            DialogResult = DialogResult.OK
         End If
-        DialogResult = DialogResult.OK
     End Sub
 
     Private Sub txtSchId_Validating(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles txtSchId.Validating
