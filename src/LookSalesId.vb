@@ -33,15 +33,15 @@ Public Class LookSalesId
         Dim cString As String
         Dim cStrDisp As String
         cStrDisp = "SALESID, LASTNAME, FIRSTNAME, ADDR1, CITY, PHONE"
-        ' The search text is trimmed and uppercased, and a blank or all-space value lists every
-        ' salesman.
-        cString = cSearch.ToString.Trim.ToUpper
-        ' The query is run again after each error message; the loop ends only once Fill and the
-        ' grid binding both succeed.
+        ' The query is run again after each error message when Retry is chosen; the loop ends once
+        ' Fill and the grid binding both succeed or Cancel is chosen.
         While formOK = True
+            ' The search text is trimmed and uppercased, and a blank or all-space value lists every
+            ' salesman.
+            cString = cSearch.ToString.Trim.ToUpper
+            Dim DataAdapter As New VistaDBDataAdapter
             Try
                 Dim DataSet As New DataSet
-                Dim DataAdapter As New VistaDBDataAdapter
 
                 If cString.ToString.Trim.Length > 0 Then
                     ' Prefix match: "AB" becomes "AB%", which lists every code starting with AB.
@@ -61,9 +61,15 @@ Public Class LookSalesId
                 DataAdapter.Fill(DataSet, "SALESMAN")
                 DbGSM.SetDataBinding(DataSet, "SALESMAN", True)
                 formOK = False
-                DataAdapter.Dispose()
             Catch ex As Exception
-                MsgBox(ex.Message, MsgBoxStyle.Critical, "Salesman Database Connection - SQL Error")
+                If MsgBox(ex.Message, MsgBoxStyle.RetryCancel Or MsgBoxStyle.Critical, "Salesman Database Connection - SQL Error") <> MsgBoxResult.Retry Then
+                    formOK = False
+                End If
+            Finally
+                If DataAdapter.SelectCommand IsNot Nothing Then
+                    DataAdapter.SelectCommand.Dispose()
+                End If
+                DataAdapter.Dispose()
             End Try
         End While
         formOK = Nothing
@@ -77,7 +83,7 @@ Public Class LookSalesId
         GC.Collect()
     End Sub
     Private Sub LookSalesId_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
-        If eventArgs.KeyCode = Keys.Enter Then
+        If eventArgs.KeyCode = Keys.Enter AndAlso Not DbGSM.ContainsFocus Then
             eventArgs.Handled = True
             SendKeys.Send("{Tab}")
         End If
@@ -121,11 +127,12 @@ Public Class LookSalesId
     End Sub
 
     Private Sub btnSelect_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles btnSelect.Click
+        ' With no current row, nothing is returned and the form stays open.
         If Not Me.DbGSM.Bookmark < 0 Then
             ' Column 0 is SALESID, the first column in the select list.
             SysVar.iStrData = DbGSM(Me.DbGSM.Bookmark, 0).ToString.ToString.Trim
+            DialogResult = System.Windows.Forms.DialogResult.OK
         End If
-        DialogResult = System.Windows.Forms.DialogResult.OK
     End Sub
     Private Sub btnEdit_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles btnEdit.Click
         Dim cCode As String = ""
