@@ -30,17 +30,17 @@ Public Class LookTerm
         Dim StrTemp As String = cSearch.ToString.Trim.ToUpper
 
         ' Repeats until the query fills and binds. Each failure shows the error, then runs the
-        ' same query again.
+        ' same query again if the user chooses Retry.
         Do While lRetry
+            Dim adapter As VistaDB.Provider.VistaDBDataAdapter = Nothing
 
             Try
-                Dim adapter As New VistaDB.Provider.VistaDBDataAdapter
+                adapter = New VistaDB.Provider.VistaDBDataAdapter
                 If StrTemp.ToString.Trim.Length > 0 Then
                     ' Prefix match: a search of "ab" becomes "AB%", listing codes starting with
                     ' AB.
-                    StrTemp = StrTemp.ToString.Trim & "%"
                     adapter.SelectCommand = New VistaDB.Provider.VistaDBCommand("SELECT * FROM TERMINAL Where DOCKCODE Like @DockCode ORDER BY DOCKCODE", SysVar.TCon)
-                    adapter.SelectCommand.Parameters.AddWithValue("@DockCode", StrTemp.ToString)
+                    adapter.SelectCommand.Parameters.AddWithValue("@DockCode", StrTemp.ToString & "%")
                 Else
                     adapter.SelectCommand = New VistaDB.Provider.VistaDBCommand("SELECT * FROM TERMINAL ORDER BY DOCKCODE", SysVar.TCon)
                 End If
@@ -49,9 +49,13 @@ Public Class LookTerm
 
                 DbGTerm.SetDataBinding(cds, "TERMINAL", True)
                 lRetry = False
-                adapter.Dispose()
             Catch ex As Exception
-                MsgBox(ex.Message, MsgBoxStyle.Critical, "Terminal - Dock Code Database Connection - SQL Error")
+                lRetry = (MsgBox(ex.Message, MsgBoxStyle.Critical Or MsgBoxStyle.RetryCancel, "Terminal - Dock Code Database Connection - SQL Error") = MsgBoxResult.Retry)
+            Finally
+                If adapter IsNot Nothing Then
+                    If adapter.SelectCommand IsNot Nothing Then adapter.SelectCommand.Dispose()
+                    adapter.Dispose()
+                End If
             End Try
 
         Loop
@@ -105,12 +109,12 @@ Public Class LookTerm
 
     Private Sub btnSelect_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSelect.Click
 
-        ' With no current row the bookmark is negative. iStrData then keeps its earlier value, yet
-        ' OK is still returned.
+        ' With no current row the bookmark is negative. Nothing is selected then and the form
+        ' stays open.
         If DbGTerm.Bookmark >= 0 Then
             SysVar.iStrData = (DbGTerm.Item(DbGTerm.Bookmark, 0)).ToString.ToString.Trim
+            DialogResult = System.Windows.Forms.DialogResult.OK
         End If
-        DialogResult = System.Windows.Forms.DialogResult.OK
 
     End Sub
 
