@@ -18,10 +18,10 @@ Public Class LookTrOwn
         Dim bFlag As Boolean = True, strIn As String, cString As String
         Dim cFilefld As String, lFlag As Boolean = False
         cFilefld = "OWNID, NAME, ADDR1, CITY, PHONE, CONTACT, EMAIL"
-        strIn = cSearch.ToString.Trim.ToUpper
         ' The query is retried until Fill succeeds. Each failure shows the error and runs the same
-        ' query again, so the form cannot load until the database answers.
+        ' query again unless the user chooses Cancel, which stops retrying.
         While bFlag
+            strIn = cSearch.ToString.Trim.ToUpper
             Try
                 Dim da As New VistaDB.Provider.VistaDBDataAdapter
                 ' Blank or whitespace input, such as the " " from View All, lists every owner in
@@ -56,7 +56,9 @@ Public Class LookTrOwn
                 bFlag = False
                 da.Dispose()
             Catch ex As Exception
-                MsgBox(ex.Message, MsgBoxStyle.Critical, "Truck Owner Database Connection - SQL Error")
+                If MsgBox(ex.Message, MsgBoxStyle.Critical Or MsgBoxStyle.RetryCancel, "Truck Owner Database Connection - SQL Error") = MsgBoxResult.Cancel Then
+                    bFlag = False
+                End If
             End Try
         End While
         bFlag = False : strIn = Nothing : lFlag = False : cFilefld = Nothing
@@ -69,9 +71,9 @@ Public Class LookTrOwn
 
 
     Private Sub LookTrOwn_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
-        If e.KeyCode = Keys.Enter Then
-            ' Enter acts as Tab, and leaving a search box raises its Validating event, which runs
-            ' the search.
+        If e.KeyCode = Keys.Enter AndAlso Not DbgLkOwn.ContainsFocus Then
+            ' Outside the grid, Enter acts as Tab, and leaving a search box raises its Validating
+            ' event, which runs the search.
             e.Handled = True : SendKeys.Send("{Tab}")
         End If
     End Sub
@@ -132,10 +134,11 @@ Public Class LookTrOwn
     End Sub
 
     Private Sub btnSelect_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSelect.Click
-        ' With no current row, OK is still returned and iStrData keeps its previous value.
+        ' With no current row, no selection is returned and the form stays open.
         If DbgLkOwn.Bookmark >= 0 Then
             iStrData = DbgLkOwn(DbgLkOwn.Bookmark, 0).ToString.ToString.Trim
-        End If : Me.DialogResult = Windows.Forms.DialogResult.OK
+            Me.DialogResult = Windows.Forms.DialogResult.OK
+        End If
     End Sub
 
     Private Sub txtSchId_Validating(ByVal sender As System.Object, ByVal e As CancelEventArgs) Handles txtSchId.Validating
