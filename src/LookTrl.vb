@@ -26,29 +26,26 @@ Public Class LookTrl
         Dim cSearchData As String = cSearch.ToString.Trim.ToUpper
         Dim lRecFnd As Boolean = False
 
-        ' Retries until the fill succeeds; each failure shows the message and runs the query
-        ' again, so a lasting error keeps reprompting.
+        ' Retries until the fill succeeds or the user cancels; each failure shows the message and
+        ' offers to run the query again.
         While bContinue
+            Dim SqlDa As New VistaDB.Provider.VistaDBDataAdapter
             Try
-
-                Dim SqlDa As New VistaDB.Provider.VistaDBDataAdapter
 
                 If cSearchData.ToString.Trim.Length > 0 Then
 
                     ' Appending % makes this a prefix match, e.g. "AB12" becomes "AB12%" and
                     ' matches every value starting with AB12.
-                    cSearchData = cSearchData.ToString.Trim & "%"
-
                     If cWhich = "UNIT" Then
                         Dim SqlCmd As New VistaDB.Provider.VistaDBCommand("SELECT * FROM Trailer Where UNITNO Like @cSearch ORDER BY UNITNO", TCon)
-                        SqlCmd.Parameters.AddWithValue("@cSearch", cSearchData)
+                        SqlCmd.Parameters.AddWithValue("@cSearch", cSearchData & "%")
                         SqlDa.SelectCommand = SqlCmd
                         lRecFnd = True
                     Else
                         ' The search text is already uppercased, so comparing against Upper(VIN)
                         ' makes the VIN match case-insensitive.
                         Dim SqlCmd As New VistaDB.Provider.VistaDBCommand("SELECT * FROM Trailer Where Upper(VIN) Like @cSearch ORDER BY VIN", TCon)
-                        SqlCmd.Parameters.AddWithValue("@cSearch", cSearchData)
+                        SqlCmd.Parameters.AddWithValue("@cSearch", cSearchData & "%")
                         SqlDa.SelectCommand = SqlCmd
                         lRecFnd = True
                     End If
@@ -70,10 +67,14 @@ Public Class LookTrl
                 ' Rebinding to a new DataSet replaces the grid's rows instead of adding to them.
                 DbGTrailer.SetDataBinding(DSet, "TRAILER", True)
                 bContinue = False
-                SqlDa.Dispose()
 
             Catch SQLExcept As Exception
-                MsgBox(SQLExcept.Message, MsgBoxStyle.Critical, "Trailer Database Connection - SQL Error")
+                If MsgBox(SQLExcept.Message, MsgBoxStyle.Critical Or MsgBoxStyle.RetryCancel, "Trailer Database Connection - SQL Error") = MsgBoxResult.Cancel Then
+                    bContinue = False
+                End If
+            Finally
+                If SqlDa.SelectCommand IsNot Nothing Then SqlDa.SelectCommand.Dispose()
+                SqlDa.Dispose()
             End Try
 
         End While
@@ -96,7 +97,7 @@ Public Class LookTrl
 
         ' With KeyPreview on, Enter moves focus like Tab, which fires Validating on a search box
         ' and so runs its search.
-        If e.KeyCode = Keys.Enter Then
+        If e.KeyCode = Keys.Enter AndAlso Not DbGTrailer.ContainsFocus Then
             e.Handled = True
             SendKeys.Send("{Tab}")
         End If
@@ -183,11 +184,11 @@ Public Class LookTrl
 
     Private Sub btnSelect_Click(sender As System.Object, e As System.EventArgs) Handles btnSelect.Click
 
-        ' With no current row, OK is still returned and iStrData is left as it was.
+        ' With no current row nothing is selected and the form stays open.
         If DbGTrailer.Bookmark >= 0 Then
             iStrData = DbGTrailer(DbGTrailer.Bookmark, 0).ToString.ToString.Trim
+            DialogResult = Windows.Forms.DialogResult.OK
         End If
-        DialogResult = Windows.Forms.DialogResult.OK
 
     End Sub
 
