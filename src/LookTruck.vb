@@ -18,12 +18,12 @@ Public Class LookTruck
         Dim bInd As Boolean = True
         Dim cSearchStr As String
         Dim bRecFound As Boolean = False
-        Dim otd As VistaDB.Provider.VistaDBDataAdapter
+        Dim otd As VistaDB.Provider.VistaDBDataAdapter = Nothing
         Dim MyDSTruck As DataSet
 
         cSearchStr = cSearch.ToString.Trim.ToUpper
-        ' The query is retried until a fill and bind succeed; each failure shows its message and
-        ' runs the whole attempt again.
+        ' The query is retried until a fill and bind succeed; each failure shows its message and,
+        ' unless Cancel is chosen, runs the whole attempt again.
         While bInd = True
             Try
                 otd = New VistaDB.Provider.VistaDBDataAdapter
@@ -32,23 +32,22 @@ Public Class LookTruck
                 If cSearchStr.ToString.Trim.Length > 0 Then
                     ' The trailing % makes every search a prefix match: "AB12" finds "AB12" and
                     ' "AB123" but not "XAB12".
-                    cSearchStr = cSearchStr.ToString.Trim & "%"
                     If cWhich = "UNIT" Then
                         otd.SelectCommand() = New VistaDB.Provider.VistaDBCommand("SELECT * FROM Truck Where UNITNO Like @cSearch ORDER BY UNITNO", TCon)
-                        otd.SelectCommand.Parameters.AddWithValue("@cSearch", cSearchStr)
+                        otd.SelectCommand.Parameters.AddWithValue("@cSearch", cSearchStr & "%")
                         bRecFound = True
                     End If
                     If cWhich = "VIN" Then
                         ' VIN and SIXID match on the upper-cased column against upper-cased text,
                         ' so case is ignored; UNITNO is matched as stored.
                         otd.SelectCommand() = New VistaDB.Provider.VistaDBCommand("SELECT * FROM Truck Where Upper(VIN) Like @cSearch ORDER BY VIN", TCon)
-                        otd.SelectCommand.Parameters.AddWithValue("@cSearch", cSearchStr)
+                        otd.SelectCommand.Parameters.AddWithValue("@cSearch", cSearchStr & "%")
                         bRecFound = True
                     End If
                     If cWhich = "SIXID" Then
                         ' Six-digit results are ordered by VIN, not by SIXID.
                         otd.SelectCommand() = New VistaDB.Provider.VistaDBCommand("SELECT * FROM Truck Where Upper(SIXID) Like @cSearch ORDER BY VIN", TCon)
-                        otd.SelectCommand.Parameters.AddWithValue("@cSearch", cSearchStr)
+                        otd.SelectCommand.Parameters.AddWithValue("@cSearch", cSearchStr & "%")
                         bRecFound = True
                     End If
                 Else
@@ -64,9 +63,16 @@ Public Class LookTruck
                 otd.Fill(MyDSTruck, "TRUCK")
                 DbGTruck.SetDataBinding(MyDSTruck, "TRUCK", True)
                 bInd = False
-                otd.Dispose()
             Catch ex As Exception
-                MsgBox(ex.Message, MsgBoxStyle.Critical, "Truck Database Connection - SQL Error")
+                If MsgBox(ex.Message, MsgBoxStyle.Critical Or MsgBoxStyle.RetryCancel, "Truck Database Connection - SQL Error") = MsgBoxResult.Cancel Then
+                    bInd = False
+                End If
+            Finally
+                If otd IsNot Nothing Then
+                    If otd.SelectCommand IsNot Nothing Then otd.SelectCommand.Dispose()
+                    otd.Dispose()
+                    otd = Nothing
+                End If
             End Try
         End While
         bInd = False
@@ -82,7 +88,7 @@ Public Class LookTruck
         GC.Collect()
     End Sub
     Private Sub LookTruck_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
-        If e.KeyCode = Keys.Enter Then
+        If e.KeyCode = Keys.Enter AndAlso Not DbGTruck.ContainsFocus Then
             e.Handled = True
             SendKeys.Send("{Tab}")
         End If
@@ -141,10 +147,11 @@ Public Class LookTruck
         DialogResult = Windows.Forms.DialogResult.No
     End Sub
     Private Sub btnSelect_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSelect.Click
+        ' With no current row nothing is selected and the form stays open.
         If DbGTruck.Bookmark >= 0 Then
             iStrData = DbGTruck(DbGTruck.Bookmark, 0).ToString.ToString.Trim
+            DialogResult = Windows.Forms.DialogResult.OK
         End If
-        DialogResult = Windows.Forms.DialogResult.OK
     End Sub
     Private Sub btnBrowse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBrowse.Click
         OpenDatabases(" ", "UNIT")
