@@ -35,9 +35,10 @@ Public Class MsgScr
                     " ORDER BY MSGDATE"
         Do While lWorking = True
             Try
-                Dim DtsAdap As New VistaDB.Provider.VistaDBDataAdapter()
+                Using DtsAdap As New VistaDB.Provider.VistaDBDataAdapter(), _
+                      DtsCmd As New VistaDB.Provider.VistaDBCommand(SQLstring.ToString, SysVar.TCon)
 
-                DtsAdap.SelectCommand = New VistaDB.Provider.VistaDBCommand(SQLstring.ToString, SysVar.TCon)
+                DtsAdap.SelectCommand = DtsCmd
                 'Creates the dataset
                 TmpDs = New DataSet()
                 DtsAdap.Fill(TmpDs, "TXTMSG")
@@ -54,8 +55,9 @@ Public Class MsgScr
                 lWorking = False
                 'Dispose of the data adapter.
                 DtsAdap.Dispose()
+                End Using
             Catch ex As Exception
-                MsgBox(ex.Message + " " + ex.StackTrace, 16, "Text Messaging Database Connection - SQL Error")
+                If MsgBox(ex.Message + " " + ex.StackTrace, MsgBoxStyle.RetryCancel Or MsgBoxStyle.Critical, "Text Messaging Database Connection - SQL Error") = MsgBoxResult.Cancel Then lWorking = False
             End Try
         Loop
         lWorking = False
@@ -95,7 +97,7 @@ Public Class MsgScr
 
 
     Private Sub MsgScr_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
-        If e.KeyCode = Keys.Enter Then
+        If e.KeyCode = Keys.Enter AndAlso Not DBGComm.ContainsFocus Then
             e.Handled = True
             SendKeys.Send("{Tab}")
         End If
