@@ -151,7 +151,12 @@ Public Class NewSet
         ' here with a message instead.
         If File.Exists(cTmpFile.ToString()) = False Then
             'Create Vdb File as copy of NewSet VDB5
-            Call File.Copy(Application.StartupPath + "\NEWSET.VDB5", cTmpPath.ToString & cFile.ToString)
+            Try
+                Call File.Copy(Application.StartupPath + "\NEWSET.VDB5", cTmpPath.ToString & cFile.ToString)
+            Catch ex As Exception
+                MsgBox("Cannot Create Data File:" & ex.Message, MsgBoxStyle.Critical, "Set System Data File Path")
+                Exit Sub
+            End Try
 
             'Append Data File Name and Data File Path to System Variables
             SysVar.iDataFilePath = cTmpPath.ToString
