@@ -262,7 +262,7 @@ Partial Class OeqMEdit
         Me.C1DServiceDate.Calendar.MinDate = New Date(1980, 1, 1, 0, 0, 0, 0)
         Me.C1DServiceDate.EmptyAsNull = True
         Me.C1DServiceDate.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.C1DServiceDate.FormatType = C1.Win.C1Input.FormatTypeEnum.MediumTime
+        Me.C1DServiceDate.FormatType = C1.Win.C1Input.FormatTypeEnum.MediumDate
         Me.CNetHelpProvider.SetHelpKeyword(Me.C1DServiceDate, "AR_Form_OeqMEdit.htm#OeqMEdit_C1DServiceDate")
         Me.CNetHelpProvider.SetHelpNavigator(Me.C1DServiceDate, System.Windows.Forms.HelpNavigator.Topic)
         Me.C1DServiceDate.ImagePadding = New System.Windows.Forms.Padding(0, 0, 0, 0)
