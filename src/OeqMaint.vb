@@ -29,8 +29,8 @@ Public Class OeqMaint
             cEqUnitNo = SysFunc.FillInSpace(cEqUnitNo.ToString(), 12)
         End If
 
-        ' The query is retried after each error message, and lOK is cleared only once the fill and
-        ' binding succeed, so the screen never opens with an unbound grid.
+        ' The query is retried after each error message until the user cancels, and lOK is cleared
+        ' once the fill and binding succeed or the user chooses Cancel.
         While lOK
             Try
                 tDAdapter = New VistaDB.Provider.VistaDBDataAdapter
@@ -47,10 +47,17 @@ Public Class OeqMaint
                 DbGEqOMaint.SetDataBinding(tDataSet, "OTHERMAINT", True)
 
                 lOK = False
-                tDAdapter.Dispose()
             Catch tExcept As Exception
-                MsgBox(tExcept.Message, MsgBoxStyle.Critical, _
-                       "Other Equipment Maintenance Database Connection - SQL Error")
+                If MsgBox(tExcept.Message, MsgBoxStyle.Critical Or MsgBoxStyle.RetryCancel, _
+                       "Other Equipment Maintenance Database Connection - SQL Error") = MsgBoxResult.Cancel Then
+                    lOK = False
+                End If
+            Finally
+                If tDAdapter IsNot Nothing Then
+                    If tDAdapter.SelectCommand IsNot Nothing Then tDAdapter.SelectCommand.Dispose()
+                    tDAdapter.Dispose()
+                    tDAdapter = Nothing
+                End If
             End Try
         End While
 
@@ -76,7 +83,7 @@ Public Class OeqMaint
     End Sub
 
     Private Sub OeqMaint_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
-        If e.KeyCode = Keys.Enter Then
+        If e.KeyCode = Keys.Enter AndAlso Not DbGEqOMaint.ContainsFocus Then
             e.Handled = True
             SendKeys.Send("{Tab}")
         End If
@@ -139,10 +146,11 @@ Public Class OeqMaint
                     ' lock is obtained. The row is unlocked after Post.
                     If SysVar.TOtherMaintTable.Find("OTHERMAINTID:" & CStr(nOId), "OTHERMAINT_OTHERMAINTID", False, False) Then
                         If DBFOpen.LockRecord(SysVar.TOtherMaintTable, "Other Equipment Maintenance Record") = True Then
+                            Dim nRowId = SysVar.TOtherMaintTable.CurrentRow.RowId
                             SysVar.TOtherMaintTable.Delete()
                             SysVar.TOtherMaintTable.Post()
                             lDelOK = True
-                            SysVar.TOtherMaintTable.Unlock(SysVar.TOtherMaintTable.CurrentRow.RowId)
+                            SysVar.TOtherMaintTable.Unlock(nRowId)
                         Else
                             MsgBox("Other Equipment Record locked by another user. CANNOT DELETE!", _
                                    MsgBoxStyle.Critical, "Delete Other Equipment Maintenance Record")
@@ -194,11 +202,12 @@ Public Class OeqMaint
         Dim nTRow, nCRow, nNRow As Integer
 
         nTRow = DbGEqOMaint.Splits(0).Rows.Count()
+        If nTRow = 0 Then Exit Sub
         nCRow = DbGEqOMaint.Row
         ' The search starts one row after the current row and wraps round with Mod. For example,
         ' with 5 rows and the current row 3, it checks rows 4, 0, 1 and 2, then stops at 3. If no
-        ' row matches, the grid stays on the current row. At least one row must exist, since
-        ' Integer Mod by zero raises DivideByZeroException.
+        ' row matches, the grid stays on the current row. An empty grid, as a cancelled reload
+        ' can leave, returns at once, since Integer Mod by zero raises DivideByZeroException.
         nNRow = (nCRow + 1) Mod nTRow
 
         While nNRow <> nCRow
