@@ -210,7 +210,7 @@ Partial Class OwnEdit
         Me.tdbContPhone.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.CNetHelpProvider.SetHelpKeyword(Me.tdbContPhone, "AR_Form_OwnEdit.htm#OwnEdit_tdbContPhone")
         Me.CNetHelpProvider.SetHelpNavigator(Me.tdbContPhone, System.Windows.Forms.HelpNavigator.Topic)
-        Me.tdbContPhone.Label = Me.lblFax
+        Me.tdbContPhone.Label = Me.lblContPhone
         Me.tdbContPhone.Location = New System.Drawing.Point(698, 255)
         Me.tdbContPhone.Name = "tdbContPhone"
         Me.CNetHelpProvider.SetShowHelp(Me.tdbContPhone, True)
