@@ -59,8 +59,8 @@ Public Class PayDr
 
         SqlStr1 = "DRIVERID, UNITNO, DRDATE, OWNID, INVTYPE, PAY, AMOUNT, OUTSTAND, AMTTOPAY, JOBNO, PICKFROM, DROPAT, DRAMTNUM"
 
-        ' The loop ends only when the fill and binding succeed. Any exception shows the message
-        ' and runs the same query again.
+        ' The loop ends when the fill and binding succeed or the user cancels. Any exception shows
+        ' the message and, on Retry, runs the same query again.
         Do While LoopDbOpen
             Try
                 cmd = New VistaDB.Provider.VistaDBDataAdapter
@@ -76,7 +76,13 @@ Public Class PayDr
 
                 Call BtnSet(False)
             Catch myerror As Exception
-                MsgBox(myerror.Message & " " & myerror.StackTrace, MsgBoxStyle.Critical, "Driver Job Detail Database Connection - SQL Error")
+                If cmd IsNot Nothing Then
+                    If cmd.SelectCommand IsNot Nothing Then cmd.SelectCommand.Dispose()
+                    cmd.Dispose()
+                End If
+                If MsgBox(myerror.Message & " " & myerror.StackTrace, MsgBoxStyle.Critical Or MsgBoxStyle.RetryCancel, "Driver Job Detail Database Connection - SQL Error") = MsgBoxResult.Cancel Then
+                    LoopDbOpen = False
+                End If
             End Try
         Loop
 
@@ -113,9 +119,9 @@ Public Class PayDr
         GC.Collect()
     End Sub
     Private Sub PayDr_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
-        ' Enter moves focus like Tab. This only reaches here because KeyPreview is set on the
-        ' form.
-        If e.KeyCode = Keys.Enter Then
+        ' Outside the grid, Enter moves focus like Tab. This only reaches here because KeyPreview
+        ' is set on the form.
+        If e.KeyCode = Keys.Enter AndAlso Not DbGDrAmt.ContainsFocus Then
             e.Handled = True
             SendKeys.Send("{Tab}")
         End If
@@ -301,6 +307,7 @@ Public Class PayDr
     Private Sub DbGDrAmt_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DbGDrAmt.DoubleClick
         ' The grid cell is toggled first, then UpdatePay writes it to DRAMT. UpdatePay writes
         ' nothing when the record is not found or cannot be locked.
+        If lDClick = False Then Exit Sub
         If DbGDrAmt(DbGDrAmt.Bookmark, 5) = True Then
             DbGDrAmt.Columns(5).Value = False
             Call UpdatePay(False)
@@ -361,10 +368,11 @@ Public Class PayDr
     Private Sub HighlightRec(ByVal nCode As Long)
         Dim nRows, LastRow, ctr As Integer
         nRows = DbGDrAmt.Splits(0).Rows.Count
+        If nRows = 0 Then Exit Sub
         LastRow = DbGDrAmt.Row
         ' This is a circular search that starts after the current row. With 5 rows and current row
-        ' 3, it checks 4, 0, 1 and 2, then stops on 3 if nothing matches. It needs at least one
-        ' row, because Mod by zero raises an exception.
+        ' 3, it checks 4, 0, 1 and 2, then stops on 3 if nothing matches. An empty list is left as
+        ' it is, because Mod by zero raises an exception.
         ctr = (LastRow + 1) Mod nRows
         Do While ctr <> LastRow
             If CLng(Val(DbGDrAmt(ctr, 10))) = nCode Then Exit Do
