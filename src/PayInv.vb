@@ -453,6 +453,7 @@ Public Class PayInv
                         ''''Check to see if fully paid and if a Baddebt, if it's then update the Bad Debt Paid Date
                         If SysVar.TInvoiceTable.Find("INVOICE:" & Val(DbGPay.Item(nRec, 0)), "INVOICE_INVOICE", False, False) Then
                             If DBFOpen.LockRecord(SysVar.TInvoiceTable, "Invoice Header Record") Then
+                                SysVar.TInvoiceTable.Unlock(SysVar.TInvoiceTable.CurrentRow.RowId)
                                 ' OUTSTAND minus APPLY at or below 0.05 counts as fully paid.
                                 ' Example: outstanding 120.03 with 120.00 applied leaves 0.03, so
                                 ' a bad-debt invoice gets its BDPaid date set to the transaction
@@ -767,13 +768,13 @@ PostExit:
                     If nNewAmount < nCurrOut Then
                         MsgBox("Amount Entered greater then Amount Outstanding!", MsgBoxStyle.Critical, "Amount Entered Validation")
                         e.Cancel = True
-                    ElseIf nNewAmount > nToApply Then
+                    ElseIf nNewAmount > nToApply + nOldAmount Then
                         MsgBox("Amount Entered greater then Amount left to apply!", MsgBoxStyle.Critical, "Amount Entered Validation")
                         e.Cancel = True
                     Else
                         'add amount
-                        nToApply = nToApply - nNewAmount
-                        nApplied = nApplied + nNewAmount
+                        nToApply = nToApply + nOldAmount - nNewAmount
+                        nApplied = nApplied - nOldAmount + nNewAmount
                         nToApply = Math.Round(nToApply, 2)
                         nApplied = Math.Round(nApplied, 2)
                     End If
@@ -783,13 +784,13 @@ PostExit:
                     If nNewAmount > nCurrOut Then
                         MsgBox("Amount Entered greater then Amount Outstanding!", MsgBoxStyle.Critical, "Amount Entered Validation")
                         e.Cancel = True
-                    ElseIf nNewAmount > nToApply Then
+                    ElseIf nNewAmount > nToApply + nOldAmount Then
                         MsgBox("Amount Entered greater then Amount left to apply!", MsgBoxStyle.Critical, "Amount Entered Validation")
                         e.Cancel = True
                     Else
                         'add amount
-                        nToApply = nToApply - nNewAmount
-                        nApplied = nApplied + nNewAmount
+                        nToApply = nToApply + nOldAmount - nNewAmount
+                        nApplied = nApplied - nOldAmount + nNewAmount
                         nToApply = Math.Round(nToApply, 2)
                         nApplied = Math.Round(nApplied, 2)
                     End If
