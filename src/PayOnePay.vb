@@ -107,7 +107,12 @@ Public Class PayOnePay
             Windows.Forms.Cursor.Current = Cursors.WaitCursor
             ' The payable is found again so the Vendor and InvoiceNum reads below use this
             ' invoice's row of the shared table.
-            SysVar.TPayableTable.Find("PAYID:" & nPayId, "PAYABLE_PAYID", False, False)
+            Dim bLocked As Boolean = SysVar.TPayableTable.Find("PAYID:" & nPayId, "PAYABLE_PAYID", False, False) AndAlso DBFOpen.LockRecord(SysVar.TPayableTable, "Payable Record")
+            If Not bLocked Then
+                Windows.Forms.Cursor.Current = Cursors.Default
+                MsgBox("Payable record is not available. Payment was not posted.", MsgBoxStyle.Critical, "Post Payable Payment")
+                Exit Sub
+            End If
             ' One transaction id links the PayCash row to its PayDet row.
             Dim nPayTransId As Long = SysFunc.ReturnPayTransId()
             SysVar.TPayCashTable.Insert()
@@ -148,7 +153,7 @@ Public Class PayOnePay
             If (SysVar.TPayableTable.Find("PAYID:" & nPayId, "PAYABLE_PAYID", False, False)) Then
                 ' Amt_Paid, OutStand and Status are written only while this record lock is held.
                 ' The lock is released after Post.
-                If (DBFOpen.LockRecord(SysVar.TPayableTable, "Payable Record")) Then
+                If (bLocked) Then
                     ' Adds this payment to the stored Amt_Paid. For example, Total 500, Amt_Paid
                     ' 200 and payment 300 give 500, which is marked PAID with OutStand 0. A
                     ' payment of 100 instead gives Amt_Paid 300 and OutStand 200.
