@@ -306,7 +306,7 @@ Public Class PrBookDet
         Dim BookDS As New DataSet           'DataSet for SQL Queries
 
         ' This repeats until Fill returns. Each failure shows the error and tries again with the
-        ' same query.
+        ' same query, unless the user chooses Cancel.
         Do While iRetry                     'Loop Until Database is accessed
             Try
                 ' A new adapter is made on every pass, so @BOOKING is never added twice to one
@@ -321,7 +321,11 @@ Public Class PrBookDet
                 iRetry = False
                 sAdapt.Dispose()
             Catch ex As Exception
-                MsgBox(ex.Message, MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "Booking Jobs Database Connection - SQL Error")
+                If MsgBox(ex.Message, MsgBoxStyle.Critical + MsgBoxStyle.RetryCancel, "Booking Jobs Database Connection - SQL Error") = MsgBoxResult.Cancel Then
+                    BookDS.Dispose()
+                    lblMsg.Visible = False
+                    Exit Sub
+                End If
             End Try
         Loop
 
