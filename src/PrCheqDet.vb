@@ -47,7 +47,6 @@ Public Class PrCheqDet
 #Region "-----------------------Open Databases---------------------------------------"
     Private Sub OpenDatabases()
         Dim lOpen As Boolean = True
-        Dim drsSp As New DataSet
         Dim chSchId As String
         chSchId = txtSchId.Text.ToString.Trim()
         Dim daDrv As VistaDBDataAdapter
@@ -57,6 +56,7 @@ Public Class PrCheqDet
         chSchId = SysFunc.FillFieldSpace(chSchId.ToString, 20)
         While lOpen
             Try
+                Dim drsSp As New DataSet
                 daDrv = New VistaDBDataAdapter
                 If CmbTo.Text.ToString.Trim.ToUpper = "DRIVER" Then
                     daDrv.SelectCommand = New VistaDBCommand("SELECT * FROM DRPAYHEAD WHERE PAIDTYPE = 'D' AND PAIDTO = @PAIDTO ORDER BY PAYDATE", SysVar.TCon)
@@ -72,7 +72,7 @@ Public Class PrCheqDet
                 ' valid ID is loaded they stay disabled from form load.
                 lOpen = False : daDrv.Dispose() : BtnSet(False)
             Catch myException As Exception
-                MsgBox(myException.Message + " " + myException.StackTrace, MsgBoxStyle.Critical, "Driver/Owner Payment Database Connection - SQL Error")
+                If MsgBox(myException.Message + " " + myException.StackTrace, MsgBoxStyle.RetryCancel Or MsgBoxStyle.Critical, "Driver/Owner Payment Database Connection - SQL Error") = MsgBoxResult.Cancel Then lOpen = False
             End Try
         End While
         chSchId = Nothing : lOpen = False
@@ -101,10 +101,10 @@ Public Class PrCheqDet
 
 #Region "Form Key Down Event-To Handle Key Strokes"
     Private Sub PrCheqDet_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
-        If e.KeyCode = Keys.Enter Then
+        If e.KeyCode = Keys.Enter AndAlso Not DbGDrPay.ContainsFocus Then
             e.Handled = True
-            ' Enter acts as Tab; with KeyPreview set, this runs for keys typed in any control on
-            ' the form.
+            ' Outside the grid Enter acts as Tab; with KeyPreview set, this runs for keys typed in
+            ' any other control on the form.
             SendKeys.Send("{Tab}")
         End If
     End Sub
