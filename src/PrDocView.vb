@@ -72,7 +72,9 @@ Public Class PrDocView
         Dim cL As String = ReturnUserDataPath.ToString
         Dim DPic As RenderImage = New RenderImage()
         ' Image.FromFile keeps DOC2.Bmp open until the image is disposed.
-        DPic.Image = Image.FromFile(cL.ToString & "DOC2.Bmp")
+        Using oFileImg As Image = Image.FromFile(cL.ToString & "DOC2.Bmp")
+            DPic.Image = New Bitmap(oFileImg)
+        End Using
         DPic.Height = ("25cm")
         DPic.Width = ("19cm")
         c1rt.Cells(4, 0).RenderObject = DPic
