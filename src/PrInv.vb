@@ -98,6 +98,7 @@ Public Class PrInv
         Me.Pdoc.PageLayout.PageSettings.BottomMargin = ".35in"
         Pdoc.Style.FontName = "Times New Roman"
         Pdoc.Style.TextColor = Drawing.Color.Blue
+        Me.cWhich = ""
         ' The checks run from lowest to highest priority, so the last one that is true wins:
         ' Customer, then Office, then Accounting. This value only labels the footer that is in
         ' place before StartDoc.
@@ -1438,9 +1439,11 @@ Public Class PrInv
         rHead.Cols(2).CellStyle.Padding.Left = "2mm"
         Dim cPath As String = SysFunc.ReturnUserDataPath.ToString
         Dim cLogo As New C1.C1Preview.RenderImage
-        ' Image.FromFile throws when Logo.Bmp is missing from the user data folder, and it keeps
-        ' the file open while the image is alive.
-        cLogo.Image = System.Drawing.Image.FromFile(cPath.ToString & "Logo.Bmp")
+        ' Image.FromFile throws when Logo.Bmp is missing from the user data folder. The image is
+        ' copied into a bitmap and the loaded file is closed at once.
+        Using imgLogo As System.Drawing.Image = System.Drawing.Image.FromFile(cPath.ToString & "Logo.Bmp")
+            cLogo.Image = New System.Drawing.Bitmap(imgLogo)
+        End Using
         cLogo.Height = "2.35cm"
         rHead.RowGroups(0, 2).Header = C1.C1Preview.TableHeaderEnum.Top
         rHead.Cells(0, 0).RenderObject = cLogo
