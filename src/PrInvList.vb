@@ -279,7 +279,7 @@ Public Class PrInvList
         TPH.Cols(4).Width = CType(0.9, Unit)
         TPH.Cols(5).Width = CType(0.9, Unit)
         TPH.Cols(6).Width = CType(0.9, Unit)
-        TPH.Cols(6).Width = CType(1.0, Unit)
+        TPH.Cols(7).Width = CType(1.0, Unit)
         TPH.Cols(8).Width = CType(1.0, Unit)
 
 
