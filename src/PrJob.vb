@@ -403,7 +403,7 @@ Public Class PrJob
         rt.Cols(2).Style.TextAlignHorz = AlignHorzEnum.Right
         rt.Style.MeasureTrailingSpaces = True
         Dim ri As New RenderImage(PBox.Image)
-        ri.Height = "2rt.Cells5cm"
+        ri.Height = "2.5cm"
         rt.RowGroups(0, 2).Header = TableHeaderEnum.Page
         '1 row LOGO
         rt.Cells(0, 0).RenderObject = ri
