@@ -250,6 +250,7 @@ Public Class PrPayDet
 
         For iPreTrans = 1 To iX
             iArrayTotal(iPreTrans) = 0
+            If iArrayCodes(iPreTrans) Is Nothing Then iArrayCodes(iPreTrans) = ""
         Next
 
         iRow = 0
