@@ -280,6 +280,9 @@ Public Class PrState
             TTemp = New EMail(vEMail.ToString, vBody.ToString, "STATEMNT.PDF", vEMail2.ToString, vSbj.ToString)
             TTemp.ShowDialog()
             TTemp.Dispose()
+            ' release pages from memory
+            Pdoc.Clear()
+            GC.Collect()
             Me.Refresh()
             Application.DoEvents()
             Cursor.Current = Cursors.Default
