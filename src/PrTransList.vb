@@ -539,6 +539,7 @@ Public Class PrTransList
                 lblMsg.Refresh()
                 ptable2.Cells(I, 0).SpanCols = 10
 
+                CurrCustomer = DBFOpen.GetStrData(SysVar.TInvoiceTable, "Cust_Code").ToString.Trim
                 NewMsg = CurrCustomer.ToString
                 NewMsg = SysFunc.FillInSpace(NewMsg.ToString, 20)
                 If SysVar.TCustomerTable.Find("CUST_CODE:" + SysFunc.PrepareStr(NewMsg.ToString), "CUSTOMER_CUSTCODE", False, False) = True Then
