@@ -286,7 +286,7 @@ Public Class PrUnitPay
             z2.Cols(6).Width = 1
             z2.Cols(7).Width = 1.1
 
-            z2.Cols(6).Style.TextAlignHorz = C1.C1Preview.AlignHorzEnum.Right
+            z2.Cols(7).Style.TextAlignHorz = C1.C1Preview.AlignHorzEnum.Right
             '----------------------------------Print List Column Heading 
             z2.Cells(0, 0).Text = "DATE"
             z2.Cells(0, 1).Text = "Container #"
