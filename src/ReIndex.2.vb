@@ -244,8 +244,8 @@ Partial Public Class ReIndex
 
     ''' <summary>
     ''' Opens the database exclusively, rebuilds the FILENAME index on INDDATE and fills each file's
-    ''' date and user boxes. Returns False, leaving lClosed set, when the exclusive open is refused
-    ''' with error 117.
+    ''' date and user boxes. Returns False, leaving lClosed set, when the exclusive open fails, for
+    ''' example when it is refused with error 117.
     ''' </summary>
     Private Function LoadIndFile() As Boolean
         Dim cFile As String = ""
@@ -265,6 +265,9 @@ Partial Public Class ReIndex
                 lClosed = True
                 Exit Function
             End If
+            MsgBox(e.Message, MsgBoxStyle.Critical, "System Data File Access")
+            lClosed = True
+            Exit Function
         End Try
 
         ' The first positional flag opens INDDATE exclusively, which the index drop and create
@@ -496,8 +499,8 @@ Partial Public Class ReIndex
             SysVar.VDatabase.Close()
         End If
 
-        ' Cleared before the open attempt; LoadIndFile sets it only when the exclusive open is
-        ' refused.
+        ' Cleared before the open attempt; LoadIndFile sets it only when the exclusive open
+        ' fails.
         lClosed = False
 
         If Not LoadIndFile() Then
@@ -506,8 +509,8 @@ Partial Public Class ReIndex
             DialogResult = Windows.Forms.DialogResult.OK
         End If
 
-        ' reindex all files
-        If lIndexAllNow Then
+        ' reindex all files, unless the form is closing because the open failed
+        If lIndexAllNow And Not lClosed Then
             btnIndex_Click(sender, e)
         End If
 
