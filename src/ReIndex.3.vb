@@ -18,7 +18,7 @@ Partial Public Class ReIndex
         Cursor.Current = Cursors.WaitCursor
         ' Both buttons stay disabled while tables are opened in exclusive mode. This stops the
         ' handler from being started again and stops the form being left mid-run. They are enabled
-        ' again after the completion message.
+        ' again after the completion message, or when the exclusive open below fails.
         Me.btnIndex.Enabled = False
         Me.btnExit.Enabled = False
 
@@ -42,8 +42,15 @@ Partial Public Class ReIndex
             If ex.ErrorId = 117 Then
                 MsgBox("CANNOT Open Database in Exclusive Mode. Data file open by another user.  Please log all the users out of the LIMS System before proceeding.", MsgBoxStyle.Critical, "System Data File Access")
                 lClosed = True
+                Me.btnIndex.Enabled = True
+                Me.btnExit.Enabled = True
                 Exit Sub
             End If
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "System Data File Access")
+            lClosed = True
+            Me.btnIndex.Enabled = True
+            Me.btnExit.Enabled = True
+            Exit Sub
         End Try
 
         ' ChkPassWd covers two tables, PASSWD and GRLAYOUT. Several boxes below also cover a group
