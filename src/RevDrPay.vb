@@ -31,12 +31,16 @@ Public Class RevDrPay
         'Find Record from DrPay file
         While (lFindRec)
             ' Each deleted row leaves the match, so the next Find moves on to another detail row
-            ' with this payment number. The loop stops when none is found.
+            ' with this payment number. The loop stops when none is found. A row that cannot be
+            ' locked stops the reversal, leaving the payment header to reverse again later.
             If SysVar.TDrPayTable.Find("DRPAYNUM:" & nDrPayNum, "DRPAY_DRPAYNUM", False, False) Then
                 If DBFOpen.LockRecord(SysVar.TDrPayTable, "Driver Pay Record") Then
                     SysVar.TDrPayTable.Delete()
                     SysVar.TDrPayTable.Post()
                     SysVar.TDrPayTable.Unlock(SysVar.TDrPayTable.CurrentRow.RowId)
+                Else
+                    Cursor.Current = Cursors.Default
+                    Exit Sub
                 End If
             Else
                 lFindRec = False
@@ -47,9 +51,9 @@ Public Class RevDrPay
         'Find Record from DrAmt file
         lFindRec = True
         While (lFindRec)
-            ' The loop ends only because each reopened row has its DrPayNum set to 0, which takes
+            ' The loop advances only because each reopened row has its DrPayNum set to 0, which takes
             ' it out of the DRAMT_DRPAYNUM match. Without that reset, Find would keep returning
-            ' the same row.
+            ' the same row. A row that cannot be locked stops the reversal as above.
             If SysVar.TDrAmtTable.Find("DRPAYNUM:" & nDrPayNum, "DRAMT_DRPAYNUM", True, False) Then
                 If DBFOpen.LockRecord(SysVar.TDrAmtTable, "Driver Payment Record") Then
                     SysVar.TDrAmtTable.PutDouble("AmtPaid", 0)
@@ -61,6 +65,9 @@ Public Class RevDrPay
                     SysVar.TDrAmtTable.PutInt64("DrPayNum", 0)
                     SysVar.TDrAmtTable.Post()
                     SysVar.TDrAmtTable.Unlock(SysVar.TDrAmtTable.CurrentRow.RowId)
+                Else
+                    Cursor.Current = Cursors.Default
+                    Exit Sub
                 End If
 
             Else
@@ -115,7 +122,7 @@ Public Class RevDrPay
                 ' The buttons and grid are enabled only once a payee's list has been loaded.
                 BtnSet(False)
             Catch Ex As Exception
-                MsgBox(Ex.Message & " " & Ex.StackTrace, MsgBoxStyle.Critical, "Driver/Owner Payment Database Connection - SQL Error")
+                If MsgBox(Ex.Message & " " & Ex.StackTrace, MsgBoxStyle.RetryCancel Or MsgBoxStyle.Critical, "Driver/Owner Payment Database Connection - SQL Error") = MsgBoxResult.Cancel Then lContinue = False
             End Try
         End While
 
