@@ -107,7 +107,7 @@ Partial Class SalesManEdit
         '
         'TdbSINNo
         '
-        Me.TdbSINNo.DisplayFormat.CustomFormat = "(999) 999-9999"
+        Me.TdbSINNo.DisplayFormat.CustomFormat = "999-999-999"
         Me.TdbSINNo.DisplayFormat.FormatType = C1.Win.C1Input.FormatTypeEnum.CustomFormat
         Me.TdbSINNo.DisplayFormat.Inherit = C1.Win.C1Input.FormatInfoInheritFlags.None
         Me.TdbSINNo.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
