@@ -79,12 +79,13 @@ Public Class SchQInv
         End If
 
         ' When both fields are filled, this lookup runs after the job lookup and overwrites its
-        ' result, so the invoice number wins. A bad invoice number still exits after the job's
-        ' invoice was stored.
+        ' result, so the invoice number wins. A bad invoice number puts the original number
+        ' back before exiting.
         If nIVNum > 0 Then
             If SysVar.TInvoiceTable.Find("INVOICE:" & nIVNum, "INVOICE_INVOICE", False, False) Then
                 SysVar.iInvoiceNum = GetInt64Data(SysVar.TInvoiceTable, "Invoice")
             Else
+                SysVar.iInvoiceNum = nInvNum
                 MsgBox("Invoice Number Not on file.", MsgBoxStyle.Critical, "Search Invoice")
                 Exit Sub
             End If
