@@ -132,7 +132,7 @@ Partial Class TaxDefault
         Me.C1DPstDate.Calendar.MinDate = New Date(1980, 1, 1, 0, 0, 0, 0)
         Me.C1DPstDate.EmptyAsNull = True
         Me.C1DPstDate.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.C1DPstDate.FormatType = C1.Win.C1Input.FormatTypeEnum.LongTime
+        Me.C1DPstDate.FormatType = C1.Win.C1Input.FormatTypeEnum.ShortDate
         Me.SyraLioHelpProvider.SetHelpKeyword(Me.C1DPstDate, "AR_Form_TaxDefault.htm#TaxDefault_C1DPstDate")
         Me.SyraLioHelpProvider.SetHelpNavigator(Me.C1DPstDate, System.Windows.Forms.HelpNavigator.Topic)
         Me.C1DPstDate.ImagePadding = New System.Windows.Forms.Padding(0, 0, 0, 0)
@@ -181,7 +181,7 @@ Partial Class TaxDefault
         Me.C1DGstDate.Calendar.MinDate = New Date(1980, 1, 1, 0, 0, 0, 0)
         Me.C1DGstDate.EmptyAsNull = True
         Me.C1DGstDate.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.C1DGstDate.FormatType = C1.Win.C1Input.FormatTypeEnum.LongTime
+        Me.C1DGstDate.FormatType = C1.Win.C1Input.FormatTypeEnum.ShortDate
         Me.SyraLioHelpProvider.SetHelpKeyword(Me.C1DGstDate, "AR_Form_TaxDefault.htm#TaxDefault_C1DGstDate")
         Me.SyraLioHelpProvider.SetHelpNavigator(Me.C1DGstDate, System.Windows.Forms.HelpNavigator.Topic)
         Me.C1DGstDate.ImagePadding = New System.Windows.Forms.Padding(0, 0, 0, 0)
