@@ -60,8 +60,8 @@ Public Class TrPay
         ' Other handlers read grid columns by position: 4 is the type code, 5 is the pay flag and
         ' 6 is the amount. Reordering this list shifts those positions.
         UserSelect = "DRIVERID, UNITNO, DRDATE, OWNID, INVTYPE, PAY, AMOUNT, OUTSTAND, AMTTOPAY, JOBNO, PICKFROM, DROPAT, DRAMTNUM"
-        ' Repeats until the fill succeeds. Each failure shows the error and tries again, so the
-        ' loop only ends on success.
+        ' Repeats until the fill succeeds or the user cancels. Each failure shows the error and,
+        ' on Retry, tries again.
         Do While lSQLAccess = True
             Try
                 AdapterTruck = New VistaDBDataAdapter()
@@ -78,7 +78,7 @@ Public Class TrPay
                 ' disabled.
                 Call BtnSet(False)
             Catch ex As Exception
-                MsgBox(ex.Message & " " & ex.StackTrace, MsgBoxStyle.Critical, "Job Detail Database Connection - SQL Error")
+                If MsgBox(ex.Message & " " & ex.StackTrace, MsgBoxStyle.RetryCancel Or MsgBoxStyle.Critical, "Job Detail Database Connection - SQL Error") = MsgBoxResult.Cancel Then lSQLAccess = False
             End Try
         Loop
         TotalPay()
@@ -105,10 +105,10 @@ Public Class TrPay
     End Sub
 
     ''' <summary>
-    ''' With KeyPreview on, Enter moves focus like Tab.
+    ''' With KeyPreview on, Enter outside the grid moves focus like Tab.
     ''' </summary>
     Private Sub TrPay_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
-        If e.KeyCode = Keys.Enter Then
+        If e.KeyCode = Keys.Enter AndAlso Not DbGDrAmt.ContainsFocus Then
             e.Handled = True
             System.Windows.Forms.SendKeys.Send("{Tab}")
         End If
@@ -312,6 +312,7 @@ Public Class TrPay
     ''' Toggles the pay flag on screen and saves it to DRAMT through UpdatePay.
     ''' </summary>
     Private Sub DbGDrAmt_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles DbGDrAmt.DoubleClick
+        If Me.lDClick = False OrElse DbGDrAmt.Bookmark < 0 Then Exit Sub
         If DbGDrAmt.Item(DbGDrAmt.Bookmark, 5) = True Then
             DbGDrAmt.Columns(5).Value = False
             Call UpdatePay(False)
@@ -377,6 +378,7 @@ Public Class TrPay
         Dim lDrnum As Long
 
         IRow = DbGDrAmt.Splits(0).Rows.Count
+        If IRow = 0 Then Exit Sub
         IStart = DbGDrAmt.Row
 
         I = IStart + 1
