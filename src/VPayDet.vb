@@ -17,8 +17,9 @@ Public Class VPayDet
         ' Both the success and failure paths clear q, so the body runs once; on failure the grid
         ' stays unbound.
         While (q = True)
+            Dim DaPayDet As VistaDBDataAdapter = Nothing
             Try
-                Dim DaPayDet As VistaDBDataAdapter = New VistaDBDataAdapter
+                DaPayDet = New VistaDBDataAdapter
                 Dim cSQL As String = "SELECT * FROM Trans Where TRANSNO = @TransNo"
                 DaPayDet.SelectCommand = New VistaDBCommand(cSQL, TCon)
                 ' With the parameterless constructor nTransNo stays 0.
@@ -29,10 +30,14 @@ Public Class VPayDet
                 'Copies from DataSet information into the C1
                 DbGPayDet.SetDataBinding(DsPayDet, "TRANS", True)
                 q = False
-                DaPayDet.Dispose()
             Catch ex As Exception
                 MsgBox(ex.Message, MsgBoxStyle.Critical, "Invoice Receipts Database Connection - SQL Error")
                 q = False
+            Finally
+                If DaPayDet IsNot Nothing Then
+                    If DaPayDet.SelectCommand IsNot Nothing Then DaPayDet.SelectCommand.Dispose()
+                    DaPayDet.Dispose()
+                End If
             End Try
         End While
         q = False
