@@ -19,18 +19,20 @@ Public Class ViewJobDet
 
         Dim Restart As Boolean = True
         Dim TDs As New DataSet
-        ' A failed query shows its message and runs again, so the loop ends only after a fill and
-        ' bind succeed.
+        ' A failed query shows its message and runs again unless the user cancels, so the loop ends
+        ' after a fill and bind succeed or on cancel.
         While Restart
             Try
-                Dim TDataAdapter As New VistaDBDataAdapter With {.SelectCommand = New VistaDBCommand("SELECT * FROM JOBDET WHERE INVDETID = " & nInvDetId & " ORDER BY JOBNO", SysVar.TCon)}
+                Using TCmd As New VistaDBCommand("SELECT * FROM JOBDET WHERE INVDETID = " & nInvDetId & " ORDER BY JOBNO", SysVar.TCon)
+                Using TDataAdapter As New VistaDBDataAdapter With {.SelectCommand = TCmd}
                 TDs = New DataSet
                 TDataAdapter.Fill(TDs, "JOBDET")
                 DbGJobDet.SetDataBinding(TDs, "JOBDET", True)
                 Restart = False
-                TDataAdapter.Dispose()
+                End Using
+                End Using
             Catch ex As Exception
-                MsgBox(ex.Message, MsgBoxStyle.Critical, "Jobs Hourly Invoicing Detail Database Connection - SQL Error")
+                If MsgBox(ex.Message, MsgBoxStyle.Critical Or MsgBoxStyle.RetryCancel, "Jobs Hourly Invoicing Detail Database Connection - SQL Error") = MsgBoxResult.Cancel Then Restart = False
             End Try
         End While
         Restart = False
