@@ -15,7 +15,7 @@ Public Class ViewPayDet
 
     'ViewDrAmt - Open Databases 
     Private Sub OpenDatabases()
-        Dim oDADrAmt As VistaDB.Provider.VistaDBDataAdapter
+        Dim oDADrAmt As VistaDB.Provider.VistaDBDataAdapter = Nothing
         Dim bResume As Boolean = True
         Dim oDSViewPayDet As System.Data.DataSet
         ' The column order fixes the grid's column indexes; INVTYPE must stay fifth for the
@@ -23,8 +23,8 @@ Public Class ViewPayDet
         Dim sSQLSetDrAmt As String = "DRIVERID, UNITNO, DRDATE, OWNID, INVTYPE, PAY, AMOUNT, OUTSTAND, AMTTOPAY, JOBNO, " & _
                                      "PICKFROM, DROPAT, DRAMTNUM"
 
-        ' Each failure shows the message, then the adapter and query are built again; the loop
-        ' only ends once the fill and the grid binding both succeed.
+        ' Each failure shows the message; on Retry the adapter and query are built again. The loop
+        ' ends once the fill and the grid binding both succeed, or when Cancel is chosen.
         While bResume = True
             Try
                 oDADrAmt = New VistaDB.Provider.VistaDBDataAdapter
@@ -48,7 +48,14 @@ Public Class ViewPayDet
                 bResume = False
                 oDADrAmt.Dispose()
             Catch ex As System.Exception
-                MsgBox(ex.Message & " " & ex.StackTrace, MsgBoxStyle.Critical, "Driver / Owner Payment Detail Database Connection - SQL Error")
+                If oDADrAmt IsNot Nothing Then
+                    If oDADrAmt.SelectCommand IsNot Nothing Then oDADrAmt.SelectCommand.Dispose()
+                    oDADrAmt.Dispose()
+                    oDADrAmt = Nothing
+                End If
+                If MsgBox(ex.Message & " " & ex.StackTrace, MsgBoxStyle.Critical Or MsgBoxStyle.RetryCancel, "Driver / Owner Payment Detail Database Connection - SQL Error") = MsgBoxResult.Cancel Then
+                    bResume = False
+                End If
             End Try
         End While
 
