@@ -18,26 +18,29 @@ Public Class ViewReceipt
     End Sub
 
     ''' <summary>
-    ''' Loads the invoice's rows and tries again after each error message until a load succeeds, so
-    ''' Load does not return before the grid is bound.
+    ''' Loads the invoice's rows and, after each error message, tries again while the user chooses
+    ''' Retry, so Load returns with the grid unbound only if the user cancels.
     ''' </summary>
     Private Sub OpenDatabases()
         Dim lServed As Boolean = True
         While lServed = True
             Try
-                Dim DbCMD As New VistaDBDataAdapter
+                Using DbCMD As New VistaDBDataAdapter
+                    Using DbSel As New VistaDBCommand("SELECT * FROM Trans Where INVOICE = " & nInvNo _
+                                                             , SysVar.TCon)
+                        DbCMD.SelectCommand = DbSel
+                        Dim data As New DataSet
+                        DbCMD.Fill(data, "TRANS")
 
-                DbCMD.SelectCommand = New VistaDBCommand("SELECT * FROM Trans Where INVOICE = " & nInvNo _
-                                                         , SysVar.TCon)
-                Dim data As New DataSet
-                DbCMD.Fill(data, "TRANS")
+                        DbGInvDet.SetDataBinding(data, "TRANS", True)
 
-                DbGInvDet.SetDataBinding(data, "TRANS", True)
-
-                lServed = False
-                DbCMD.Dispose()
+                        lServed = False
+                    End Using
+                End Using
             Catch ex As Exception
-                MsgBox(ex.Message, MsgBoxStyle.Critical, "Invoice Receipts Database Connection - SQL Error")
+                If MsgBox(ex.Message, MsgBoxStyle.Critical Or MsgBoxStyle.RetryCancel, "Invoice Receipts Database Connection - SQL Error") = MsgBoxResult.Cancel Then
+                    lServed = False
+                End If
             End Try
         End While
         lServed = 0
