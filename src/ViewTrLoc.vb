@@ -4,8 +4,8 @@ Imports VistaDB.Provider
 Public Class ViewTrLoc
 
     ''' <summary>
-    ''' Tries again after each error message until the trailer table loads, so Load does not return
-    ''' before the grid is bound.
+    ''' Tries again after each error message until the trailer table loads or the user cancels, so
+    ''' Load does not return before the grid is bound unless the user cancels.
     ''' </summary>
     Private Sub OpenDatabases()
         Dim lServed As Boolean = True
@@ -25,7 +25,10 @@ Public Class ViewTrLoc
                 lServed = False
                 DbCMD.Dispose()
             Catch ex As Exception
-                MsgBox(ex.Message, MsgBoxStyle.Critical, "Trailer Database Connection - SQL Error")
+                If MsgBox(ex.Message, MsgBoxStyle.Critical Or MsgBoxStyle.RetryCancel, _
+                          "Trailer Database Connection - SQL Error") = MsgBoxResult.Cancel Then
+                    Exit While
+                End If
             End Try
         End While
         lServed = 0
