@@ -26,9 +26,8 @@ Public Class FrmCellProv
                 TSql = New VistaDBDataAdapter
                 If cSrchStr.ToString.Trim.Length > 0 Then
                     ' Prefix match: "RO" becomes "RO%".
-                    cSrchStr = cSrchStr.ToString.Trim & "%"
                     TSql.SelectCommand = New VistaDBCommand("SELECT CELLPROVIDER, COMPANY, ATSMTP FROM CELLPROV WHERE CELLPROVIDER LIKE @SrchStr ORDER BY CELLPROVIDER", SysVar.TCon)
-                    TSql.SelectCommand.Parameters.AddWithValue("@SrchStr", cSrchStr.ToString)
+                    TSql.SelectCommand.Parameters.AddWithValue("@SrchStr", cSrchStr.ToString & "%")
                 Else
                     TSql.SelectCommand = New VistaDBCommand("SELECT CELLPROVIDER, COMPANY, ATSMTP FROM CELLPROV ORDER BY CELLPROVIDER", SysVar.TCon)
                 End If
@@ -39,7 +38,7 @@ Public Class FrmCellProv
                 TSql.Dispose()
                 TSql = Nothing
             Catch tErr As Exception
-                MsgBox(tErr.Message, MsgBoxStyle.Critical, "Cellular Provider Database Connection - SQL Error")
+                If MsgBox(tErr.Message, MsgBoxStyle.RetryCancel Or MsgBoxStyle.Critical, "Cellular Provider Database Connection - SQL Error") = MsgBoxResult.Cancel Then lRetry = False
             End Try
         Loop
         cSrchStr = Nothing
@@ -97,7 +96,7 @@ Public Class FrmCellProv
 
     Private Sub FrmCellProv_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         ' KeyPreview is on, so Enter moves to the next control like Tab in every field.
-        If e.KeyCode = System.Windows.Forms.Keys.Enter Then
+        If e.KeyCode = System.Windows.Forms.Keys.Enter AndAlso Not DbGCellProv.ContainsFocus Then
             e.Handled = True
             SendKeys.Send("{Tab}")
         End If
@@ -160,10 +159,11 @@ Public Class FrmCellProv
 
             If SysVar.TCellProvTable.Find("CELLPROVIDER:" & PrepareStr(cSearchProv.ToString), "CELLPROV_CELLPROVIDER", False, False) = True Then
                 If LockRecord(SysVar.TCellProvTable, "Cellular Provider Record") = True Then
+                    Dim nRowId As Long = SysVar.TCellProvTable.CurrentRow.RowId
                     SysVar.TCellProvTable.Delete()
                     SysVar.TCellProvTable.Post()
                     lDelCP = True
-                    SysVar.TCellProvTable.Unlock(SysVar.TCellProvTable.CurrentRow.RowId)
+                    SysVar.TCellProvTable.Unlock(nRowId)
                 Else
                     MsgBox("Cellular Provider Record Locked by Another User. CANNOT DELETE!", MsgBoxStyle.Critical, "Delete Cellular Provider Record")
                 End If

@@ -26,9 +26,8 @@ Public Class FrmCity
                 TSql = New VistaDBDataAdapter
                 If cSrchStr.ToString.Trim.Length > 0 Then
                     ' Prefix match: "TOR" becomes "TOR%".
-                    cSrchStr = cSrchStr.ToString.Trim & "%"
                     TSql.SelectCommand = New VistaDBCommand("SELECT ID, CITYNAME FROM CITY WHERE CITYNAME LIKE @SrchStr ORDER BY CITYNAME", SysVar.TCon)
-                    TSql.SelectCommand.Parameters.AddWithValue("@SrchStr", cSrchStr.ToString)
+                    TSql.SelectCommand.Parameters.AddWithValue("@SrchStr", cSrchStr.ToString & "%")
                 Else
                     TSql.SelectCommand = New VistaDBCommand("SELECT ID, CITYNAME FROM CITY ORDER BY CITYNAME", SysVar.TCon)
                 End If
@@ -39,7 +38,7 @@ Public Class FrmCity
                 TSql.Dispose()
                 TSql = Nothing
             Catch tErr As Exception
-                MsgBox(tErr.Message, MsgBoxStyle.Critical, "City Code Database Connection - SQL Error")
+                If MsgBox(tErr.Message, MsgBoxStyle.RetryCancel Or MsgBoxStyle.Critical, "City Code Database Connection - SQL Error") = MsgBoxResult.Cancel Then lRetry = False
             End Try
         Loop
         cSrchStr = Nothing
@@ -93,7 +92,7 @@ Public Class FrmCity
 
     Private Sub FrmCity_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         ' KeyPreview is on, so Enter moves to the next control like Tab in every field.
-        If e.KeyCode = System.Windows.Forms.Keys.Enter Then
+        If e.KeyCode = System.Windows.Forms.Keys.Enter AndAlso Not DbGCity.ContainsFocus Then
             e.Handled = True
             SendKeys.Send("{Tab}")
         End If
@@ -145,10 +144,11 @@ Public Class FrmCity
         If MsgBox("Delete City Record Selected?", MsgBoxStyle.YesNo, "Delete City Record") = MsgBoxResult.Yes Then
             If SysVar.TCityTable.Find("ID:" & SelectedId(), "CITY_ID", False, False) = True Then
                 If LockRecord(SysVar.TCityTable, "City Record") = True Then
+                    Dim nRowId As Long = SysVar.TCityTable.CurrentRow.RowId
                     SysVar.TCityTable.Delete()
                     SysVar.TCityTable.Post()
                     lDelCP = True
-                    SysVar.TCityTable.Unlock(SysVar.TCityTable.CurrentRow.RowId)
+                    SysVar.TCityTable.Unlock(nRowId)
                 Else
                     MsgBox("City Record Locked by Another User. CANNOT DELETE!", MsgBoxStyle.Critical, "Delete City Record")
                 End If
