@@ -25,8 +25,8 @@ Public Class FrmTruck
         ' Column 0 is the unit number: edit, delete, maintenance and HighlightRec read it by index.
         cFields = "UNITNO, VIN, SIXID, MAKE, MODEL, MODELYEAR, PLATENO, OWNID, INSTO, SAFETYTO, CURRLOC"
         cSearchStr = cSearch.ToString.Trim.ToUpper
-        ' The loop ends only after a successful fill. Each failure shows the error and runs the
-        ' same query again, so this never returns without a bound grid.
+        ' The loop ends after a successful fill. A failure shows the error; Retry runs the same
+        ' query again and Cancel leaves the grid bound as it was before.
         While lRetry
             Try
                 Dim ODA As New VistaDB.Provider.VistaDBDataAdapter
@@ -34,7 +34,6 @@ Public Class FrmTruck
                 ' full list ordered by UNITNO.
                 If cSearchStr.ToString.Trim.Length > 0 Then
                     ' A trailing % makes this a prefix match.
-                    cSearchStr = cSearchStr.ToString.Trim & "%"
                     If cWhich = "UNIT" Then
                         ODA.SelectCommand = New VistaDB.Provider.VistaDBCommand("SELECT " & cFields & " FROM TRUCK Where UNITNO Like @cSearch ORDER BY UNITNO", TCon)
                     ElseIf cWhich = "SIXID" Then
@@ -42,7 +41,7 @@ Public Class FrmTruck
                     Else
                         ODA.SelectCommand = New VistaDB.Provider.VistaDBCommand("SELECT " & cFields & " FROM TRUCK Where Upper(VIN) Like @cSearch ORDER BY VIN", TCon)
                     End If
-                    ODA.SelectCommand.Parameters.AddWithValue("@cSearch", cSearchStr.ToString)
+                    ODA.SelectCommand.Parameters.AddWithValue("@cSearch", cSearchStr.ToString & "%")
                 Else
                     ODA.SelectCommand = New VistaDB.Provider.VistaDBCommand("SELECT " & cFields & " FROM TRUCK ORDER BY UNITNO", TCon)
                 End If
@@ -53,7 +52,7 @@ Public Class FrmTruck
                 lRetry = False
                 ODA.Dispose()
             Catch ex As Exception
-                MsgBox(ex.Message, MsgBoxStyle.Critical, "Truck Database Connection - SQL Error")
+                If MsgBox(ex.Message, MsgBoxStyle.RetryCancel Or MsgBoxStyle.Critical, "Truck Database Connection - SQL Error") = MsgBoxResult.Cancel Then lRetry = False
             End Try
         End While
         lRetry = False
@@ -145,10 +144,11 @@ Public Class FrmTruck
                     ' If the unit is not found, nothing is deleted and no message is shown.
                     If TTruckTable.Find("UNITNO:" & PrepareStr(cTruckUnit.ToString), "TRUCK_UNITNO", False, False) Then
                         If LockRecord(TTruckTable, "Truck Record") Then
+                            Dim nRowId As Long = TTruckTable.CurrentRow.RowId
                             TTruckTable.Delete()
                             TTruckTable.Post()
                             lDelete = True
-                            TTruckTable.Unlock(TTruckTable.CurrentRow.RowId)
+                            TTruckTable.Unlock(nRowId)
                         Else
                             MsgBox("Truck Record Locked by Another User. CANNOT DELETE!", MsgBoxStyle.Critical, "Delete Truck Record")
                         End If
@@ -188,8 +188,8 @@ Public Class FrmTruck
     End Sub
 
     Private Sub FrmTruck_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
-        ' KeyPreview is on, so Enter in any control moves focus as Tab does.
-        If e.KeyCode = Keys.Enter Then
+        ' KeyPreview is on, so Enter in any control but the grid moves focus as Tab does.
+        If e.KeyCode = Keys.Enter AndAlso Not DbGTruck.ContainsFocus Then
             e.Handled = True
             SendKeys.Send("{Tab}")
         End If
@@ -308,9 +308,10 @@ Public Class FrmTruck
     Private Sub HighlightRec(ByVal cCode As String)
         'Move The Row Pointer
         Dim nTotRows As Integer = DbGTruck.Splits(0).Rows.Count
+        If nTotRows = 0 Then Exit Sub
         Dim nNewRow As Integer = DbGTruck.Row
         ' The search walks the grid in a circle, starting at the row after the current one. If no
-        ' row matches, the current row stays selected. It needs at least one row.
+        ' row matches, the current row stays selected. An empty grid returns above.
         Dim nNewBook As Integer = (nNewRow + 1) Mod nTotRows
         Dim cCodeTest As String
 
