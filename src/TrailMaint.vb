@@ -27,8 +27,8 @@ Public Class TrailMaint
             cEqUnitNo = SysFunc.FillInSpace(cEqUnitNo.ToString(), 12)
         End If
 
-        ' The query is retried after each error message, and lOK is cleared only once the fill and
-        ' binding succeed, so the screen never opens with an unbound grid.
+        ' The query is retried after each error message until the user cancels, and lOK is cleared
+        ' once the fill and binding succeed or the user chooses Cancel.
         While lOK
             Try
                 tDAdapter = New VistaDB.Provider.VistaDBDataAdapter
@@ -48,8 +48,8 @@ Public Class TrailMaint
                 lOK = False
                 tDAdapter.Dispose()
             Catch tExcept As Exception
-                MsgBox(tExcept.Message, MsgBoxStyle.Critical, _
-                       "Trailer Maintenance Database Connection - SQL Error")
+                If MsgBox(tExcept.Message, MsgBoxStyle.RetryCancel Or MsgBoxStyle.Critical, _
+                       "Trailer Maintenance Database Connection - SQL Error") = MsgBoxResult.Cancel Then lOK = False
             End Try
         End While
 
@@ -75,7 +75,7 @@ Public Class TrailMaint
     End Sub
 
     Private Sub TrailMaint_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
-        If e.KeyCode = Keys.Enter Then
+        If e.KeyCode = Keys.Enter AndAlso Not DbGEqMaint.ContainsFocus Then
             e.Handled = True
             SendKeys.Send("{Tab}")
         End If
@@ -137,10 +137,11 @@ Public Class TrailMaint
                     ' lock is obtained. The row is unlocked after Post.
                     If SysVar.TEqMaintTable.Find("EQMAINTID:" & CStr(nTId), "EQMAINT_EQMAINTID", False, False) Then
                         If DBFOpen.LockRecord(SysVar.TEqMaintTable, "Trailer Maintenance Record") = True Then
+                            Dim nRowId As Long = SysVar.TEqMaintTable.CurrentRow.RowId
                             SysVar.TEqMaintTable.Delete()
                             SysVar.TEqMaintTable.Post()
                             lDelOK = True
-                            SysVar.TEqMaintTable.Unlock(SysVar.TEqMaintTable.CurrentRow.RowId)
+                            SysVar.TEqMaintTable.Unlock(nRowId)
                         Else
                             MsgBox("Trailer Maintenance Record locked by another user. CANNOT DELETE!", _
                                    MsgBoxStyle.Critical, "Delete Trailer Maintenance Record")
@@ -192,9 +193,10 @@ Public Class TrailMaint
         Dim nTRow, nCRow, nNRow As Integer
 
         nTRow = DbGEqMaint.Splits(0).Rows.Count()
+        If nTRow = 0 Then Exit Sub
         nCRow = DbGEqMaint.Row
         ' The search starts one row after the current row and wraps round with Mod. If no row
-        ' matches, the grid stays on the current row. At least one row must exist.
+        ' matches, the grid stays on the current row. An empty grid returns above.
         nNRow = (nCRow + 1) Mod nTRow
 
         While nNRow <> nCRow

@@ -27,8 +27,8 @@ Public Class TruckMaint
             cTrUnitNo = SysFunc.FillInSpace(cTrUnitNo.ToString(), 12)
         End If
 
-        ' The query is retried after each error message, and lOK is cleared only once the fill and
-        ' binding succeed, so the screen never opens with an unbound grid.
+        ' The query is retried after each error message until the user cancels, and lOK is cleared
+        ' once the fill and binding succeed or the user chooses Cancel.
         While lOK
             Try
                 tDAdapter = New VistaDB.Provider.VistaDBDataAdapter
@@ -48,8 +48,8 @@ Public Class TruckMaint
                 lOK = False
                 tDAdapter.Dispose()
             Catch tExcept As Exception
-                MsgBox(tExcept.Message, MsgBoxStyle.Critical, _
-                       "Truck Maintenance Database Connection - SQL Error")
+                If MsgBox(tExcept.Message, MsgBoxStyle.RetryCancel Or MsgBoxStyle.Critical, _
+                       "Truck Maintenance Database Connection - SQL Error") = MsgBoxResult.Cancel Then lOK = False
             End Try
         End While
 
@@ -75,7 +75,7 @@ Public Class TruckMaint
     End Sub
 
     Private Sub TruckMaint_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
-        If e.KeyCode = Keys.Enter Then
+        If e.KeyCode = Keys.Enter AndAlso Not DbGTrMaint.ContainsFocus Then
             e.Handled = True
             SendKeys.Send("{Tab}")
         End If
@@ -137,10 +137,11 @@ Public Class TruckMaint
                     ' lock is obtained. The row is unlocked after Post.
                     If SysVar.TTrMaintTable.Find("MAINTID:" & CStr(nTId), "TRMAINT_MAINTID", False, False) Then
                         If DBFOpen.LockRecord(SysVar.TTrMaintTable, "Truck Maintenance Record") = True Then
+                            Dim nRowId As Long = SysVar.TTrMaintTable.CurrentRow.RowId
                             SysVar.TTrMaintTable.Delete()
                             SysVar.TTrMaintTable.Post()
                             lDelOK = True
-                            SysVar.TTrMaintTable.Unlock(SysVar.TTrMaintTable.CurrentRow.RowId)
+                            SysVar.TTrMaintTable.Unlock(nRowId)
                         Else
                             MsgBox("Truck Maintenance Record locked by another user. CANNOT DELETE!", _
                                    MsgBoxStyle.Critical, "Delete Truck Maintenance Record")
@@ -192,9 +193,10 @@ Public Class TruckMaint
         Dim nTRow, nCRow, nNRow As Integer
 
         nTRow = DbGTrMaint.Splits(0).Rows.Count()
+        If nTRow = 0 Then Exit Sub
         nCRow = DbGTrMaint.Row
         ' The search starts one row after the current row and wraps round with Mod. If no row
-        ' matches, the grid stays on the current row. At least one row must exist.
+        ' matches, the grid stays on the current row. An empty grid returns above.
         nNRow = (nCRow + 1) Mod nTRow
 
         While nNRow <> nCRow
