@@ -24,15 +24,15 @@ Public Class LookBook
         ' Column 0 is the booking number, the value Select hands back.
         cFilefld = "BOOKING, CUST_CODE, REFERENCE, CUTOFFDATE, DOCKCODE, PICKFROM, TOTALCONTAINERS"
         strIn = cSearch.ToString.Trim.ToUpper
-        ' The query is retried until Fill succeeds. Each failure shows the error and runs the same
-        ' query again.
+        ' The query is retried until Fill succeeds or the user cancels. Each failure shows the error
+        ' and runs the same query again.
         While bFlag
             Try
                 Dim da As New VistaDB.Provider.VistaDBDataAdapter
                 ' Blank input, such as the " " from View All, lists every booking in booking order.
                 If strIn.ToString.Trim.Length > 0 Then
                     ' A trailing wildcard turns the text into a prefix match.
-                    strIn = strIn.ToString.Trim & "%"
+                    strIn = cSearch.ToString.Trim.ToUpper & "%"
                     If cWhich = "CODE" Then
                         da.SelectCommand = New VistaDB.Provider.VistaDBCommand("SELECT " & cFilefld.ToString & " FROM BOOKING " & _
                         "Where BOOKING Like @SEARCH ORDER BY BOOKING", TCon)
@@ -51,7 +51,7 @@ Public Class LookBook
                 bFlag = False
                 da.Dispose()
             Catch ex As Exception
-                MsgBox(ex.Message, MsgBoxStyle.Critical, "Booking Database Connection - SQL Error")
+                If MsgBox(ex.Message, MsgBoxStyle.RetryCancel Or MsgBoxStyle.Critical, "Booking Database Connection - SQL Error") = MsgBoxResult.Cancel Then bFlag = False
             End Try
         End While
         bFlag = False : strIn = Nothing : cFilefld = Nothing
@@ -64,9 +64,9 @@ Public Class LookBook
 
 
     Private Sub LookBook_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
-        If e.KeyCode = Keys.Enter Then
-            ' Enter acts as Tab, and leaving a search box raises its Validating event, which runs
-            ' the search.
+        If e.KeyCode = Keys.Enter AndAlso Not DbGBook.ContainsFocus Then
+            ' Outside the grid, Enter acts as Tab, and leaving a search box raises its Validating
+            ' event, which runs the search.
             e.Handled = True : SendKeys.Send("{Tab}")
         End If
     End Sub
@@ -125,10 +125,10 @@ Public Class LookBook
     End Sub
 
     Private Sub btnSelect_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSelect.Click
-        ' With no current row, OK is still returned and iStrData keeps its previous value.
+        ' With no current row, nothing is chosen and the dialog stays open.
         If DbGBook.Bookmark >= 0 Then
-            iStrData = DbGBook(DbGBook.Bookmark, 0).ToString.Trim
-        End If : Me.DialogResult = Windows.Forms.DialogResult.OK
+            iStrData = DbGBook(DbGBook.Bookmark, 0).ToString.Trim : Me.DialogResult = Windows.Forms.DialogResult.OK
+        End If
     End Sub
 
     Private Sub txtSchId_Validating(ByVal sender As System.Object, ByVal e As CancelEventArgs) Handles txtSchId.Validating
