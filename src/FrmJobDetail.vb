@@ -41,7 +41,7 @@ Public Class FrmJobDetail
                 lError = False
                 sCmd.Dispose()
             Catch myerror As System.Exception
-                MsgBox(myerror.Message, MsgBoxStyle.Critical, "Job Moves Database Connection - SQL Error")
+                If MsgBox(myerror.Message, MsgBoxStyle.RetryCancel Or MsgBoxStyle.Critical, "Job Moves Database Connection - SQL Error") = MsgBoxResult.Cancel Then lError = False
             End Try
         End While
         cQuery = Nothing

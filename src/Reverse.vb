@@ -21,7 +21,7 @@ Public Class Reverse
     Private Sub LoadData()
         Dim fFlag As Boolean = True
         Dim lCust As String = txtSchCustCode.Text.ToString.Trim.ToUpper
-        ' After each error message the query is tried again, as in ApRev.
+        ' After each error message the query can be tried again or cancelled, as in ApRev.
         Do While fFlag = True
             Try
                 Dim pDa As New VistaDBDataAdapter
@@ -34,7 +34,7 @@ Public Class Reverse
                 fFlag = False
                 pDa.Dispose()
             Catch ex As Exception
-                MsgBox(ex.Message, MsgBoxStyle.Critical, "Customer Receipts Database Connection - SQL Error")
+                If MsgBox(ex.Message, MsgBoxStyle.RetryCancel Or MsgBoxStyle.Critical, "Customer Receipts Database Connection - SQL Error") = MsgBoxResult.Cancel Then fFlag = False
             End Try
         Loop
         fFlag = False

@@ -55,7 +55,7 @@ Public Class SchJobDet
                 lTrap = False
                 VDA.Dispose()
             Catch ex As Exception
-                MsgBox(ex.Message, MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "Job Dispatch Detail Database Connection - SQL Error")
+                If MsgBox(ex.Message, MsgBoxStyle.RetryCancel Or MsgBoxStyle.Critical, "Job Dispatch Detail Database Connection - SQL Error") = MsgBoxResult.Cancel Then lTrap = False
             End Try
         End While
         cStatement = Nothing

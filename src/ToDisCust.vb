@@ -47,7 +47,7 @@ Public Class ToDisCust
                 lTrap = False
                 VDA.Dispose()
             Catch ex As Exception
-                MsgBox(ex.Message, MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "Jobs To Dispatch Database Connection - SQL Error")
+                If MsgBox(ex.Message, MsgBoxStyle.RetryCancel Or MsgBoxStyle.Critical, "Jobs To Dispatch Database Connection - SQL Error") = MsgBoxResult.Cancel Then lTrap = False
             End Try
         End While
         cStatement = Nothing
