@@ -26,7 +26,9 @@ Public Class PrLetterH
         LoadSysLogoFile()
         If IO.File.Exists(cDataPath.ToString + "Logo.Bmp") Then
             Dim FhLogo As New IO.FileStream(cDataPath.ToString + "Logo.Bmp", IO.FileMode.Open, IO.FileAccess.Read)
-            PBox.Image = Image.FromStream(FhLogo)
+            Using imgLogo As Image = Image.FromStream(FhLogo)
+                PBox.Image = New Bitmap(imgLogo)
+            End Using
             FhLogo.Close()
             FhLogo = Nothing
         End If
