@@ -1,5 +1,7 @@
 Imports System.IO
 Imports System.Reflection
+Imports VistaDB
+Imports VistaDB.DDA
 
 ''' <summary>
 ''' One test per job of the invoice, receipt, report and payables forms of issues 12 and 14,
@@ -13,6 +15,7 @@ Public Class FormsInvoiceTests
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
+        If oOtherUser IsNot Nothing Then oOtherUser.Close()
         TestHelp.CloseSet()
     End Sub
 
@@ -190,6 +193,109 @@ Public Class FormsInvoiceTests
         f.Close()
     End Sub
 
+    Private oOtherUser As IVistaDBDatabase
+
+    ''' <summary>Another user's handle on the data set, holding the lock of the row of cTable that
+    ''' cKey finds in index cIndex.</summary>
+    Private Function LockByOtherUser(ByVal cTable As String, ByVal cKey As String, ByVal cIndex As String) As IVistaDBTable
+        oOtherUser = VistaDBEngine.Connections.OpenDDA().OpenDatabase(SysVar.iDataFilePath & SysVar.iDataFileName, VistaDBDatabaseOpenMode.NonexclusiveReadWrite, Nothing)
+        Dim t As IVistaDBTable = oOtherUser.OpenTable(cTable, False, False)
+        Assert.True(t.Find(cKey, cIndex, False, False))
+        t.Lock(t.CurrentRow.RowId)
+        Return t
+    End Function
+
+    ''' <summary>Presses Reverse and answers Yes to its question; every other box is closed. A
+    ''' reversal that asks again and again is let go (the lock released) after six boxes, so the
+    ''' count shows it. Returns the number of boxes shown.</summary>
+    Private Function ReverseHighlighted(ByVal f As Form, ByVal tLocked As IVistaDBTable) As Integer
+        Dim nBoxes As Integer = 0
+        TestHelp.Answer(Sub() Click(f, "btnReverse"),
+                        Sub(w)
+                            nBoxes += 1
+                            If nBoxes = 6 Then tLocked.Unlock(tLocked.CurrentRow.RowId)
+                            If AllButtons(w).Exists(Function(b) b.Text.Replace("&", "") = "Yes") Then Press(w, "Yes") Else Press(w, "OK")
+                        End Sub)
+        Return nBoxes
+    End Function
+
+    ''' <summary>A payable payment whose detail line another user holds is not reversed, and the
+    ''' reversal does not keep asking: the payment stays, as does the amount paid on the invoice,
+    ''' for a later reversal.</summary>
+    <Fact>
+    Public Sub PayablePaymentReversalStopsAtLockedLine()
+        SysVar.TVendorTable.Insert() : SysVar.TVendorTable.PutString("Vendor", "V1") : SysVar.TVendorTable.Post()
+        With SysVar.TPayableTable
+            .Insert() : .PutInt64("PayId", 1) : .PutString("Vendor", "V1") : .PutString("Status", "PAID")
+            .PutDouble("Total", 100) : .PutDouble("Amt_Paid", 100) : .PutDouble("OutStand", 0) : .Post()
+        End With
+        With SysVar.TPayCashTable
+            .Insert() : .PutInt64("PayTrans", 5) : .PutString("Vendor", "V1") : .PutDouble("Amount", 100) : .Post()
+        End With
+        With SysVar.TPayDetTable
+            .Insert() : .PutInt64("PayTrans", 5) : .PutInt64("PayId", 1) : .PutDouble("Amount", 100) : .Post()
+        End With
+        Dim tOther As IVistaDBTable = LockByOtherUser("PAYDET", "PAYTRANS:5", "PAYDET_PAYTRANS")
+        Dim f As New ApRev
+        TestHelp.Answer(Sub() f.Show(), Sub(w) Press(w, "OK"))
+        CType(Ctl(f, "txtSchVendor"), TextBox).Text = "V1"
+        CallPrivate(f, "txtSchVendor_Validating", f, New System.ComponentModel.CancelEventArgs)
+        Dim nBoxes As Integer = ReverseHighlighted(f, tOther)
+        f.Close()
+        Assert.True(nBoxes < 6)
+        Assert.True(SysVar.TPayCashTable.Find("PAYTRANS:5", "PAYCASH_PAYTRANS", False, False))
+        Assert.True(SysVar.TPayableTable.Find("PAYID:1", "PAYABLE_PAYID", False, False))
+        Assert.Equal(100.0, DBFOpen.GetDoubleData(SysVar.TPayableTable, "Amt_Paid"), 2)
+    End Sub
+
+    ''' <summary>The same for a driver/owner payment whose cleared item another user holds: the
+    ''' payment header stays, so the payment can be reversed once the item is free.</summary>
+    <Fact>
+    Public Sub OwnerPaymentReversalStopsAtLockedItem()
+        SysVar.TOwnerTable.Insert() : SysVar.TOwnerTable.PutString("OwnId", "OWN1") : SysVar.TOwnerTable.PutString("Name", "Road Owner") : SysVar.TOwnerTable.Post()
+        With SysVar.TDrPayHeadTable
+            .Insert() : .PutInt64("DrPayNum", 9) : .PutString("PaidType", "O") : .PutString("PaidTo", "OWN1") : .PutDateTime("PayDate", Now.Date) : .Post()
+        End With
+        With SysVar.TDrPayTable
+            .Insert() : .PutInt64("DrPayNum", 9) : .PutInt64("DrAmtNum", 3) : .PutString("PaidType", "O") : .PutString("PaidTo", "OWN1") : .Post()
+        End With
+        With SysVar.TDrAmtTable
+            .Insert() : .PutInt64("DrAmtNum", 3) : .PutInt64("DrPayNum", 9) : .PutString("OwnId", "OWN1") : .PutDouble("Amount", 250)
+            .PutDouble("AmtPaid", 250) : .PutDouble("Outstand", 0) : .PutString("DrStatus", "PAID") : .Post()
+        End With
+        Dim tOther As IVistaDBTable = LockByOtherUser("DRAMT", "DRAMTNUM:3", "DRAMT_DRAMTNUM")
+        Dim f As New RevDrPay
+        TestHelp.Answer(Sub() f.Show(), Sub(w) Press(w, "OK"))
+        CType(Ctl(f, "txtSchId"), TextBox).Text = "OWN1"
+        CallPrivate(f, "txtSchId_Validating", f, New System.ComponentModel.CancelEventArgs)
+        Dim nBoxes As Integer = ReverseHighlighted(f, tOther)
+        f.Close()
+        Assert.True(nBoxes < 6)
+        Assert.True(SysVar.TDrPayHeadTable.Find("DRPAYNUM:9", "DRPAYHEAD_DRPAYNUM", False, False))
+    End Sub
+
+    ''' <summary>A payment on a payable invoice that another user holds is not posted: no cash or
+    ''' detail row without the invoice's balance.</summary>
+    <Fact>
+    Public Sub PayablePaymentOnLockedInvoiceIsNotPosted()
+        With SysVar.TPayableTable
+            .Insert() : .PutInt64("PayId", 1) : .PutString("Vendor", "V1") : .PutString("Status", "DUE")
+            .PutDouble("Total", 80) : .PutDouble("Amt_Paid", 0) : .PutDouble("OutStand", 80) : .Post()
+        End With
+        LockByOtherUser("PAYABLE", "PAYID:1", "PAYABLE_PAYID")
+        Using f As New PayOnePay(1)
+            f.Show()
+            TestHelp.Answer(Sub() Click(f, "btnPost"),
+                            Sub(w)
+                                If AllButtons(w).Exists(Function(b) b.Text.Replace("&", "") = "Yes") Then Press(w, "Yes") Else Press(w, "OK")
+                            End Sub)
+        End Using
+        SysVar.TPayCashTable.First()
+        Assert.True(SysVar.TPayCashTable.EndOfTable)
+        SysVar.TPayDetTable.First()
+        Assert.True(SysVar.TPayDetTable.EndOfTable)
+    End Sub
+
     <Fact>
     Public Sub PayablesListTotalsByVendor()
         For Each n As Double In {80.5, 19.25}
@@ -290,5 +396,127 @@ Public Class FormsInvoiceTests
                         End Sub)
         f.Close()
         Assert.Contains("Dispatch Desk", cText)
+    End Sub
+    ''' <summary>Another user's lock on a transaction row stops the reopen at once.</summary>
+    <Fact>
+    Public Sub ReopenStopsAtTransactionLockedByAnotherUser()
+        AddCustomer()
+        AddInvoice(1, True, 150)
+        ' Dated inside the fiscal year, so the reopen deletes the rows instead of reversing them.
+        SysVar.TSysValueTable.First()
+        AddTrans(1, 1, "I", 150, 0)
+        SysVar.TTransTable.PutDateTime("TransDate", SysVar.TSysValueTable.Get("FiscalStart").Value)
+        SysVar.TTransTable.Post()
+        Dim db2 As VistaDB.DDA.IVistaDBDatabase = VistaDB.DDA.VistaDBEngine.Connections.OpenDDA().OpenDatabase(SysVar.iDataFilePath & SysVar.iDataFileName, VistaDB.VistaDBDatabaseOpenMode.NonexclusiveReadWrite, Nothing)
+        Try
+            Dim tOther As VistaDB.DDA.IVistaDBTable = db2.OpenTable("TRANS", False, False)
+            Assert.True(tOther.Find("TRANSNO:1", "TRANS_TRANSNO", False, False))
+            tOther.Lock(tOther.CurrentRow.RowId)
+            Dim f As New FrmInv
+            TestHelp.Answer(Sub() f.Show(), Sub(w) Press(w, "OK"))
+            Dim nLockMsgs As Integer = 0
+            TestHelp.Answer(Sub() CallPrivate(f, "mnuPostReOpen_Click", f, EventArgs.Empty),
+                            Sub(w)
+                                ' Before the mend every pass met the lock again; after the third
+                                ' message the other user lets go, so such a run ends.
+                                If w.Text = "Record lock failed" Then nLockMsgs += 1
+                                If nLockMsgs = 3 Then tOther.Unlock(tOther.CurrentRow.RowId)
+                                If AllButtons(w).Exists(Function(b) b.Text.Replace("&", "") = "Yes") Then Press(w, "Yes") Else Press(w, "OK")
+                            End Sub)
+            f.Close()
+            Assert.Equal(1, nLockMsgs)
+            Assert.True(SysVar.TTransTable.Find("TRANSNO:1", "TRANS_TRANSNO", False, False))
+            Assert.True(SysFunc.IsInvoicePosted(1))
+        Finally
+            db2.Close()
+        End Try
+    End Sub
+
+    ''' <summary>A credit note keeps its sign when the first save is declined, and an amount
+    ''' already split into net and tax is not split again.</summary>
+    <Fact>
+    Public Sub CreditNoteSavedAfterDeclinedSaveLowersBalance()
+        AddCustomer()
+        AddInvoice(1, True, 105)
+        AddTrans(1, 1, "I", 100, 5)
+        SysVar.TInvDetTable.Insert()
+        SysVar.TInvDetTable.PutInt64("InvDetId", 1)
+        SysVar.TInvDetTable.PutInt64("Invoice", 1)
+        SysVar.TInvDetTable.PutDouble("Amount", 100)
+        SysVar.TInvDetTable.PutDouble("Gst", 5)
+        SysVar.TInvDetTable.PutDouble("Total", 105)
+        SysVar.TInvDetTable.Post()
+        Dim d As New DbCrDet(1, 1, "CREDIT")
+        TestHelp.Answer(Sub() d.Show(), Sub(w) Press(w, "OK"))
+        ' 105.00 with tax at 5% is 100.00 net and 5.00 tax, however often the field is left.
+        Ctl(d, "C1NAdjAmt").Value = 105
+        CallPrivate(d, "C1NAdjAmt_Validating", d, New System.ComponentModel.CancelEventArgs)
+        CallPrivate(d, "C1NAdjAmt_Validating", d, New System.ComponentModel.CancelEventArgs)
+        Assert.Equal(100.0, CDbl(Ctl(d, "C1NAdjAmt").Value), 2)
+        Assert.Equal(105.0, CDbl(Ctl(d, "C1NTotAdj").Value), 2)
+        TestHelp.Answer(Sub() Click(d, "btnSave"), Sub(w) Press(w, "No"))
+        TestHelp.Answer(Sub() Click(d, "btnSave"), Sub(w) Press(w, "Yes"))
+        d.Close()
+        Assert.Equal(0.0, CDbl(SysFunc.GetInvoiceBalance(1)), 2)
+
+        AddInvoice(2, True, 50)
+        AddTrans(2, 2, "I", 50, 0)
+        Dim n As New DCInvDet(2, "CREDIT")
+        TestHelp.Answer(Sub() n.Show(), Sub(w) Press(w, "OK"))
+        Ctl(n, "C1NAdjAmt").Value = 20
+        Ctl(n, "C1NTotAdj").Value = 20
+        TestHelp.Answer(Sub() Click(n, "btnSave"), Sub(w) Press(w, "No"))
+        TestHelp.Answer(Sub() Click(n, "btnSave"), Sub(w) Press(w, "Yes"))
+        n.Close()
+        Assert.Equal(30.0, CDbl(SysFunc.GetInvoiceBalance(2)), 2)
+    End Sub
+
+    ''' <summary>Saving an invoice header keeps its remarks and its own tax-exempt flag.</summary>
+    <Fact>
+    Public Sub InvoiceHeaderSaveKeepsRemarksAndTaxFlag()
+        AddCustomer()
+        AddInvoice(1, False, 0)
+        SysVar.TInvoiceTable.PutString("Remarks", "Deliver to dock 4")
+        SysVar.TInvoiceTable.PutBoolean("GstYn", True)
+        SysVar.TInvoiceTable.Post()
+        Dim f As New InvHead(1, False, " ", "EDIT")
+        TestHelp.Answer(Sub() f.Show(), Sub(w) Press(w, "OK"))
+        ' Leaving the customer code box, as every save does, looks the customer up again.
+        TestHelp.Answer(Sub() CallPrivate(f, "txtCust_Code_Validating", f, New System.ComponentModel.CancelEventArgs), Sub(w) Press(w, "OK"))
+        TestHelp.Answer(Sub() Click(f, "btnSave"), Sub(w) Press(w, "OK"))
+        f.Close()
+        Assert.True(SysVar.TInvoiceTable.Find("INVOICE:1", "INVOICE_INVOICE", False, False))
+        Assert.Equal("Deliver to dock 4", DBFOpen.GetStrData(SysVar.TInvoiceTable, "Remarks").Trim)
+        Assert.True(DBFOpen.GetBooleanData(SysVar.TInvoiceTable, "GstYn"))
+    End Sub
+
+    <Fact>
+    Public Sub TransactionListNamesBadDebtsOwnCustomer()
+        AddCustomer()
+        SysVar.TCustomerTable.Insert()
+        SysVar.TCustomerTable.PutString("Cust_Code", "CUST2")
+        SysVar.TCustomerTable.PutString("Company", "Harbour Lines")
+        SysVar.TCustomerTable.PutString("Currency", "CDN")
+        SysVar.TCustomerTable.Post()
+        AddTrans(1, 1, "I", 100, 0)
+        SysVar.TTransTable.PutDateTime("TransDate", #3/2/2026#)
+        SysVar.TTransTable.Post()
+        AddInvoice(2, True, 80)
+        SysVar.TInvoiceTable.PutString("Cust_Code", "CUST2")
+        SysVar.TInvoiceTable.PutBoolean("BadDebt", True)
+        SysVar.TInvoiceTable.PutDateTime("AsOfBD", #3/5/2026#)
+        SysVar.TInvoiceTable.Post()
+        Dim f As New PrTransList
+        TestHelp.Answer(Sub() f.Show(), Sub(w) Press(w, "OK"))
+        Ctl(f, "C1DFromDate").Value = #3/1/2026#
+        Ctl(f, "C1DToDate").Value = #3/31/2026#
+        Dim cText As String = ""
+        TestHelp.Answer(Sub() Click(f, "btnPreview"),
+                        Sub(w)
+                            If TypeOf w Is PreviewNew Then cText = DocText(f)
+                            w.Close()
+                        End Sub)
+        f.Close()
+        Assert.Contains("Harbour Lines   CUST2", cText)
     End Sub
 End Class

@@ -134,6 +134,52 @@ Public Class FormsStartTests
     End Sub
 
     <Fact>
+    Public Sub ChgPass_BlankNewPasswordKeepsTheStoredOne()
+        Using f As New ChgPass
+            f.Show()
+            Ctl(Of TextBox)(f, "txtPassword").Text = "adminsys"
+            Click(f, "btnLogin")
+        End Using
+        Assert.True(SysVar.TPasswdTable.Find("LOGINID:" & SysFunc.PrepareStr(SysFunc.FillInSpace("ADMINSYS", 10)), "LOGINID", False, False))
+        Assert.Equal("ADMINSYS", DBFOpen.GetStrData(SysVar.TPasswdTable, "Password").ToString.Trim)
+    End Sub
+
+    ''' <summary>Re-index and Backup need the file alone; they say so and close when it cannot be
+    ''' opened, and Backup refuses the data folder itself as the destination.</summary>
+    <Fact>
+    Public Sub ReIndexAndBackup_MissingFileOrDataFolder_AreRefusedWithAMessage()
+        ' As the File menu does, the set is closed first.
+        TestHelp.CloseSet()
+        Dim aTitles As New List(Of String)
+        Dim Run = Sub(f As Form, oAnswer As Action(Of Form))
+                      aTitles.Clear()
+                      ' A screen still up once shown is used (or else closed); messages are closed.
+                      AddHandler f.Shown, Sub()
+                                              If oAnswer IsNot Nothing Then oAnswer(f)
+                                              f.Close()
+                                          End Sub
+                      TestHelp.Answer(Sub() f.ShowDialog(), Sub(w)
+                                                                If w Is f Then Exit Sub
+                                                                aTitles.Add(w.Text)
+                                                                w.Close()
+                                                            End Sub)
+                      f.Dispose()
+                  End Sub
+        Dim cFile As String = SysVar.iDataFileName
+        SysVar.iDataFileName = "MISSING.VDB5"
+        Run(New ReIndex(False), Nothing)
+        Assert.Contains("System Data File Access", aTitles)
+        Run(New Backup, Nothing)
+        Assert.Contains("System Data File Access", aTitles)
+        SysVar.iDataFileName = cFile
+        Run(New Backup, Sub(w)
+                            Ctl(Of TextBox)(w, "txtPath").Text = SysVar.iDataFilePath
+                            Ctl(Of Button)(w, "btnBackup").PerformClick()
+                        End Sub)
+        Assert.Contains("Folder and File Name Validation", aTitles)
+    End Sub
+
+    <Fact>
     Public Sub FrmFiscalDates_SetsThePostingPeriod()
         Dim dDay As New Date(2031, 3, 15)
         Using f As New FrmFiscalDates
@@ -157,6 +203,24 @@ Public Class FormsStartTests
             Assert.Equal(DialogResult.OK, f.DialogResult)
         End Using
         Assert.Equal("J1", SysVar.iRetJobNo.Trim)
+    End Sub
+
+    <Fact>
+    Public Sub LookJob_EmptyListHandsBackNoJob()
+        ' CUST9 has no open job. Select leaves the dialog open rather than handing back what an
+        ' earlier lookup left, and after a job is added that the list does not show (EditJob
+        ' returns OK) the list stays empty.
+        SysVar.iStrData = "OLD"
+        Using f As New LookJob("CUST9", "", "CDN")
+            f.Show()
+            Click(f, "btnSelect")
+            Assert.Equal(DialogResult.None, f.DialogResult)
+            TestHelp.Answer(Sub() Ctl(Of Button)(f, "btnAdd").PerformClick(),
+                            Sub(w)
+                                If TypeOf w Is EditJob Then w.DialogResult = DialogResult.OK Else w.Close()
+                            End Sub)
+            Assert.Equal(0, Ctl(Of C1.Win.C1TrueDBGrid.C1TrueDBGrid)(f, "DbGJob").Splits(0).Rows.Count)
+        End Using
     End Sub
 
     <Fact>

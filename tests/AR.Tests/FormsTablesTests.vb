@@ -70,6 +70,92 @@ Public Class FormsTablesTests
         Assert.Equal("BETA", SysVar.iStrData)
     End Sub
 
+    ''' <summary>Select on an empty search result picks nothing: the dialog stays open, and Exit
+    ''' then hands back no code, not the one picked before.</summary>
+    <Fact>
+    Public Sub LookTerm_SelectOnEmptyListReturnsNoCode()
+        SysVar.iStrData = "DOCK1"
+        Dim rSelect As DialogResult
+        Dim r As DialogResult
+        Using f As New LookTerm("ZZ")
+            TestHelp.Answer(Sub() r = f.ShowDialog(),
+                            Sub(d)
+                                Ctl(Of Button)(d, "btnSelect").PerformClick()
+                                rSelect = d.DialogResult
+                                Ctl(Of Button)(d, "BtnExit").PerformClick()
+                            End Sub)
+        End Using
+        Assert.Equal(DialogResult.None, rSelect)
+        Assert.Equal(DialogResult.No, r)
+        Assert.Equal(" ", SysVar.iStrData)
+    End Sub
+
+    ''' <summary>A list whose query keeps failing shows its error with Retry and Cancel: Retry runs
+    ''' the query again, Cancel leaves the screen open with an empty list.</summary>
+    <Fact>
+    Public Sub FrmTerminal_SqlErrorOffersRetryAndCancel()
+        SysVar.TCon.Close()
+        Dim nBoxes As Integer = 0
+        Using f As New FrmTerminal
+            TestHelp.Answer(Sub() f.Show(),
+                            Sub(d)
+                                nBoxes += 1
+                                ' A box with no way out would come back for ever: the connection
+                                ' is given back after a few, so that such a run still ends.
+                                If nBoxes = 4 Then SysVar.TCon.Open()
+                                Press(d, If(nBoxes = 1, "Retry", "Cancel"))
+                            End Sub)
+            Assert.Equal(2, nBoxes)
+            Assert.True(f.Visible)
+            Assert.Equal(0, Ctl(Of C1.Win.C1TrueDBGrid.C1TrueDBGrid)(f, "DbGTerm").Splits(0).Rows.Count)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub LookTrOwn_SelectOnEmptyListKeepsDialogOpen()
+        ' The ID an earlier look-up left behind.
+        SysVar.iStrData = "OWN1"
+        Using f As New LookTrOwn("ZZ")
+            Dim r As DialogResult
+            TestHelp.Answer(Sub() r = f.ShowDialog(),
+                            Sub(d)
+                                Ctl(Of Button)(d, "btnSelect").PerformClick()
+                                If d.DialogResult = DialogResult.None Then Ctl(Of Button)(d, "BtnExit").PerformClick()
+                            End Sub)
+            Assert.Equal(DialogResult.No, r)
+        End Using
+    End Sub
+
+    ''' <summary>A list whose query fails shows the error with Retry and Cancel: Cancel opens the
+    ''' screen without rows, Retry runs the query again once the database answers.</summary>
+    <Fact>
+    Public Sub FrmOwn_FailingQueryCanBeCancelledOrRetried()
+        With SysVar.TOwnerTable
+            .Insert() : .PutString("OwnId", "O1") : .PutString("Name", "ONE") : .Post()
+        End With
+        Dim nBoxes As Integer
+        SysVar.TCon.Close()
+        Using f As New FrmOwn
+            TestHelp.Answer(Sub() f.Show(),
+                            Sub(d)
+                                nBoxes += 1
+                                ' Only so that a box without Cancel cannot repeat forever.
+                                If nBoxes = 3 Then SysVar.TCon = DBFOpen.ReturnConn(SysVar.TCon, "R")
+                                Press(d, "Cancel")
+                            End Sub)
+            Assert.Equal(1, nBoxes)
+            Dim g = Ctl(Of C1.Win.C1TrueDBGrid.C1TrueDBGrid)(f, "DbGOwn")
+            Assert.Equal(0, g.Splits(0).Rows.Count)
+
+            TestHelp.Answer(Sub() Ctl(Of Button)(f, "btnBrowse").PerformClick(),
+                            Sub(d)
+                                SysVar.TCon = DBFOpen.ReturnConn(SysVar.TCon, "R")
+                                Press(d, "Retry")
+                            End Sub)
+            Assert.Equal(1, g.Splits(0).Rows.Count)
+        End Using
+    End Sub
+
     <Fact>
     Public Sub CustChg_RenamesCodeInEveryTable()
         With SysVar.TCustomerTable
@@ -116,6 +202,21 @@ Public Class FormsTablesTests
         End Using
         Assert.Equal("Customer Code Validation;", cMsg)
         Assert.Equal(1L, Count("SELECT COUNT(*) FROM CUSTOMER WHERE CUST_CODE = 'OLD'"))
+    End Sub
+
+    ''' <summary>Edit on the payable types list with no type on file opens nothing.</summary>
+    <Fact>
+    Public Sub FrmApType_EditWithEmptyListDoesNothing()
+        Dim cShown As String = ""
+        Using f As New FrmApType
+            f.Show()
+            TestHelp.Answer(Sub() Ctl(Of Button)(f, "btnEdit").PerformClick(),
+                            Sub(d)
+                                cShown &= d.Text & ";"
+                                d.Close()
+                            End Sub)
+        End Using
+        Assert.Equal("", cShown)
     End Sub
 
     ''' <summary>Other equipment maintenance: "Apply GST" on 300.00 charges GST 15.00, and a record

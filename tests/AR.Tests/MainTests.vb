@@ -125,6 +125,22 @@ Public Class MainTests
     End Sub
 
     <Fact>
+    Public Sub FrmMain_SystemDefaults_TitleShowsTheSavedCompany()
+        Using fMain As New FrmMain
+            TestHelp.Answer(Sub() fMain.mnuSystemSysDefaults.PerformClick(),
+                            Sub(w)
+                                If TypeOf w Is SysValue Then
+                                    Ctl(Of TextBox)(w, "txtCompany").Text = "TEST CARTAGE"
+                                    Ctl(Of Button)(w, "btnSave").PerformClick()
+                                Else
+                                    w.Close()
+                                End If
+                            End Sub)
+            Assert.Contains("TEST CARTAGE", fMain.Text)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub PrBadDebt_ListsOnlyBadDebtsOfTheCurrencyWithBalanceFromTrans()
         With SysVar.TCustomerTable
             .Insert() : .PutString("Cust_Code", "CUST1") : .PutString("Company", "FIRST HAULAGE") : .Post()
@@ -230,6 +246,117 @@ Public Class MainTests
         End Using
         Assert.True(SysVar.TJobNoTable.Find("JOBNO:" & SysFunc.PrepareStr(SysFunc.FillInSpace("J1", 10)), "JOBNO_JOBNO", False, False))
         Assert.True(DBFOpen.GetBooleanData(SysVar.TJobNoTable, "Complete"))
+    End Sub
+
+    <Fact>
+    Public Sub SqlErrorBox_CancelEndsTheRetries()
+        ' With the read connection closed every grid query fails. Cancel in the error box ends
+        ' the retries, once per query; were a box shown a third time the connection is opened
+        ' again, so that a screen that only retries still ends.
+        Dim Boxes = Function(f As Form, cButton As String) As Integer
+                        Dim n As Integer = 0
+                        SysVar.TCon.Close()
+                        TestHelp.Answer(Sub()
+                                            f.Show()
+                                            If cButton IsNot Nothing Then Ctl(Of Button)(f, cButton).PerformClick()
+                                        End Sub,
+                                        Sub(w)
+                                            If w.Text.EndsWith("SQL Error") Then
+                                                n += 1
+                                                If n = 3 Then SysVar.TCon = DBFOpen.ReturnConn(SysVar.TCon, "R")
+                                                Press(w, "Cancel")
+                                            Else
+                                                w.Close()
+                                            End If
+                                        End Sub)
+                        ' Closing may run a query again (Dispatch reloads when its date box is left).
+                        TestHelp.Answer(Sub() f.Close(), Sub(w) Press(w, "Cancel"))
+                        f.Dispose()
+                        SysVar.TCon = DBFOpen.ReturnConn(SysVar.TCon, "R")
+                        Return n
+                    End Function
+        ' The dispatch board asks for its jobs, then for its trucks.
+        Assert.Equal(2, Boxes(New Dispatch, Nothing))
+        Assert.Equal(1, Boxes(New FrmJob("", "JOBNO_ID"), Nothing))
+        Assert.Equal(1, Boxes(New LookJob("CUST1", "", "CDN"), Nothing))
+        Assert.Equal(1, Boxes(New MsgScr, Nothing))
+        Assert.Equal(1, Boxes(New ViewTrLoc, Nothing))
+        Assert.Equal(1, Boxes(New ViewJobDet(1), Nothing))
+        Assert.Equal(1, Boxes(New PrBookDet, "btnPreview"))
+    End Sub
+
+    <Fact>
+    Public Sub DrPay_OlderMoveLeavesTheTrucksNewerLocation()
+        With SysVar.TJobNoTable
+            .Insert() : .PutString("JobNo", "J1") : .PutInt64("Id", 1) : .PutString("Cust_Code", "CUST1") : .Post()
+        End With
+        With SysVar.TTruckTable
+            .Insert() : .PutString("UnitNo", "T1") : .PutString("CurrLoc", "YARD A") : .PutDateTime("LastMove", Today) : .Post()
+        End With
+        ' A move of T1 dated five days back is saved; the other questions are answered No.
+        Using f As New DrPay(0, "J1", "ADD")
+            TestHelp.Answer(Sub()
+                                f.Show()
+                                Ctl(Of C1.Win.C1Input.C1DateEdit)(f, "C1DDrDate").Value = Today.AddDays(-5)
+                                Ctl(Of TextBox)(f, "txtUnitNo").Text = "T1"
+                                Ctl(Of TextBox)(f, "txtDropAt").Text = "PORT B"
+                                Ctl(Of Button)(f, "btnSave").PerformClick()
+                            End Sub, Sub(w) Press(w, "No"))
+        End Using
+        Assert.True(SysVar.TTruckTable.Find("UNITNO:" & SysFunc.PrepareStr(SysFunc.FillInSpace("T1", 12)), "TRUCK_UNITNO", False, False))
+        Assert.Equal("YARD A", DBFOpen.GetStrData(SysVar.TTruckTable, "CurrLoc").Trim)
+        Assert.Equal(Today, CDate(SysVar.TTruckTable.Get("LastMove").Value))
+    End Sub
+
+    <Fact>
+    Public Sub DrPayHead_SavesTheAmountOfTheItemsItClears()
+        ' Open items of driver D1, 10 and 40 days old. The screen opens on the last 30 days and
+        ' its To date is left; then only the From date goes back 60 days, and the payment is
+        ' posted.
+        With SysVar.TDrAmtTable
+            .Insert() : .PutInt64("DrAmtNum", 1) : .PutString("DriverId", "D1") : .PutDateTime("DrDate", Today.AddDays(-10))
+            .PutString("InvType", "I") : .PutString("DrStatus", "OPEN") : .PutBoolean("Pay", True) : .PutBoolean("PayHourly", False)
+            .PutDouble("Amount", 100) : .Post()
+            .Insert() : .PutInt64("DrAmtNum", 2) : .PutString("DriverId", "D1") : .PutDateTime("DrDate", Today.AddDays(-40))
+            .PutString("InvType", "I") : .PutString("DrStatus", "OPEN") : .PutBoolean("Pay", True) : .PutBoolean("PayHourly", False)
+            .PutDouble("Amount", 50) : .Post()
+        End With
+        Using f As New DrPayHead("DRIVER", "D1", "ADD")
+            TestHelp.Answer(Sub()
+                                f.Show()
+                                f.ValidateChildren()
+                                Ctl(Of C1.Win.C1Input.C1DateEdit)(f, "C1DFromDate").Value = Today.AddDays(-60)
+                                Ctl(Of Button)(f, "btnSave").PerformClick()
+                            End Sub, Sub(w) Press(w, If(w.Text.StartsWith("Post Payment"), "Yes", "No")))
+        End Using
+        SysVar.TDrPayHeadTable.First()
+        Assert.False(SysVar.TDrPayHeadTable.EndOfTable)
+        Assert.Equal(150.0, DBFOpen.GetDoubleData(SysVar.TDrPayHeadTable, "CheqAmt"))
+        Assert.Equal(2L, SysVar.TDrPayTable.RowCount)
+    End Sub
+
+    <Fact>
+    Public Sub EditBook_RefusedEntriesAreNotKept()
+        ' B1 is on file. A new booking typed with that number loses the number, not its customer;
+        ' a negative container count goes back to the last one (0), so the total stays 0.
+        With SysVar.TCustomerTable
+            .Insert() : .PutString("Cust_Code", "CUST1") : .PutString("Company", "FIRST HAULAGE") : .PutString("Currency", "CDN") : .Post()
+        End With
+        With SysVar.TBookingTable
+            .Insert() : .PutString("Booking", "B1") : .PutString("Cust_Code", "CUST1") : .Post()
+        End With
+        Using f As New EditBook(" ", True, "ADD")
+            TestHelp.Answer(Sub()
+                                f.Show()
+                                Ctl(Of TextBox)(f, "txtCust_Code").Text = "CUST1"
+                                Ctl(Of TextBox)(f, "txtBooking").Text = "B1"
+                                Ctl(Of C1.Win.C1Input.C1NumericEdit)(f, "C1NContainers1").Value = -3
+                                f.ValidateChildren()
+                            End Sub)
+            Assert.Equal("CUST1", Ctl(Of TextBox)(f, "txtCust_Code").Text)
+            Assert.Equal("", Ctl(Of TextBox)(f, "txtBooking").Text)
+            Assert.Equal(0.0, CDbl(Ctl(Of C1.Win.C1Input.C1NumericEdit)(f, "C1NTotalContainers").Value))
+        End Using
     End Sub
 
 End Class
