@@ -131,26 +131,32 @@ Public Class CustChg
         Cursor.Current = Cursors.WaitCursor
         Me.btnChg.Enabled = False
         Me.btnExit.Enabled = False
+        Dim DBCon As New VistaDBConnection
+        Dim lDone As Boolean = False
         Try
-            ' The UPDATEs run one after another with no rollback. If one throws, the later ones
-            ' are skipped while the earlier tables already hold the new code.
-            Dim DBCon As New VistaDBConnection
+            ' The UPDATEs run one after another in one transaction. If one throws, the later ones
+            ' are skipped and the connection is closed uncommitted, so no table keeps the new code.
             DBCon.ConnectionString = DBFOpen.ConStr("W")
             DBCon.Open()
+            Dim DBTrans As VistaDBTransaction = DBCon.BeginTransaction()
             For Each cUpdate As String In aUpdates
                 Dim DBCmd As New VistaDBCommand("UPDATE " & cUpdate, DBCon)
+                DBCmd.Transaction = DBTrans
                 DBCmd.Parameters.AddWithValue("@ToCode", tocust.ToString)
                 DBCmd.Parameters.AddWithValue("@FromCode", fromcust.ToString)
                 DBCmd.ExecuteNonQuery()
                 DBCmd.Dispose()
             Next
+            DBTrans.Commit()
+            lDone = True
             DBCon.Close()
-            DBCon.Dispose()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "Customer Database Connection - SQL Error")
+        Finally
+            DBCon.Dispose()
         End Try
 
-        MsgBox("Customer Code Change Complete", MsgBoxStyle.OkOnly, "Change Customer Code")
+        If lDone Then MsgBox("Customer Code Change Complete", MsgBoxStyle.OkOnly, "Change Customer Code")
         Me.btnChg.Enabled = True
         Me.btnExit.Enabled = True
         Me.txtFromCustCode.Clear()
