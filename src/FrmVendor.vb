@@ -24,10 +24,9 @@ Public Class FrmVendor
             Try
                 TSql = New VistaDBDataAdapter
                 If cSrchStr.ToString.Trim.Length > 0 Then
-                    ' Adding the wildcard makes this a prefix match, so "AB" becomes "AB%".
-                    cSrchStr = cSrchStr.ToString.Trim & "%"
                     TSql.SelectCommand = New VistaDBCommand("SELECT " & cFields & " FROM VENDOR Where VENDOR Like @SrchStr ORDER BY VENDOR", SysVar.TCon)
-                    TSql.SelectCommand.Parameters.AddWithValue("@SrchStr", cSrchStr.ToString)
+                    ' Adding the wildcard makes this a prefix match, so "AB" becomes "AB%".
+                    TSql.SelectCommand.Parameters.AddWithValue("@SrchStr", cSrchStr.ToString & "%")
                 Else
                     TSql.SelectCommand = New VistaDBCommand("SELECT " & cFields & " FROM VENDOR ORDER BY VENDOR", SysVar.TCon)
                 End If
@@ -38,7 +37,7 @@ Public Class FrmVendor
                 TSql.Dispose()
                 TSql = Nothing
             Catch tErr As Exception
-                MsgBox(tErr.Message, MsgBoxStyle.Critical, "Vendor Database Connection - SQL Error")
+                If MsgBox(tErr.Message, MsgBoxStyle.RetryCancel Or MsgBoxStyle.Critical, "Vendor Database Connection - SQL Error") = MsgBoxResult.Cancel Then lRetry = False
             End Try
         Loop
         cSrchStr = Nothing
@@ -125,7 +124,7 @@ Public Class FrmVendor
 
     Private Sub FrmVendor_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         ' KeyPreview is on, so Enter moves to the next control like Tab in every field.
-        If e.KeyCode = System.Windows.Forms.Keys.Enter Then
+        If e.KeyCode = System.Windows.Forms.Keys.Enter AndAlso Not DbGVend.ContainsFocus Then
             e.Handled = True
             SendKeys.Send("{Tab}")
         End If
@@ -341,6 +340,7 @@ Public Class FrmVendor
         Dim nNextRow As Integer
 
         nTotRec = DbGVend.Splits(0).Rows.Count
+        If nTotRec = 0 Then Exit Sub
         nCurrRow = DbGVend.Row
         nNextRow = (nCurrRow + 1) Mod nTotRec
 

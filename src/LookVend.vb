@@ -24,15 +24,13 @@ Public Class LookVend
         ' Column 0 is the vendor code, the value Select hands back.
         cFilefld = "VENDOR, NAME, ADDR1, CITY, PROVINCE"
         strIn = cSearch.ToString.Trim.ToUpper
-        ' The query is retried until Fill succeeds. Each failure shows the error and runs the same
-        ' query again.
+        ' The query is retried until Fill succeeds or the user cancels. Each failure shows the error
+        ' and, on Retry, runs the same query again.
         While bFlag
             Try
                 Dim da As New VistaDB.Provider.VistaDBDataAdapter
                 ' Blank input, such as the " " from View All, lists every vendor in code order.
                 If strIn.ToString.Trim.Length > 0 Then
-                    ' A trailing wildcard turns the text into a prefix match.
-                    strIn = strIn.ToString.Trim & "%"
                     If cWhich = "CODE" Then
                         da.SelectCommand = New VistaDB.Provider.VistaDBCommand("SELECT " & cFilefld.ToString & " FROM VENDOR " & _
                         "Where VENDOR Like @SEARCH ORDER BY VENDOR", TCon)
@@ -40,7 +38,8 @@ Public Class LookVend
                         da.SelectCommand = New VistaDB.Provider.VistaDBCommand("SELECT " & cFilefld.ToString & " FROM VENDOR " & _
                         "Where Upper(NAME) Like @SEARCH ORDER BY NAME", TCon)
                     End If
-                    da.SelectCommand.Parameters.AddWithValue("@SEARCH", strIn.ToString)
+                    ' A trailing wildcard turns the text into a prefix match.
+                    da.SelectCommand.Parameters.AddWithValue("@SEARCH", strIn.ToString & "%")
                 Else
                     da.SelectCommand = New VistaDB.Provider.VistaDBCommand("SELECT " & cFilefld.ToString & " FROM VENDOR " & _
                     "ORDER BY VENDOR", TCon)
@@ -51,7 +50,7 @@ Public Class LookVend
                 bFlag = False
                 da.Dispose()
             Catch ex As Exception
-                MsgBox(ex.Message, MsgBoxStyle.Critical, "Vendor Database Connection - SQL Error")
+                If MsgBox(ex.Message, MsgBoxStyle.RetryCancel Or MsgBoxStyle.Critical, "Vendor Database Connection - SQL Error") = MsgBoxResult.Cancel Then bFlag = False
             End Try
         End While
         bFlag = False : strIn = Nothing : cFilefld = Nothing
@@ -64,7 +63,7 @@ Public Class LookVend
 
 
     Private Sub LookVend_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
-        If e.KeyCode = Keys.Enter Then
+        If e.KeyCode = Keys.Enter AndAlso Not DbGVend.ContainsFocus Then
             ' Enter acts as Tab, and leaving a search box raises its Validating event, which runs
             ' the search.
             e.Handled = True : SendKeys.Send("{Tab}")
