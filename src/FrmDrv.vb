@@ -14,16 +14,16 @@ Public Class FrmDrv
         Dim lExitLoop As Boolean = True
         Dim cSqlStr, cFieldList As String
         Dim DriverDa As VistaDB.Provider.VistaDBDataAdapter
-        Dim DriverDs As DataSet = New DataSet
 
         ' Column 0 is the driver ID: edit, delete and HighlightRec read it by index.
         cFieldList = "ID, LASTNAME, FIRSTNAME, ADDR1, CITY, PHONE, CELLNUM"
 
-        ' Callers pass " " to mean no filter, which trims to empty and lists every driver.
-        cSqlStr = cSearch.ToString.Trim.ToUpper
-        ' The loop ends only after Fill and binding succeed. Each failure shows the message, and
-        ' the query is built and run again.
+        ' The loop ends after Fill and binding succeed. Each failure shows the message, and Retry
+        ' builds and runs the query again while Cancel leaves the loop.
         Do While lExitLoop
+            ' Callers pass " " to mean no filter, which trims to empty and lists every driver.
+            cSqlStr = cSearch.ToString.Trim.ToUpper
+            Dim DriverDs As DataSet = New DataSet
             Try
                 DriverDa = New VistaDB.Provider.VistaDBDataAdapter
                 If cSqlStr.ToString.Trim.Length > 0 Then
@@ -47,7 +47,7 @@ Public Class FrmDrv
                 lExitLoop = False
                 DriverDa.Dispose()
             Catch myException As Exception
-                MsgBox(myException.Message, MsgBoxStyle.Critical, "Driver Database Connection - SQL Error")
+                If MsgBox(myException.Message, MsgBoxStyle.RetryCancel Or MsgBoxStyle.Critical, "Driver Database Connection - SQL Error") = MsgBoxResult.Cancel Then lExitLoop = False
             End Try
         Loop
         cSqlStr = Nothing
@@ -81,9 +81,9 @@ Public Class FrmDrv
     End Sub
 
     Private Sub FrmDrv_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
-        ' Because KeyPreview is on, Enter acts as Tab on every control. Leaving a search box this
-        ' way raises its Validating search.
-        If e.KeyCode = Keys.Enter Then
+        ' Because KeyPreview is on, Enter acts as Tab on every control except the grid. Leaving a
+        ' search box this way raises its Validating search.
+        If e.KeyCode = Keys.Enter AndAlso Not DbGDrv.ContainsFocus Then
             e.Handled = True
             SendKeys.Send("{Tab}")
         End If
@@ -156,9 +156,10 @@ Public Class FrmDrv
                     If SysVar.TDriverTable.Find("ID:" & PrepareStr(cString.ToString), "DRIVER_ID", False, False) Then
                         ' The record is deleted only while this user holds its lock.
                         If LockRecord(SysVar.TDriverTable, "Driver Record") Then
+                            Dim nLockRowId As Long = SysVar.TDriverTable.CurrentRow.RowId
                             SysVar.TDriverTable.Delete()
                             SysVar.TDriverTable.Post()
-                            SysVar.TDriverTable.Unlock(SysVar.TDriverTable.CurrentRow.RowId)
+                            SysVar.TDriverTable.Unlock(nLockRowId)
                             iSeek = True
                         Else
                             MsgBox("Driver Record Locked by Another User. Cannot Delete!", MsgBoxStyle.Critical, "Delete Driver Record")

@@ -23,10 +23,10 @@ Public Class LookCust
         Dim cFilefld As String
         ' Column 0 is CUST_CODE, the value Select hands back.
         cFilefld = "CUST_CODE, COMPANY, ADDR1, CITY, PHONE, CONTACT, EMAIL"
-        strIn = cSearch.ToString.Trim.ToUpper
         ' The query is retried until Fill succeeds. Each failure shows the error and runs the same
-        ' query again.
+        ' query again unless the user chooses Cancel, which stops retrying.
         While bFlag
+            strIn = cSearch.ToString.Trim.ToUpper
             Try
                 Dim da As New VistaDB.Provider.VistaDBDataAdapter
                 ' Blank input, such as the " " from View All, lists every customer in code order.
@@ -51,7 +51,7 @@ Public Class LookCust
                 bFlag = False
                 da.Dispose()
             Catch ex As Exception
-                MsgBox(ex.Message, MsgBoxStyle.Critical, "Customer Database Connection - SQL Error")
+                If MsgBox(ex.Message, MsgBoxStyle.RetryCancel Or MsgBoxStyle.Critical, "Customer Database Connection - SQL Error") = MsgBoxResult.Cancel Then bFlag = False
             End Try
         End While
         bFlag = False : strIn = Nothing : cFilefld = Nothing
@@ -64,9 +64,9 @@ Public Class LookCust
 
 
     Private Sub LookCust_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
-        If e.KeyCode = Keys.Enter Then
-            ' Enter acts as Tab, and leaving a search box raises its Validating event, which runs
-            ' the search.
+        If e.KeyCode = Keys.Enter AndAlso Not DbGCust.ContainsFocus Then
+            ' Outside the grid, Enter acts as Tab, and leaving a search box raises its Validating
+            ' event, which runs the search.
             e.Handled = True : SendKeys.Send("{Tab}")
         End If
     End Sub
@@ -125,10 +125,11 @@ Public Class LookCust
     End Sub
 
     Private Sub btnSelect_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSelect.Click
-        ' With no current row, OK is still returned and iStrData keeps its previous value.
+        ' With no current row, nothing is returned and the form stays open.
         If DbGCust.Bookmark >= 0 Then
             iStrData = DbGCust(DbGCust.Bookmark, 0).ToString.Trim
-        End If : Me.DialogResult = Windows.Forms.DialogResult.OK
+            Me.DialogResult = Windows.Forms.DialogResult.OK
+        End If
     End Sub
 
     Private Sub txtSchId_Validating(ByVal sender As System.Object, ByVal e As CancelEventArgs) Handles txtSchId.Validating
