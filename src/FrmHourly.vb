@@ -48,7 +48,7 @@ Public Class FrmHourly
                 bLoop = False
                 oAdapt.Dispose()
             Catch ex As Exception
-                MsgBox(ex.Message, MsgBoxStyle.Critical, "Hourly Pay Database Connection - SQL Error")
+                If MsgBox(ex.Message, MsgBoxStyle.RetryCancel Or MsgBoxStyle.Critical, "Hourly Pay Database Connection - SQL Error") = MsgBoxResult.Cancel Then bLoop = False
             End Try
         End While
         cQuery = Nothing
@@ -83,7 +83,7 @@ Public Class FrmHourly
                 bLoop = False
                 oAdapt.Dispose()
             Catch ex As Exception
-                MsgBox(ex.Message, MsgBoxStyle.Critical, "Hourly Pay Detail Database Connection - SQL Error")
+                If MsgBox(ex.Message, MsgBoxStyle.RetryCancel Or MsgBoxStyle.Critical, "Hourly Pay Detail Database Connection - SQL Error") = MsgBoxResult.Cancel Then bLoop = False
             End Try
         End While
         cQuery = Nothing

@@ -30,7 +30,7 @@ Public Class FrmUser
                 bLoop = False
                 oAdapt.Dispose()
             Catch ex As Exception
-                MsgBox(ex.Message, MsgBoxStyle.Critical, "Users Database Connection - SQL Error")
+                If MsgBox(ex.Message, MsgBoxStyle.RetryCancel Or MsgBoxStyle.Critical, "Users Database Connection - SQL Error") = MsgBoxResult.Cancel Then bLoop = False
             End Try
         End While
     End Sub
@@ -228,9 +228,10 @@ Public Class FrmUser
                     End If
                     If TPasswdTable.Find("LOGINID:" & PrepareStr(cCode.ToString), "LOGINID", False, False) Then
                         If LockRecord(TPasswdTable, "System User Record") Then
+                            Dim nLockRowId As Long = TPasswdTable.CurrentRow.RowId
                             TPasswdTable.Delete()
                             TPasswdTable.Post()
-                            TPasswdTable.Unlock(TPasswdTable.CurrentRow.RowId)
+                            TPasswdTable.Unlock(nLockRowId)
                         Else
                             MsgBox("User Record locked by another user. Cannot Delete!", MsgBoxStyle.Critical, "Delete User")
                         End If

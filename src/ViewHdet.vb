@@ -36,7 +36,7 @@ Public Class ViewHdet
                 Restart = False
                 TDataAdapter.Dispose()
             Catch ex As Exception
-                MsgBox(ex.Message, MsgBoxStyle.Critical, "Hourly Pay Detail Database Connection - SQL Error")
+                If MsgBox(ex.Message, MsgBoxStyle.RetryCancel Or MsgBoxStyle.Critical, "Hourly Pay Detail Database Connection - SQL Error") = MsgBoxResult.Cancel Then Restart = False
             End Try
         End While
         cQuery = Nothing
