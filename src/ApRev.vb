@@ -111,9 +111,10 @@ Public Class ApRev
                                     MsgBox("Payable Invoice locked by Another User. Reversal stopped; reverse again once the lock is released.", MsgBoxStyle.Critical, "Reverse Payable Payment")
                                     Exit Do
                                 End If
+                                Dim nDetRowId As Long = SysVar.TPayDetTable.CurrentRow.RowId
                                 SysVar.TPayDetTable.Delete()
                                 SysVar.TPayDetTable.Post()
-                                SysVar.TPayDetTable.Unlock(SysVar.TPayDetTable.CurrentRow.RowId)
+                                SysVar.TPayDetTable.Unlock(nDetRowId)
                                 ' If no invoice matches the PayId, the detail line is still
                                 ' deleted but no invoice is changed.
                                 If SysVar.TPayableTable.Find("PAYID:" & lPayId, "PAYABLE_PAYID", False, False) = True Then
@@ -151,11 +152,12 @@ Public Class ApRev
                     Loop
                     ' The header row found and locked at the start is deleted only after all of
                     ' its detail lines are gone.
+                    Dim nRowId As Long = SysVar.TPayCashTable.CurrentRow.RowId
                     If fFlag = False Then
                         SysVar.TPayCashTable.Delete()
                         SysVar.TPayCashTable.Post()
                     End If
-                    SysVar.TPayCashTable.Unlock(SysVar.TPayCashTable.CurrentRow.RowId)
+                    SysVar.TPayCashTable.Unlock(nRowId)
                     Cursor.Current = Cursors.Default
                     If fFlag = False Then MsgBox("Payable Payment Reversed", MsgBoxStyle.OkOnly, "Reverse Highlighted Payable Payment")
                     btnReverse.Enabled = True

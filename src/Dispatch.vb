@@ -322,9 +322,10 @@ Public Class Dispatch
                             ' The record is locked before the delete, and the lock is released by
                             ' row id after Post. If the lock fails, nothing is deleted.
                             If DBFOpen.LockRecord(SysVar.TDrAmtTable, "Driver Payment Record") = True Then
+                                Dim nRowId As Long = SysVar.TDrAmtTable.CurrentRow.RowId
                                 SysVar.TDrAmtTable.Delete()
                                 SysVar.TDrAmtTable.Post()
-                                SysVar.TDrAmtTable.Unlock(SysVar.TDrAmtTable.CurrentRow.RowId)
+                                SysVar.TDrAmtTable.Unlock(nRowId)
                                 lReload = True
                             Else
                                 MsgBox("Dispatch Record Locked by Another User. CANNOT DELETE!", MsgBoxStyle.Critical, "Delete Dispatch Record")

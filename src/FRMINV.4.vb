@@ -76,9 +76,10 @@ Partial Public Class FrmInv
                             Do While bHaveOff = True
                                 If SysVar.TOffSetTable.Find("TRANSNO:" & lCurrTransNo, "OFFSET_TRANSNO", False, False) = True Then
                                     If DBFOpen.LockRecord(SysVar.TOffSetTable, "A/R Transaction Detail Record") = True Then
+                                        Dim nOffRowId As Long = SysVar.TOffSetTable.CurrentRow.RowId
                                         SysVar.TOffSetTable.Delete()
                                         SysVar.TOffSetTable.Post()
-                                        SysVar.TOffSetTable.Unlock(SysVar.TOffSetTable.CurrentRow.RowId)
+                                        SysVar.TOffSetTable.Unlock(nOffRowId)
                                     Else
                                         SysVar.TTransTable.Unlock(SysVar.TTransTable.CurrentRow.RowId)
                                         SysVar.TInvoiceTable.Unlock(SysVar.TInvoiceTable.CurrentRow.RowId)
@@ -91,9 +92,10 @@ Partial Public Class FrmInv
                                     Exit Do
                                 End If
                             Loop
+                            Dim nRowId As Long = SysVar.TTransTable.CurrentRow.RowId
                             SysVar.TTransTable.Delete()
                             SysVar.TTransTable.Post()
-                            SysVar.TTransTable.Unlock(SysVar.TTransTable.CurrentRow.RowId)
+                            SysVar.TTransTable.Unlock(nRowId)
                         Else
                             SysVar.TInvoiceTable.Unlock(SysVar.TInvoiceTable.CurrentRow.RowId)
                             Cursor.Current = Cursors.Default

@@ -109,9 +109,10 @@ Public Class FrmApType
                         ' The row is deleted only under a record lock, and it is unlocked after
                         ' Post so other users can get it again.
                         If (DBFOpen.LockRecord(SysVar.TAPTypeTable, "Payable Type Record")) Then
+                            Dim nRowId As Long = SysVar.TAPTypeTable.CurrentRow.RowId
                             SysVar.TAPTypeTable.Delete()
                             SysVar.TAPTypeTable.Post()
-                            SysVar.TAPTypeTable.Unlock(SysVar.TAPTypeTable.CurrentRow.RowId)
+                            SysVar.TAPTypeTable.Unlock(nRowId)
                             lCanDelete = True
                             MsgBox("Payable Type Record Deleted!", _
                                    MsgBoxStyle.Critical, "Delete Payable Type Record")

@@ -180,9 +180,10 @@ Public Class FrmDet
                 Exit Sub
             End If
             cJob = DBFOpen.GetStrData(SysVar.TInvDetTable, "JobNo").ToString
+            Dim nRowId As Long = SysVar.TInvDetTable.CurrentRow.RowId
             SysVar.TInvDetTable.Delete()
             SysVar.TInvDetTable.Post()
-            SysVar.TInvDetTable.Unlock(SysVar.TInvDetTable.CurrentRow.RowId)
+            SysVar.TInvDetTable.Unlock(nRowId)
             ' The job of the line goes back to OPEN so it can be invoiced again, as Detail does
             ' when a line changes job.
             If cJob.ToString.Trim.Length > 1 Then

@@ -108,9 +108,10 @@ Public Class FrmInvDoc
         If MsgBox("Delete Document Highlighted?", MsgBoxStyle.YesNo, "Delete Invoice Document") = MsgBoxResult.No Then Exit Sub
         If SysVar.TCInvDocTable.Find("DOCID:" & CLng(DbGDoc(DbGDoc.Bookmark, 0)), "CINVDOC_DOCID", False, False) Then
             If DBFOpen.LockRecord(SysVar.TCInvDocTable, "Invoice Document Record") Then
+                Dim nRowId As Long = SysVar.TCInvDocTable.CurrentRow.RowId
                 SysVar.TCInvDocTable.Delete()
                 SysVar.TCInvDocTable.Post()
-                SysVar.TCInvDocTable.Unlock(SysVar.TCInvDocTable.CurrentRow.RowId)
+                SysVar.TCInvDocTable.Unlock(nRowId)
             Else
                 MsgBox("Invoice Document Record Locked by Another User. Cannot Delete!", MsgBoxStyle.Critical, "Delete Invoice Document")
             End If

@@ -180,10 +180,11 @@ Public Class FrmInvType
                     ' The row is deleted only while this user holds its lock. The lock is released
                     ' after the Post.
                     If LockRecord(SysVar.TInvTypeTable, "Invoice Detail Type Record") = True Then
+                        Dim nRowId As Long = SysVar.TInvTypeTable.CurrentRow.RowId
                         SysVar.TInvTypeTable.Delete()
                         SysVar.TInvTypeTable.Post()
                         lDelCP = True
-                        SysVar.TInvTypeTable.Unlock(SysVar.TInvTypeTable.CurrentRow.RowId)
+                        SysVar.TInvTypeTable.Unlock(nRowId)
                     Else
                         MsgBox("Invoice Detail Type Record Locked by Another User. CANNOT DELETE!", MsgBoxStyle.Critical, "Delete Invoice Detail Type Record")
                     End If

@@ -75,9 +75,10 @@ Partial Public Class FrmMain
                 End If
             Next
             If DBFOpen.LockRecord(SysVar.TGrLayoutTable, "Grid layout record") = False Then Exit Sub
+            Dim nRowId As Long = SysVar.TGrLayoutTable.CurrentRow.RowId
             SysVar.TGrLayoutTable.Delete()
             SysVar.TGrLayoutTable.Post()
-            SysVar.TGrLayoutTable.Unlock(SysVar.TGrLayoutTable.CurrentRow.RowId)
+            SysVar.TGrLayoutTable.Unlock(nRowId)
         Loop
         cUser = Nothing
         cGrid = Nothing

@@ -215,10 +215,11 @@ Public Class FrmVendor
             If SysVar.TVendorTable.Find("VENDOR:" & PrepareStr(cSearchVend.ToString), "VENDOR_VENDOR", False, False) = True Then
                 ' The row is deleted only while this user holds its lock.
                 If LockRecord(SysVar.TVendorTable, "Vendor Record") = True Then
+                    Dim nRowId As Long = SysVar.TVendorTable.CurrentRow.RowId
                     SysVar.TVendorTable.Delete()
                     SysVar.TVendorTable.Post()
                     lDelVend = True
-                    SysVar.TVendorTable.Unlock(SysVar.TVendorTable.CurrentRow.RowId)
+                    SysVar.TVendorTable.Unlock(nRowId)
                 Else
                     MsgBox("Vendor Record Locked by Another User. CANNOT DELETE!", MsgBoxStyle.Critical, "Delete Vendor Record")
                 End If

@@ -192,10 +192,11 @@ Public Class PayDr
                         If TDrAmtTable.Find("DRAMTNUM:" & DrAmtNum, "DRAMT_DRAMTNUM", False, False) Then
                             Dim JobNo As String = GetStrData(TDrAmtTable, "Jobno").ToString.Trim
                             If LockRecord(TDrAmtTable, "Driver Payment Record") Then
+                                Dim nRowId As Long = TDrAmtTable.CurrentRow.RowId
                                 TDrAmtTable.Delete()
                                 TDrAmtTable.Post()
                                 PDeleted = True
-                                TDrAmtTable.Unlock(TDrAmtTable.CurrentRow.RowId)
+                                TDrAmtTable.Unlock(nRowId)
                             Else
                                 MsgBox("Job Transactions Record Locked by Another User. CANNOT DELETE!", MsgBoxStyle.Critical, "Delete Job Transactions Record")
                             End If

@@ -211,9 +211,10 @@ Public Class Payable
         End If
         If SysVar.TPayableTable.Find("PAYID:" & lId, "PAYABLE_PAYID", False, False) Then
             If DBFOpen.LockRecord(SysVar.TPayableTable, "Payable Invoice Record") Then
+                Dim nRowId As Long = SysVar.TPayableTable.CurrentRow.RowId
                 SysVar.TPayableTable.Delete()
                 SysVar.TPayableTable.Post()
-                SysVar.TPayableTable.Unlock(SysVar.TPayableTable.CurrentRow.RowId)
+                SysVar.TPayableTable.Unlock(nRowId)
             Else
                 MsgBox("Payable Invoice Record Locked by Another User. Cannot Delete!", MsgBoxStyle.Critical, "Delete Payable Invoice")
             End If

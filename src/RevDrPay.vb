@@ -35,9 +35,10 @@ Public Class RevDrPay
             ' locked stops the reversal, leaving the payment header to reverse again later.
             If SysVar.TDrPayTable.Find("DRPAYNUM:" & nDrPayNum, "DRPAY_DRPAYNUM", False, False) Then
                 If DBFOpen.LockRecord(SysVar.TDrPayTable, "Driver Pay Record") Then
+                    Dim nRowId As Long = SysVar.TDrPayTable.CurrentRow.RowId
                     SysVar.TDrPayTable.Delete()
                     SysVar.TDrPayTable.Post()
-                    SysVar.TDrPayTable.Unlock(SysVar.TDrPayTable.CurrentRow.RowId)
+                    SysVar.TDrPayTable.Unlock(nRowId)
                 Else
                     Cursor.Current = Cursors.Default
                     Exit Sub
@@ -79,9 +80,10 @@ Public Class RevDrPay
         'Find Record from DrPayHead File
         If SysVar.TDrPayHeadTable.Find("DRPAYNUM:" & nDrPayNum, "DRPAYHEAD_DRPAYNUM", False, False) Then
             If DBFOpen.LockRecord(SysVar.TDrPayHeadTable, "Driver Payment Record") Then
+                Dim nRowId As Long = SysVar.TDrPayHeadTable.CurrentRow.RowId
                 SysVar.TDrPayHeadTable.Delete()
                 SysVar.TDrPayHeadTable.Post()
-                SysVar.TDrPayHeadTable.Unlock(SysVar.TDrPayHeadTable.CurrentRow.RowId)
+                SysVar.TDrPayHeadTable.Unlock(nRowId)
             End If
         End If
 

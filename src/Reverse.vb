@@ -98,9 +98,10 @@ Public Class Reverse
             SysVar.TOffSetTable.Delete()
             SysVar.TOffSetTable.Post()
         Loop
+        Dim nRowId As Long = SysVar.TCashTable.CurrentRow.RowId
         SysVar.TCashTable.Delete()
         SysVar.TCashTable.Post()
-        SysVar.TCashTable.Unlock(SysVar.TCashTable.CurrentRow.RowId)
+        SysVar.TCashTable.Unlock(nRowId)
         For Each lInv In aInv
             ' A bad debt invoice this receipt paid in full is no longer paid.
             If SysVar.TInvoiceTable.Find("INVOICE:" & lInv, "INVOICE_INVOICE", False, False) Then

@@ -172,10 +172,11 @@ Public Class TrPay
             If SysVar.TDrAmtTable.Find("DRAMTNUM:" & lDrnum, "DRAMT_DRAMTNUM", False, False) = True Then
                 lJobno = DBFOpen.GetStrData(SysVar.TDrAmtTable, "Jobno").ToString.Trim
                 If DBFOpen.LockRecord(SysVar.TDrAmtTable, "Driver Payment Record") = True Then
+                    Dim nRowId As Long = SysVar.TDrAmtTable.CurrentRow.RowId
                     SysVar.TDrAmtTable.Delete()
                     SysVar.TDrAmtTable.Post()
                     FoundJob = True
-                    SysVar.TDrAmtTable.Unlock(SysVar.TDrAmtTable.CurrentRow.RowId)
+                    SysVar.TDrAmtTable.Unlock(nRowId)
                 Else
                     MsgBox("Job Transactions Record Locked by Another User. CANNOT DELETE!", MsgBoxStyle.Critical, "Delete Job Transactions Record")
                 End If
