@@ -104,8 +104,9 @@ Public Class FrmInvType
     End Sub
 
     Private Sub FrmInvType_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
-        ' KeyPreview is on, so Enter moves to the next control like Tab in every field.
-        If e.KeyCode = System.Windows.Forms.Keys.Enter Then
+        ' KeyPreview is on, so Enter moves to the next control like Tab in every field but the
+        ' grid, where it opens Edit.
+        If e.KeyCode = System.Windows.Forms.Keys.Enter AndAlso Not DbGInvType.ContainsFocus Then
             e.Handled = True
             SendKeys.Send("{Tab}")
         End If
