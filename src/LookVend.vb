@@ -96,10 +96,10 @@ Public Class LookVend
     End Sub
 
     Private Sub btnSelect_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSelect.Click
-        ' With no current row, OK is still returned and iStrData keeps its previous value.
+        ' With no current row, nothing is chosen and the dialog stays open.
         If DbGVend.Bookmark >= 0 Then
-            iStrData = DbGVend(DbGVend.Bookmark, 0).ToString.Trim
-        End If : Me.DialogResult = Windows.Forms.DialogResult.OK
+            iStrData = DbGVend(DbGVend.Bookmark, 0).ToString.Trim : Me.DialogResult = Windows.Forms.DialogResult.OK
+        End If
     End Sub
 
     Private Sub txtSchId_Validating(ByVal sender As System.Object, ByVal e As CancelEventArgs) Handles txtSchId.Validating
