@@ -412,6 +412,7 @@ Public Class FrmCust
         Dim nNextRow As Int32
 
         nRowCount = DbGCust.Splits(0).Rows.Count
+        If nRowCount = 0 Then Exit Sub
 
         'Get current bookmark
         nCurrentRow = DbGCust.Row

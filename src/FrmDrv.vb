@@ -255,8 +255,9 @@ Public Class FrmDrv
     Private Sub HighlightRec(ByVal cCode As String)
         Dim iMaxRecno, iRecno, iStartPos As Integer
 
-        ' Needs at least one row, because with zero rows the Mod divides by zero.
+        ' An empty grid returns at once, because with zero rows the Mod would divide by zero.
         iMaxRecno = DbGDrv.Splits(0).Rows.Count
+        If iMaxRecno = 0 Then Exit Sub
         iRecno = DbGDrv.Row
         ' Wrapping search that starts after the current row. If no row matches, the selection
         ' stays on the current row.

@@ -344,6 +344,7 @@ Public Class FrmInvType
         Dim nNextRow As Integer
 
         nTotRec = DbGInvType.Splits(0).Rows.Count
+        If nTotRec = 0 Then Exit Sub
         nCurrRow = DbGInvType.Row
         nNextRow = (nCurrRow + 1) Mod nTotRec
 

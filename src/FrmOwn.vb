@@ -295,8 +295,9 @@ Public Class FrmOwn
     Private Sub HighlightRec(ByVal cCode As String)
         Dim iMaxRecno, iRecno, iStartPos As Integer
 
-        ' Needs at least one row, because with zero rows the Mod divides by zero.
+        ' An empty grid returns at once, because with zero rows the Mod would divide by zero.
         iMaxRecno = DbGOwn.Splits(0).Rows.Count
+        If iMaxRecno = 0 Then Exit Sub
         iRecno = DbGOwn.Row
         ' Wrapping search that starts after the current row. With 5 rows and current row 3, it
         ' checks rows 4, 0, 1 and 2, then stops at 3. If no row matches, the selection stays on

@@ -253,8 +253,9 @@ Public Class FrmSalesMan
     ''' </summary>
     Private Sub HighlightRec(ByVal cCode As String)
         Dim nC, nStart, nEnd As Integer  'highlight record we were working on
-        ' A row count of zero makes the Mod below throw.
+        ' A row count of zero would make the Mod below throw, so an empty grid returns at once.
         nEnd = DbGSM.Splits(0).Rows.Count()
+        If nEnd = 0 Then Exit Sub
         nC = DbGSM.Row  'current row
         nStart = (nC + 1) Mod nEnd
         Do While (nStart <> nC)
