@@ -780,7 +780,7 @@ Partial Class Detail
         Me.lblChg.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
         Me.lblChg.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.lblChg.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(192, Byte), Integer))
-        Me.CNetHelpProvider.SetHelpKeyword(Me.lblChg, "Invoicing_Form_FrmInv.htm#FrmInv_lblInvDate")
+        Me.CNetHelpProvider.SetHelpKeyword(Me.lblChg, "AR_Form_FrmInv.htm#FrmInv_lblInvDate")
         Me.CNetHelpProvider.SetHelpNavigator(Me.lblChg, System.Windows.Forms.HelpNavigator.Topic)
         Me.lblChg.Location = New System.Drawing.Point(502, 180)
         Me.lblChg.Name = "lblChg"

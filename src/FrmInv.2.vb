@@ -1227,7 +1227,7 @@ Partial Public Class FrmInv
         Me.lblBadDebt.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
         Me.lblBadDebt.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.lblBadDebt.ForeColor = System.Drawing.Color.Red
-        Me.CNetHelpProvider.SetHelpKeyword(Me.lblBadDebt, "Invoicing_Form_FrmInv.htm#FrmInv_lblBadDebt")
+        Me.CNetHelpProvider.SetHelpKeyword(Me.lblBadDebt, "AR_Form_FrmInv.htm#FrmInv_lblBadDebt")
         Me.CNetHelpProvider.SetHelpNavigator(Me.lblBadDebt, System.Windows.Forms.HelpNavigator.Topic)
         Me.lblBadDebt.Location = New System.Drawing.Point(827, 336)
         Me.lblBadDebt.Name = "lblBadDebt"
@@ -1287,7 +1287,7 @@ Partial Public Class FrmInv
         Me.lblChg.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
         Me.lblChg.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.lblChg.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(192, Byte), Integer))
-        Me.CNetHelpProvider.SetHelpKeyword(Me.lblChg, "Invoicing_Form_FrmInv.htm#FrmInv_lblInvDate")
+        Me.CNetHelpProvider.SetHelpKeyword(Me.lblChg, "AR_Form_FrmInv.htm#FrmInv_lblInvDate")
         Me.CNetHelpProvider.SetHelpNavigator(Me.lblChg, System.Windows.Forms.HelpNavigator.Topic)
         Me.lblChg.Location = New System.Drawing.Point(562, 538)
         Me.lblChg.Name = "lblChg"

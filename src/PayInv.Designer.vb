@@ -516,7 +516,7 @@ Partial Class PayInv
         '
         Me.ChkBadDebt.Checked = True
         Me.ChkBadDebt.CheckState = System.Windows.Forms.CheckState.Checked
-        Me.SyraLioHelpProvider.SetHelpKeyword(Me.ChkBadDebt, "Invoicing_Form_PayInv.htm#PayInv_ChkBadDebt")
+        Me.SyraLioHelpProvider.SetHelpKeyword(Me.ChkBadDebt, "AR_Form_PayInv.htm#PayInv_ChkBadDebt")
         Me.SyraLioHelpProvider.SetHelpNavigator(Me.ChkBadDebt, System.Windows.Forms.HelpNavigator.Topic)
         Me.ChkBadDebt.Location = New System.Drawing.Point(428, 58)
         Me.ChkBadDebt.Name = "ChkBadDebt"

@@ -226,7 +226,7 @@ Partial Class PrInvList
         'ChkBadDebt
         '
         Me.ChkBadDebt.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.CNetHelpProvider.SetHelpKeyword(Me.ChkBadDebt, "Invoicing_Form_PrInvList.htm#PrInvList_ChkBadDebt")
+        Me.CNetHelpProvider.SetHelpKeyword(Me.ChkBadDebt, "AR_Form_PrInvList.htm#PrInvList_ChkBadDebt")
         Me.CNetHelpProvider.SetHelpNavigator(Me.ChkBadDebt, System.Windows.Forms.HelpNavigator.Topic)
         Me.ChkBadDebt.Location = New System.Drawing.Point(256, 106)
         Me.ChkBadDebt.Name = "ChkBadDebt"

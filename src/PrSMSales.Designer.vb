@@ -286,7 +286,7 @@ Partial Class PrSMSales
         'ChkBadDebt
         '
         Me.ChkBadDebt.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.SyraLioHelpProvider.SetHelpKeyword(Me.ChkBadDebt, "Invoicing_Form_PrInvList.htm#PrInvList_ChkBadDebt")
+        Me.SyraLioHelpProvider.SetHelpKeyword(Me.ChkBadDebt, "AR_Form_PrInvList.htm#PrInvList_ChkBadDebt")
         Me.SyraLioHelpProvider.SetHelpNavigator(Me.ChkBadDebt, System.Windows.Forms.HelpNavigator.Topic)
         Me.ChkBadDebt.Location = New System.Drawing.Point(320, 94)
         Me.ChkBadDebt.Name = "ChkBadDebt"
