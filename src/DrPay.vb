@@ -564,7 +564,7 @@ Public Class DrPay
         ' Outstand is set equal to Amount on every save, edits included, whatever AmtPaid holds.
         TDrAmtTable.PutDouble("Outstand", C1NAmount.Value)
         TDrAmtTable.PutDouble("Hours", C1NHours.Value)
-        TDrAmtTable.PutString("HourlyRate", C1NHourlyRate.Value)
+        TDrAmtTable.PutDouble("HourlyRate", C1NHourlyRate.Value)
         If Not C1DDrDate.ValueIsDbNull Then
             TDrAmtTable.PutDateTime("DrDate", C1DDrDate.Value)
         Else
@@ -598,7 +598,7 @@ Public Class DrPay
                 If THourlyTable.Find("HOURLYID:" & PrepareStr(cJobNo.ToString), "HOURLY_HOURLYID", False, False) Then
                     If LockRecord(THourlyTable, "Hourly Pay Record") Then
                         THourlyTable.PutDouble("Hours", C1NHours.Value)
-                        THourlyTable.PutString("HourlyRate", C1NHourlyRate.Value)
+                        THourlyTable.PutDouble("HourlyRate", C1NHourlyRate.Value)
                         THourlyTable.PutString("DriverId", txtDriverId.Text.ToString.Trim)
                         THourlyTable.PutString("UnitNo", txtUnitNo.Text.ToString.Trim)
                         THourlyTable.PutString("TrUnitNo", txtTrUnitNo.Text.ToString.Trim)
