@@ -611,6 +611,7 @@ Partial Class CustEdit
         Me.btnCancel.AccessibleDescription = ""
         Me.btnCancel.AccessibleName = ""
         Me.btnCancel.BackColor = System.Drawing.SystemColors.ButtonHighlight
+        Me.btnCancel.CausesValidation = False
         Me.btnCancel.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.CNetHelpProvider.SetHelpKeyword(Me.btnCancel, "AR_Form_CustEdit.htm#CustEdit_btnCancel")
         Me.CNetHelpProvider.SetHelpNavigator(Me.btnCancel, System.Windows.Forms.HelpNavigator.Topic)

@@ -693,6 +693,7 @@ Partial Class DrvEdit
         Me.btnCancel.AccessibleDescription = ""
         Me.btnCancel.AccessibleName = ""
         Me.btnCancel.BackColor = System.Drawing.SystemColors.ButtonHighlight
+        Me.btnCancel.CausesValidation = False
         Me.btnCancel.ImeMode = System.Windows.Forms.ImeMode.NoControl
         Me.btnCancel.Location = New System.Drawing.Point(420, 622)
         Me.btnCancel.Name = "btnCancel"

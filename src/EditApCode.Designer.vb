@@ -91,6 +91,7 @@ Partial Class EditApCode
         'btnCancel
         '
         Me.btnCancel.BackColor = System.Drawing.SystemColors.ButtonHighlight
+        Me.btnCancel.CausesValidation = False
         Me.btnCancel.Location = New System.Drawing.Point(300, 88)
         Me.btnCancel.Name = "btnCancel"
         Me.btnCancel.Size = New System.Drawing.Size(90, 27)

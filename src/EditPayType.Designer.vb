@@ -62,6 +62,7 @@ Me.btnSave.UseVisualStyleBackColor = False
 Me.btnCancel.AccessibleDescription = ""
 Me.btnCancel.AccessibleName = ""
 Me.btnCancel.BackColor = System.Drawing.SystemColors.ButtonHighlight
+Me.btnCancel.CausesValidation = False
 Me.SyraLioHelpProvider.SetHelpKeyword(Me.btnCancel, "AR_Form_EditPayType.htm#EditPayType_btnCancel")
 Me.SyraLioHelpProvider.SetHelpNavigator(Me.btnCancel, System.Windows.Forms.HelpNavigator.Topic)
 Me.btnCancel.ImeMode = System.Windows.Forms.ImeMode.NoControl

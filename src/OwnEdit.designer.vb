@@ -339,6 +339,7 @@ Partial Class OwnEdit
         Me.btnCancel.AccessibleDescription = ""
         Me.btnCancel.AccessibleName = ""
         Me.btnCancel.BackColor = System.Drawing.SystemColors.ButtonHighlight
+        Me.btnCancel.CausesValidation = False
         Me.CNetHelpProvider.SetHelpKeyword(Me.btnCancel, "AR_Form_OwnEdit.htm#OwnEdit_btnCancel")
         Me.CNetHelpProvider.SetHelpNavigator(Me.btnCancel, System.Windows.Forms.HelpNavigator.Topic)
         Me.btnCancel.ImeMode = System.Windows.Forms.ImeMode.NoControl

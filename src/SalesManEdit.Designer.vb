@@ -417,6 +417,7 @@ Partial Class SalesManEdit
         Me.btnCancel.AccessibleDescription = ""
         Me.btnCancel.AccessibleName = ""
         Me.btnCancel.BackColor = System.Drawing.SystemColors.ButtonHighlight
+        Me.btnCancel.CausesValidation = False
         Me.SyraLioHelpProvider.SetHelpKeyword(Me.btnCancel, "AR_Form_SalesManEdit.htm#SalesManEdit_btnCancel")
         Me.SyraLioHelpProvider.SetHelpNavigator(Me.btnCancel, System.Windows.Forms.HelpNavigator.Topic)
         Me.btnCancel.ImeMode = System.Windows.Forms.ImeMode.NoControl
