@@ -63,7 +63,9 @@ Public Class PrJob
         ' header image from PBox.Image. FileMode.Open throws if Logo.Bmp is not in the data path.
         LoadSysLogoFile()
         Dim FhLogo As New IO.FileStream(cDataPath.ToString + "Logo.Bmp", IO.FileMode.Open, IO.FileAccess.Read)
-        PBox.Image = Image.FromStream(FhLogo)
+        Using imgLogo As Image = Image.FromStream(FhLogo)
+            PBox.Image = New Bitmap(imgLogo)
+        End Using
         FhLogo.Close()
         FhLogo = Nothing
         cDataPath = Nothing

@@ -74,7 +74,9 @@ Public Class PrState
         fp = New FileStream(strPath.ToString & "Logo.Bmp", FileMode.Open, FileAccess.Read)
         ' MakeHeader builds the page logo from PBox.Image, so the image must be loaded before any
         ' statement is made.
-        PBox.Image = Image.FromStream(fp)
+        Using imgLogo As Image = Image.FromStream(fp)
+            PBox.Image = New Bitmap(imgLogo)
+        End Using
         fp.Close()
         fp = Nothing
         strPath = Nothing
