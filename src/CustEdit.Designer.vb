@@ -453,7 +453,7 @@ Partial Class CustEdit
         Me.tdbContPhone.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.CNetHelpProvider.SetHelpKeyword(Me.tdbContPhone, "AR_Form_CustEdit.htm#CustEdit_tdbContPhone")
         Me.CNetHelpProvider.SetHelpNavigator(Me.tdbContPhone, System.Windows.Forms.HelpNavigator.Topic)
-        Me.tdbContPhone.Label = Me.lblFax
+        Me.tdbContPhone.Label = Me.lblContPhone
         Me.tdbContPhone.Location = New System.Drawing.Point(675, 297)
         Me.tdbContPhone.Name = "tdbContPhone"
         Me.CNetHelpProvider.SetShowHelp(Me.tdbContPhone, True)
@@ -611,6 +611,7 @@ Partial Class CustEdit
         Me.btnCancel.AccessibleDescription = ""
         Me.btnCancel.AccessibleName = ""
         Me.btnCancel.BackColor = System.Drawing.SystemColors.ButtonHighlight
+        Me.btnCancel.CausesValidation = False
         Me.btnCancel.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.CNetHelpProvider.SetHelpKeyword(Me.btnCancel, "AR_Form_CustEdit.htm#CustEdit_btnCancel")
         Me.CNetHelpProvider.SetHelpNavigator(Me.btnCancel, System.Windows.Forms.HelpNavigator.Topic)

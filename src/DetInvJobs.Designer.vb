@@ -361,7 +361,7 @@ Partial Class DetInvJobs
         Me.C1DBolDate.Calendar.MinDate = New Date(1980, 1, 1, 0, 0, 0, 0)
         Me.C1DBolDate.EmptyAsNull = True
         Me.C1DBolDate.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.C1DBolDate.FormatType = C1.Win.C1Input.FormatTypeEnum.LongTime
+        Me.C1DBolDate.FormatType = C1.Win.C1Input.FormatTypeEnum.ShortDate
         Me.SyraLioHelpProvider.SetHelpKeyword(Me.C1DBolDate, "AR_Form_DetInvJobs.htm#DetInvJobs_C1DBolDate")
         Me.SyraLioHelpProvider.SetHelpNavigator(Me.C1DBolDate, System.Windows.Forms.HelpNavigator.Topic)
         Me.C1DBolDate.ImagePadding = New System.Windows.Forms.Padding(0)
@@ -812,7 +812,7 @@ Partial Class DetInvJobs
         Me.lblChg.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
         Me.lblChg.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.lblChg.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(192, Byte), Integer))
-        Me.SyraLioHelpProvider.SetHelpKeyword(Me.lblChg, "Invoicing_Form_FrmInv.htm#FrmInv_lblInvDate")
+        Me.SyraLioHelpProvider.SetHelpKeyword(Me.lblChg, "AR_Form_FrmInv.htm#FrmInv_lblInvDate")
         Me.SyraLioHelpProvider.SetHelpNavigator(Me.lblChg, System.Windows.Forms.HelpNavigator.Topic)
         Me.lblChg.Location = New System.Drawing.Point(504, 411)
         Me.lblChg.Name = "lblChg"

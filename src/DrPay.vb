@@ -137,14 +137,14 @@ Public Class DrPay
                             txtDropAt.Text = GetStrData(TTerminalTable, "TerminalName").ToString.Trim
                             txtDropAddr.Text = GetStrData(TTerminalTable, "Addr1").ToString.Trim
                             txtDropCity.Text = GetStrData(TTerminalTable, "City").ToString.Trim
-                            If GetStrData(TJobNoTable, "DropLoad").ToString.Trim.ToUpper = "FULL" Then
-                                cPickLoad = "LOADED"
-                                cDropLoad = "LOADED"
-                            Else
-                                cPickLoad = "EMPTY"
-                                cDropLoad = "EMPTY"
-                            End If
                         End If
+                    End If
+                    If GetStrData(TJobNoTable, "DropLoad").ToString.Trim.ToUpper = "FULL" Then
+                        cPickLoad = "LOADED"
+                        cDropLoad = "LOADED"
+                    Else
+                        cPickLoad = "EMPTY"
+                        cDropLoad = "EMPTY"
                     End If
                     cDock = Nothing
                 Else
@@ -564,7 +564,7 @@ Public Class DrPay
         ' Outstand is set equal to Amount on every save, edits included, whatever AmtPaid holds.
         TDrAmtTable.PutDouble("Outstand", C1NAmount.Value)
         TDrAmtTable.PutDouble("Hours", C1NHours.Value)
-        TDrAmtTable.PutString("HourlyRate", C1NHourlyRate.Value)
+        TDrAmtTable.PutDouble("HourlyRate", C1NHourlyRate.Value)
         If Not C1DDrDate.ValueIsDbNull Then
             TDrAmtTable.PutDateTime("DrDate", C1DDrDate.Value)
         Else
@@ -598,7 +598,7 @@ Public Class DrPay
                 If THourlyTable.Find("HOURLYID:" & PrepareStr(cJobNo.ToString), "HOURLY_HOURLYID", False, False) Then
                     If LockRecord(THourlyTable, "Hourly Pay Record") Then
                         THourlyTable.PutDouble("Hours", C1NHours.Value)
-                        THourlyTable.PutString("HourlyRate", C1NHourlyRate.Value)
+                        THourlyTable.PutDouble("HourlyRate", C1NHourlyRate.Value)
                         THourlyTable.PutString("DriverId", txtDriverId.Text.ToString.Trim)
                         THourlyTable.PutString("UnitNo", txtUnitNo.Text.ToString.Trim)
                         THourlyTable.PutString("TrUnitNo", txtTrUnitNo.Text.ToString.Trim)
@@ -646,6 +646,7 @@ Public Class DrPay
             If MsgBox("Send Message to Driver?", MsgBoxStyle.YesNo, "Text Driver") = MsgBoxResult.Yes Then
                 Dim TxtFrm As New FrmText(txtDriverId.Text.ToString, cTxtMsg.ToString)
                 TxtFrm.ShowDialog()
+                TxtFrm.Dispose()
             End If
         End If
     End Sub
@@ -671,7 +672,7 @@ Public Class DrPay
                 If txtDropAt.Text.ToString.Trim.Length >= 2 Then
                     If LockRecord(TDriverTable, "Set Location for Driver") Then
                         cLoct = txtDropAt.Text.ToString.Trim & "  " & txtDropCity.Text.ToString.Trim
-                        If C1DDrDate.ValueIsDbNull Then
+                        If Not C1DDrDate.ValueIsDbNull Then
                             If Not TDriverTable.Get("LastMove").IsNull Then
                                 cDateCurr = TDriverTable.Get("LastMove").Value
                             End If
@@ -681,7 +682,7 @@ Public Class DrPay
                             End If
                         Else
                             TDriverTable.PutString("CurrLoc", cLoct.ToString.Trim)
-                            TDriverTable.PutDateTime("LastMove", C1DDrDate.Value)
+                            TDriverTable.PutNull("LastMove")
                         End If
                         TDriverTable.Post()
                         TDriverTable.Unlock(TDriverTable.CurrentRow.RowId)
@@ -701,7 +702,7 @@ Public Class DrPay
                 If txtDropAt.Text.ToString.Trim.Length >= 2 Then
                     If LockRecord(TTruckTable, "Set Location for Truck") Then
                         cLoct = txtDropAt.Text.ToString.Trim & "  " & txtDropCity.Text.ToString.Trim
-                        If C1DDrDate.ValueIsDbNull Then
+                        If Not C1DDrDate.ValueIsDbNull Then
                             If Not TTruckTable.Get("LastMove").IsNull Then
                                 cDateCurr = TTruckTable.Get("LastMove").Value
                             End If
@@ -711,7 +712,7 @@ Public Class DrPay
                             End If
                         Else
                             TTruckTable.PutString("CurrLoc", cLoct.ToString.Trim)
-                            TTruckTable.PutDateTime("LastMove", C1DDrDate.Value)
+                            TTruckTable.PutNull("LastMove")
                         End If
                         TTruckTable.Post()
                         TTruckTable.Unlock(TTruckTable.CurrentRow.RowId)
@@ -730,7 +731,7 @@ Public Class DrPay
                 If txtCurrLoc.Text.ToString.Trim.Length >= 2 Then
                     If LockRecord(TTrailerTable, "Set Location for Truck") Then
                         cLoct = txtCurrLoc.Text.ToString.Trim
-                        If C1DDrDate.ValueIsDbNull Then
+                        If Not C1DDrDate.ValueIsDbNull Then
                             If Not TTrailerTable.Get("LastMove").IsNull Then
                                 cDateCurr = TTrailerTable.Get("LastMove").Value
                             End If
@@ -740,7 +741,7 @@ Public Class DrPay
                             End If
                         Else
                             TTrailerTable.PutString("CurrLoc", cLoct.ToString.Trim)
-                            TTrailerTable.PutDateTime("LastMove", C1DDrDate.Value)
+                            TTrailerTable.PutNull("LastMove")
                         End If
                         TTrailerTable.Post()
                         TTrailerTable.Unlock(TTrailerTable.CurrentRow.RowId)

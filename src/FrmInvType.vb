@@ -40,7 +40,13 @@ Public Class FrmInvType
                 TSql.Dispose()
                 TSql = Nothing
             Catch tErr As Exception
-                MsgBox(tErr.Message, MsgBoxStyle.Critical, "Invoice Detail Type Database Connection - SQL Error")
+                If TSql IsNot Nothing Then
+                    TSql.Dispose()
+                    TSql = Nothing
+                End If
+                If MsgBox(tErr.Message, MsgBoxStyle.Critical Or MsgBoxStyle.RetryCancel, "Invoice Detail Type Database Connection - SQL Error") <> MsgBoxResult.Retry Then
+                    lRetry = False
+                End If
             End Try
         Loop
         cSrchStr = Nothing
@@ -98,8 +104,9 @@ Public Class FrmInvType
     End Sub
 
     Private Sub FrmInvType_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
-        ' KeyPreview is on, so Enter moves to the next control like Tab in every field.
-        If e.KeyCode = System.Windows.Forms.Keys.Enter Then
+        ' KeyPreview is on, so Enter moves to the next control like Tab in every field but the
+        ' grid, where it opens Edit.
+        If e.KeyCode = System.Windows.Forms.Keys.Enter AndAlso Not DbGInvType.ContainsFocus Then
             e.Handled = True
             SendKeys.Send("{Tab}")
         End If
@@ -165,7 +172,7 @@ Public Class FrmInvType
                 ' still using this code blocks the delete.
                 If SysVar.TInvDetTable.Find("INVTYPE:" & PrepareStr(cSearchType.ToString), "INVDET_INVTYPE", False, False) = True Then
                     MsgBox("Invoice Detail Type Linked to Invoice Records. Cannot Delete!", MsgBoxStyle.Critical, "Delete Invoice Detail Type Record")
-                    BtnSet(True)
+                    BtnSet(False)
                     Return
                 End If
 
@@ -174,10 +181,11 @@ Public Class FrmInvType
                     ' The row is deleted only while this user holds its lock. The lock is released
                     ' after the Post.
                     If LockRecord(SysVar.TInvTypeTable, "Invoice Detail Type Record") = True Then
+                        Dim nRowId As Long = SysVar.TInvTypeTable.CurrentRow.RowId
                         SysVar.TInvTypeTable.Delete()
                         SysVar.TInvTypeTable.Post()
                         lDelCP = True
-                        SysVar.TInvTypeTable.Unlock(SysVar.TInvTypeTable.CurrentRow.RowId)
+                        SysVar.TInvTypeTable.Unlock(nRowId)
                     Else
                         MsgBox("Invoice Detail Type Record Locked by Another User. CANNOT DELETE!", MsgBoxStyle.Critical, "Delete Invoice Detail Type Record")
                     End If
@@ -336,6 +344,7 @@ Public Class FrmInvType
         Dim nNextRow As Integer
 
         nTotRec = DbGInvType.Splits(0).Rows.Count
+        If nTotRec = 0 Then Exit Sub
         nCurrRow = DbGInvType.Row
         nNextRow = (nCurrRow + 1) Mod nTotRec
 

@@ -63,7 +63,9 @@ Public Class PrJob
         ' header image from PBox.Image. FileMode.Open throws if Logo.Bmp is not in the data path.
         LoadSysLogoFile()
         Dim FhLogo As New IO.FileStream(cDataPath.ToString + "Logo.Bmp", IO.FileMode.Open, IO.FileAccess.Read)
-        PBox.Image = Image.FromStream(FhLogo)
+        Using imgLogo As Image = Image.FromStream(FhLogo)
+            PBox.Image = New Bitmap(imgLogo)
+        End Using
         FhLogo.Close()
         FhLogo = Nothing
         cDataPath = Nothing
@@ -403,7 +405,7 @@ Public Class PrJob
         rt.Cols(2).Style.TextAlignHorz = AlignHorzEnum.Right
         rt.Style.MeasureTrailingSpaces = True
         Dim ri As New RenderImage(PBox.Image)
-        ri.Height = "2rt.Cells5cm"
+        ri.Height = "2.5cm"
         rt.RowGroups(0, 2).Header = TableHeaderEnum.Page
         '1 row LOGO
         rt.Cells(0, 0).RenderObject = ri

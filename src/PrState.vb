@@ -74,7 +74,9 @@ Public Class PrState
         fp = New FileStream(strPath.ToString & "Logo.Bmp", FileMode.Open, FileAccess.Read)
         ' MakeHeader builds the page logo from PBox.Image, so the image must be loaded before any
         ' statement is made.
-        PBox.Image = Image.FromStream(fp)
+        Using imgLogo As Image = Image.FromStream(fp)
+            PBox.Image = New Bitmap(imgLogo)
+        End Using
         fp.Close()
         fp = Nothing
         strPath = Nothing
@@ -280,6 +282,9 @@ Public Class PrState
             TTemp = New EMail(vEMail.ToString, vBody.ToString, "STATEMNT.PDF", vEMail2.ToString, vSbj.ToString)
             TTemp.ShowDialog()
             TTemp.Dispose()
+            ' release pages from memory
+            Pdoc.Clear()
+            GC.Collect()
             Me.Refresh()
             Application.DoEvents()
             Cursor.Current = Cursors.Default
