@@ -229,14 +229,14 @@ Public Class CustEdit
             End If
             Dim bmp As New Bitmap(Me.Width, Me.Height)
             Dim srcSize As New System.Drawing.Size(Me.Width, Me.Height)
-            Dim Eyedrops = System.Drawing.Graphics.FromImage(bmp)
+            Dim oGraphics = System.Drawing.Graphics.FromImage(bmp)
             ' The capture copies the screen area at the form's outer bounds, including its border
             ' and title bar.
-            Eyedrops.CopyFromScreen(New Point(Me.Left, Me.Top), New Point(0, 0), srcSize)
+            oGraphics.CopyFromScreen(New Point(Me.Left, Me.Top), New Point(0, 0), srcSize)
             Dim form As PrScreen = New PrScreen(bmp, "Print Customer Screen", True)
             form.Show(Me)
             form.Dispose()
-            Eyedrops.Dispose()
+            oGraphics.Dispose()
             bmp.Dispose()
             srcSize = Nothing
             If cMode = "VIEW" Then
