@@ -30,7 +30,7 @@ Public Class FrmJob
 
         Cursor.Current = Cursors.WaitCursor
 
-        Dim lTrapBPSCustomersDetailsShw As Boolean = True
+        Dim lTrap As Boolean = True
         Dim cShowFieldList As String, cStatement As String, cSearchStr As String
         Dim VDA As VistaDBDataAdapter = Nothing
         Dim Ds As New DataSet
@@ -49,7 +49,7 @@ Public Class FrmJob
 
         ' Repeats the query after each error message until Fill and binding have both succeeded
         ' or the user cancels.
-        While lTrapBPSCustomersDetailsShw = True
+        While lTrap = True
             Try
                 VDA = New VistaDBDataAdapter
                 cStatement = "SELECT " & cShowFieldList.ToString & " FROM JOBNO "
@@ -98,10 +98,10 @@ Public Class FrmJob
                 VDA.Fill(Ds, "JOBNO")
                 DbGJob.SetDataBinding(Ds, "JOBNO", True)
 
-                lTrapBPSCustomersDetailsShw = False
+                lTrap = False
 
             Catch ex As Exception
-                If MsgBox(ex.Message, MsgBoxStyle.RetryCancel Or MsgBoxStyle.Critical, "Jobs Database Connection - SQL Error") = MsgBoxResult.Cancel Then lTrapBPSCustomersDetailsShw = False
+                If MsgBox(ex.Message, MsgBoxStyle.RetryCancel Or MsgBoxStyle.Critical, "Jobs Database Connection - SQL Error") = MsgBoxResult.Cancel Then lTrap = False
             Finally
                 If VDA IsNot Nothing Then
                     If VDA.SelectCommand IsNot Nothing Then VDA.SelectCommand.Dispose()
@@ -110,7 +110,7 @@ Public Class FrmJob
                 End If
             End Try
         End While
-        lTrapBPSCustomersDetailsShw = Nothing
+        lTrap = Nothing
         cStatement = Nothing
         cStartDate = Nothing
         cSearchStr = Nothing
