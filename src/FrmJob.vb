@@ -335,7 +335,7 @@ Public Class FrmJob
         Me.DialogResult = Windows.Forms.DialogResult.OK
     End Sub
 
-    Private Sub C1DPickUpdate_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles C1DCutOffDate.Validating
+    Private Sub C1DCutOffDate_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles C1DCutOffDate.Validating
         OpenDatabases(" ", "JOBNO")
     End Sub
 End Class
