@@ -191,8 +191,8 @@ Public Class PrPayDue
 
         TSysValueTable.First()
 
-        Dim IncomBal As RenderTable = New RenderTable(Pdoc)
-        Dim DayibealTbl As RenderTable = New RenderTable(Pdoc)
+        Dim tblHeader As RenderTable = New RenderTable(Pdoc)
+        Dim tblBody As RenderTable = New RenderTable(Pdoc)
 
         Pdoc.PageLayout.PageSettings.Landscape = True
         Pdoc.PageLayout.PageSettings.BottomMargin = ".3in"
@@ -205,79 +205,79 @@ Public Class PrPayDue
 
         ' The header table is the page header, so the company name, print date, page count and
         ' date range print on every page.
-        Pdoc.PageLayout.PageHeader = IncomBal
-        IncomBal.Cols(0).SizingMode = TableSizingModeEnum.Stretch
-        IncomBal.Cols(1).SizingMode = TableSizingModeEnum.Stretch
-        IncomBal.Cols(2).SizingMode = TableSizingModeEnum.Stretch
+        Pdoc.PageLayout.PageHeader = tblHeader
+        tblHeader.Cols(0).SizingMode = TableSizingModeEnum.Stretch
+        tblHeader.Cols(1).SizingMode = TableSizingModeEnum.Stretch
+        tblHeader.Cols(2).SizingMode = TableSizingModeEnum.Stretch
 
-        IncomBal.Style.Spacing.Bottom = "2mm"
-        IncomBal.Cols(0).Style.TextAlignHorz = AlignHorzEnum.Near
-        IncomBal.Cols(1).Style.TextAlignHorz = AlignHorzEnum.Center
-        IncomBal.Cols(2).Style.TextAlignHorz = AlignHorzEnum.Far
+        tblHeader.Style.Spacing.Bottom = "2mm"
+        tblHeader.Cols(0).Style.TextAlignHorz = AlignHorzEnum.Near
+        tblHeader.Cols(1).Style.TextAlignHorz = AlignHorzEnum.Center
+        tblHeader.Cols(2).Style.TextAlignHorz = AlignHorzEnum.Far
 
-        IncomBal.Cells(0, 0).SpanCols = 3
-        IncomBal.Cells(0, 0).Style.TextAlignHorz = AlignHorzEnum.Center
-        IncomBal.Cells(0, 0).Text = GetStrData(TSysValueTable, "Company").ToString().Trim()
-        IncomBal.Cells(0, 0).Style.FontSize = 12
-        IncomBal.Cells(0, 0).Style.FontBold = True
-        IncomBal.Cells(0, 0).Style.FontUnderline = True
+        tblHeader.Cells(0, 0).SpanCols = 3
+        tblHeader.Cells(0, 0).Style.TextAlignHorz = AlignHorzEnum.Center
+        tblHeader.Cells(0, 0).Text = GetStrData(TSysValueTable, "Company").ToString().Trim()
+        tblHeader.Cells(0, 0).Style.FontSize = 12
+        tblHeader.Cells(0, 0).Style.FontBold = True
+        tblHeader.Cells(0, 0).Style.FontUnderline = True
 
-        IncomBal.Cells(1, 0).Text = "Date: " & Format(Now.Date, "MMM dd, yyyy")
-        IncomBal.Cells(1, 0).Style.FontBold = True
+        tblHeader.Cells(1, 0).Text = "Date: " & Format(Now.Date, "MMM dd, yyyy")
+        tblHeader.Cells(1, 0).Style.FontBold = True
 
-        IncomBal.Cells(1, 1).Text = "OUTSTANDING PAYABLES LIST BY DUE DATE"
-        IncomBal.Cells(1, 1).Style.FontBold = True
-        IncomBal.Cells(1, 1).Style.FontSize = 10
+        tblHeader.Cells(1, 1).Text = "OUTSTANDING PAYABLES LIST BY DUE DATE"
+        tblHeader.Cells(1, 1).Style.FontBold = True
+        tblHeader.Cells(1, 1).Style.FontSize = 10
 
         ' [PageNo] and [PageCount] are tags that C1PrintDocument fills in when the document is
         ' generated.
-        IncomBal.Cells(1, 2).Text = "Page: [PageNo] of  [PageCount]"
-        IncomBal.Cells(1, 2).Style.FontBold = True
-        IncomBal.Rows(1).Style.FontSize = 10
+        tblHeader.Cells(1, 2).Text = "Page: [PageNo] of  [PageCount]"
+        tblHeader.Cells(1, 2).Style.FontBold = True
+        tblHeader.Rows(1).Style.FontSize = 10
 
         Msgt = "FROM Payables Due Date: " & Format(C1DFromDate.Value, "MMM dd, yyyy") & " TO: " & Format(C1DToDate.Value, "MMM dd, yyyy")
-        IncomBal.Cells(2, 0).SpanCols = 3
-        IncomBal.Cells(2, 0).Text = Msgt.ToString().Trim()
-        IncomBal.Cells(2, 0).Style.FontBold = True
-        IncomBal.Cells(2, 0).Style.TextAlignHorz = AlignHorzEnum.Center
-        IncomBal.Rows(2).Style.FontSize = 10
+        tblHeader.Cells(2, 0).SpanCols = 3
+        tblHeader.Cells(2, 0).Text = Msgt.ToString().Trim()
+        tblHeader.Cells(2, 0).Style.FontBold = True
+        tblHeader.Cells(2, 0).Style.TextAlignHorz = AlignHorzEnum.Center
+        tblHeader.Rows(2).Style.FontSize = 10
 
         RowCnt = 0
 
         ' Row 0 is made a page header group so the column titles repeat at the top of every page.
-        DayIbealTbl.RowGroups(0, 1).PageHeader = True
+        tblBody.RowGroups(0, 1).PageHeader = True
 
-        DayIbealTbl.Cols(0).Width = 0.9
-        DayIbealTbl.Cols(1).Width = 1.2
-        DayIbealTbl.Cols(2).Width = 2.8
-        DayIbealTbl.Cols(3).Width = 1
-        DayIbealTbl.Cols(4).Width = 0.9
-        DayIbealTbl.Cols(5).Width = 0.9
-        DayIbealTbl.Cols(6).Width = 1
-        DayIbealTbl.Cols(7).Width = 1
-        DayIbealTbl.Cols(8).Width = 0.9
-        DayIbealTbl.Cols(3).Style.TextAlignHorz = AlignHorzEnum.Far
-        DayIbealTbl.Cols(4).Style.TextAlignHorz = AlignHorzEnum.Far
-        DayIbealTbl.Cols(5).Style.TextAlignHorz = AlignHorzEnum.Far
-        DayIbealTbl.Cols(6).Style.TextAlignHorz = AlignHorzEnum.Far
-        DayIbealTbl.Cols(7).Style.TextAlignHorz = AlignHorzEnum.Far
+        tblBody.Cols(0).Width = 0.9
+        tblBody.Cols(1).Width = 1.2
+        tblBody.Cols(2).Width = 2.8
+        tblBody.Cols(3).Width = 1
+        tblBody.Cols(4).Width = 0.9
+        tblBody.Cols(5).Width = 0.9
+        tblBody.Cols(6).Width = 1
+        tblBody.Cols(7).Width = 1
+        tblBody.Cols(8).Width = 0.9
+        tblBody.Cols(3).Style.TextAlignHorz = AlignHorzEnum.Far
+        tblBody.Cols(4).Style.TextAlignHorz = AlignHorzEnum.Far
+        tblBody.Cols(5).Style.TextAlignHorz = AlignHorzEnum.Far
+        tblBody.Cols(6).Style.TextAlignHorz = AlignHorzEnum.Far
+        tblBody.Cols(7).Style.TextAlignHorz = AlignHorzEnum.Far
 
-        DayIbealTbl.Cells(0, 0).Text = "DUE DATE"
-        DayIbealTbl.Cells(0, 1).Text = "INVOICE"
-        DayIbealTbl.Cells(0, 2).Text = "DESCRIPTION"
-        DayIbealTbl.Cells(0, 3).Text = "AMOUNT"
+        tblBody.Cells(0, 0).Text = "DUE DATE"
+        tblBody.Cells(0, 1).Text = "INVOICE"
+        tblBody.Cells(0, 2).Text = "DESCRIPTION"
+        tblBody.Cells(0, 3).Text = "AMOUNT"
         ' The GST and PST column titles come from GetTaxText as of the To date, which is parsed
         ' from the control's displayed text.
-        DayIbealTbl.Cells(0, 4).Text = GetTaxText("GST", CDate(C1DToDate.Text).Date).ToString().Trim()
-        DayIbealTbl.Cells(0, 5).Text = GetTaxText("PST", CDate(C1DToDate.Text).Date).ToString().Trim()
-        DayIbealTbl.Cells(0, 6).Text = "TOTAL"
-        DayIbealTbl.Cells(0, 7).Text = "BALANCE"
-        DayIbealTbl.Cells(0, 8).Text = "INV. DATE"
+        tblBody.Cells(0, 4).Text = GetTaxText("GST", CDate(C1DToDate.Text).Date).ToString().Trim()
+        tblBody.Cells(0, 5).Text = GetTaxText("PST", CDate(C1DToDate.Text).Date).ToString().Trim()
+        tblBody.Cells(0, 6).Text = "TOTAL"
+        tblBody.Cells(0, 7).Text = "BALANCE"
+        tblBody.Cells(0, 8).Text = "INV. DATE"
 
-        DayIbealTbl.Rows(0).Style.Font = New Font("TIMES NEW ROMAN", 9, FontStyle.Bold)
-        DayIbealTbl.Rows(0).Style.TextAlignVert = AlignVertEnum.Center
-        DayIbealTbl.Rows(0).Style.TextAlignHorz = AlignHorzEnum.Center
-        DayIbealTbl.Rows(0).Style.BackColor = Color.FromArgb(225, 225, 225)
+        tblBody.Rows(0).Style.Font = New Font("TIMES NEW ROMAN", 9, FontStyle.Bold)
+        tblBody.Rows(0).Style.TextAlignVert = AlignVertEnum.Center
+        tblBody.Rows(0).Style.TextAlignHorz = AlignHorzEnum.Center
+        tblBody.Rows(0).Style.BackColor = Color.FromArgb(225, 225, 225)
 
         RowCnt = 1
 
@@ -318,37 +318,37 @@ Public Class PrPayDue
                     NewVend = True
                     lblMsg.Text = "Processing Vendor: " & VendCode1.ToString().Trim()
                     lblMsg.Refresh()
-                    DayIbealTbl.Rows(RowCnt).Style.BackColor = Color.FromArgb(225, 225, 225)
-                    DayIbealTbl.Cells(RowCnt, 0).SpanCols = 9
+                    tblBody.Rows(RowCnt).Style.BackColor = Color.FromArgb(225, 225, 225)
+                    tblBody.Cells(RowCnt, 0).SpanCols = 9
                     RowStr = ""
                     ' If the vendor is not found in TVendorTable, the heading row stays blank but
                     ' the vendor's rows and subtotal still print.
                     If TVendorTable.Find("VENDOR:" & PrepareStr(VendCode1.ToString()), "VENDOR_VENDOR", False, False) Then
                         RowStr = GetStrData(TVendorTable, "Name").ToString().Trim() & "  " & VendCode1.ToString().Trim()
                     End If
-                    DayIbealTbl.Cells(RowCnt, 0).Text = RowStr.ToString()
-                    DayIbealTbl.Rows(RowCnt).Style.Font = New Font("TIMES NEW ROMAN", 9, FontStyle.Bold)
+                    tblBody.Cells(RowCnt, 0).Text = RowStr.ToString()
+                    tblBody.Rows(RowCnt).Style.Font = New Font("TIMES NEW ROMAN", 9, FontStyle.Bold)
                     RowCnt = RowCnt + 1
                 End If
                 If TPayableTable.Get("DueDate").IsNull Then
-                    DayIbealTbl.Cells(RowCnt, 0).Text = " "
+                    tblBody.Cells(RowCnt, 0).Text = " "
                 Else
-                    DayIbealTbl.Cells(RowCnt, 0).Text = Format(TPayableTable.Get("DueDate").Value, "MMM dd, yyyy")
+                    tblBody.Cells(RowCnt, 0).Text = Format(TPayableTable.Get("DueDate").Value, "MMM dd, yyyy")
                 End If
-                DayIbealTbl.Cells(RowCnt, 1).Text = GetStrData(TPayableTable, "InvoiceNum").ToString().Trim()
-                DayIbealTbl.Cells(RowCnt, 2).Text = GetStrData(TPayableTable, "Descript").ToString().Trim()
-                DayIbealTbl.Cells(RowCnt, 3).Text = Format(GetDoubleData(TPayableTable, "Amount"), "$###,###,##0.00")
-                DayIbealTbl.Cells(RowCnt, 4).Text = Format(GetDoubleData(TPayableTable, "Gst"), "$###,###,##0.00")
-                DayIbealTbl.Cells(RowCnt, 5).Text = Format(GetDoubleData(TPayableTable, "Pst"), "$###,###,##0.00")
-                DayIbealTbl.Cells(RowCnt, 6).Text = Format(GetDoubleData(TPayableTable, "Total"), "$###,###,##0.00")
-                DayIbealTbl.Cells(RowCnt, 7).Text = Format(GetDoubleData(TPayableTable, "Outstand"), "$###,###,##0.00")
+                tblBody.Cells(RowCnt, 1).Text = GetStrData(TPayableTable, "InvoiceNum").ToString().Trim()
+                tblBody.Cells(RowCnt, 2).Text = GetStrData(TPayableTable, "Descript").ToString().Trim()
+                tblBody.Cells(RowCnt, 3).Text = Format(GetDoubleData(TPayableTable, "Amount"), "$###,###,##0.00")
+                tblBody.Cells(RowCnt, 4).Text = Format(GetDoubleData(TPayableTable, "Gst"), "$###,###,##0.00")
+                tblBody.Cells(RowCnt, 5).Text = Format(GetDoubleData(TPayableTable, "Pst"), "$###,###,##0.00")
+                tblBody.Cells(RowCnt, 6).Text = Format(GetDoubleData(TPayableTable, "Total"), "$###,###,##0.00")
+                tblBody.Cells(RowCnt, 7).Text = Format(GetDoubleData(TPayableTable, "Outstand"), "$###,###,##0.00")
                 If TPayableTable.Get("InvDate").IsNull Then
-                    DayIbealTbl.Cells(RowCnt, 8).Text = " "
+                    tblBody.Cells(RowCnt, 8).Text = " "
                 Else
-                    DayIbealTbl.Cells(RowCnt, 8).Text = Format(TPayableTable.Get("InvDate").Value, "MMM dd, yyyy")
+                    tblBody.Cells(RowCnt, 8).Text = Format(TPayableTable.Get("InvDate").Value, "MMM dd, yyyy")
                 End If
 
-                DayIbealTbl.Rows(RowCnt).Style.Font = New Font("TIMES NEW ROMAN", 9, FontStyle.Regular)
+                tblBody.Rows(RowCnt).Style.Font = New Font("TIMES NEW ROMAN", 9, FontStyle.Regular)
 
                 VendList(1) = VendList(1) + GetDoubleData(TPayableTable, "Amount")
                 VendList(2) = VendList(2) + GetDoubleData(TPayableTable, "Gst")
@@ -369,17 +369,17 @@ Public Class PrPayDue
             ' A vendor's subtotal uses a blank spanned row, the totals row and a grey separator
             ' row, and then one more step of RowCnt.
             If NewVend Then
-                DayIbealTbl.Cells(RowCnt, 0).SpanCols = 9
+                tblBody.Cells(RowCnt, 0).SpanCols = 9
                 RowCnt = RowCnt + 1
-                DayIbealTbl.Cells(RowCnt, 0).SpanCols = 2
-                DayIbealTbl.Cells(RowCnt, 0).Text = " VENDOR TOTALS:"
-                DayIbealTbl.Cells(RowCnt, 3).Text = Format(VendList(1), "$###,###,##0.00")
-                DayIbealTbl.Cells(RowCnt, 4).Text = Format(VendList(2), "$###,###,##0.00")
-                DayIbealTbl.Cells(RowCnt, 5).Text = Format(VendList(3), "$###,###,##0.00")
-                DayIbealTbl.Cells(RowCnt, 6).Text = Format(VendList(4), "$###,###,##0.00")
-                DayIbealTbl.Cells(RowCnt, 7).Text = Format(VendList(5), "$###,###,##0.00")
+                tblBody.Cells(RowCnt, 0).SpanCols = 2
+                tblBody.Cells(RowCnt, 0).Text = " VENDOR TOTALS:"
+                tblBody.Cells(RowCnt, 3).Text = Format(VendList(1), "$###,###,##0.00")
+                tblBody.Cells(RowCnt, 4).Text = Format(VendList(2), "$###,###,##0.00")
+                tblBody.Cells(RowCnt, 5).Text = Format(VendList(3), "$###,###,##0.00")
+                tblBody.Cells(RowCnt, 6).Text = Format(VendList(4), "$###,###,##0.00")
+                tblBody.Cells(RowCnt, 7).Text = Format(VendList(5), "$###,###,##0.00")
 
-                DayIbealTbl.Rows(RowCnt).Style.Font = New Font("TIMES NEW ROMAN", 9, FontStyle.Bold)
+                tblBody.Rows(RowCnt).Style.Font = New Font("TIMES NEW ROMAN", 9, FontStyle.Bold)
                 RowCnt = RowCnt + 1
 
                 ' Grand totals are built from the already rounded vendor subtotals and rounded
@@ -389,7 +389,7 @@ Public Class PrPayDue
                     vList(xRow) = Math.Round(vList(xRow), 2)
                 Next
 
-                DayIbealTbl.Rows(RowCnt).Style.BackColor = Color.FromArgb(225, 225, 225)
+                tblBody.Rows(RowCnt).Style.BackColor = Color.FromArgb(225, 225, 225)
 
                 RowCnt = RowCnt + 1
                 NewVend = False
@@ -402,29 +402,29 @@ Public Class PrPayDue
         End While
 
         ' The grand total row is always written, and it shows zeros when no rows matched.
-        DayIbealTbl.Cells(RowCnt, 0).SpanCols = 9
+        tblBody.Cells(RowCnt, 0).SpanCols = 9
         RowCnt = RowCnt + 1
-        DayIbealTbl.Cells(RowCnt, 0).SpanCols = 2
-        DayIbealTbl.Cells(RowCnt, 0).Text = " GRAND TOTALS:"
-        DayIbealTbl.Cells(RowCnt, 3).Text = Format(vList(1), "$###,###,##0.00")
-        DayIbealTbl.Cells(RowCnt, 4).Text = Format(vList(2), "$###,###,##0.00")
-        DayIbealTbl.Cells(RowCnt, 5).Text = Format(vList(3), "$###,###,##0.00")
-        DayIbealTbl.Cells(RowCnt, 6).Text = Format(vList(4), "$###,###,##0.00")
-        DayIbealTbl.Cells(RowCnt, 7).Text = Format(vList(5), "$###,###,##0.00")
+        tblBody.Cells(RowCnt, 0).SpanCols = 2
+        tblBody.Cells(RowCnt, 0).Text = " GRAND TOTALS:"
+        tblBody.Cells(RowCnt, 3).Text = Format(vList(1), "$###,###,##0.00")
+        tblBody.Cells(RowCnt, 4).Text = Format(vList(2), "$###,###,##0.00")
+        tblBody.Cells(RowCnt, 5).Text = Format(vList(3), "$###,###,##0.00")
+        tblBody.Cells(RowCnt, 6).Text = Format(vList(4), "$###,###,##0.00")
+        tblBody.Cells(RowCnt, 7).Text = Format(vList(5), "$###,###,##0.00")
 
-        DayIbealTbl.Rows(RowCnt).Style.Font = New Font("TIMES NEW ROMAN", 9, FontStyle.Bold)
+        tblBody.Rows(RowCnt).Style.Font = New Font("TIMES NEW ROMAN", 9, FontStyle.Bold)
         RowCnt = RowCnt + 1
 
-        DayIbealTbl.CellStyle.FontSize = 9
-        DayIbealTbl.CellStyle.Padding.All = ("1mm")
-        DayIbealTbl.Style.Borders.All = New LineDef("1pt", Color.Black)
-        DayIbealTbl.Style.GridLines.All = New LineDef("1pt", Color.Black)
-        DayIbealTbl.Style.GridLines.Horz = New LineDef("1pt", Color.Black)
-        DayIbealTbl.Style.GridLines.Vert = New LineDef("1pt", Color.Black)
-        Pdoc.Body.Children.Add(DayIbealTbl)
+        tblBody.CellStyle.FontSize = 9
+        tblBody.CellStyle.Padding.All = ("1mm")
+        tblBody.Style.Borders.All = New LineDef("1pt", Color.Black)
+        tblBody.Style.GridLines.All = New LineDef("1pt", Color.Black)
+        tblBody.Style.GridLines.Horz = New LineDef("1pt", Color.Black)
+        tblBody.Style.GridLines.Vert = New LineDef("1pt", Color.Black)
+        Pdoc.Body.Children.Add(tblBody)
 
-        DayIbealTbl = Nothing
-        IncomBal = Nothing
+        tblBody = Nothing
+        tblHeader = Nothing
 
         RowCnt = 0
         Msgt = Nothing

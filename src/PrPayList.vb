@@ -156,8 +156,8 @@ Public Class PrPayList
             MsgBox(ex.Message, MsgBoxStyle.Critical, "Payables Database Connection - SQL Error")
         End Try
 
-        Dim IncomBal As RenderTable = New RenderTable(Pdoc)
-        Dim DayIbealTbl As RenderTable = New RenderTable(Pdoc)
+        Dim tblHeader As RenderTable = New RenderTable(Pdoc)
+        Dim tblBody As RenderTable = New RenderTable(Pdoc)
 
         Pdoc.PageLayout.PageSettings.Landscape = True
         Pdoc.PageLayout.PageSettings.BottomMargin = ".3in"
@@ -168,60 +168,60 @@ Public Class PrPayList
 
         TSysValueTable.First()
 
-        Pdoc.PageLayout.PageHeader = IncomBal
-        IncomBal.Cols(0).SizingMode = TableSizingModeEnum.Stretch
-        IncomBal.Cols(1).SizingMode = TableSizingModeEnum.Stretch
-        IncomBal.Cols(2).SizingMode = TableSizingModeEnum.Stretch
-        IncomBal.Style.Spacing.Bottom = "2mm"
-        IncomBal.Cols(0).Style.TextAlignHorz = AlignHorzEnum.Near
-        IncomBal.Cols(1).Style.TextAlignHorz = AlignHorzEnum.Center
-        IncomBal.Cols(2).Style.TextAlignHorz = AlignHorzEnum.Far
-        IncomBal.Cells(0, 0).SpanCols = 3
-        IncomBal.Cells(0, 0).Style.TextAlignHorz = AlignHorzEnum.Center
-        IncomBal.Cells(0, 0).Text = GetStrData(TSysValueTable, "Company").ToString().Trim()
-        IncomBal.Cells(0, 0).Style.FontSize = 12
-        IncomBal.Cells(0, 0).Style.FontBold = True
-        IncomBal.Cells(0, 0).Style.FontUnderline = True
-        IncomBal.Cells(1, 0).Text = "Date: " & Format(Now.Date, "MMM dd, yyyy")
-        IncomBal.Cells(1, 0).Style.FontBold = True
-        IncomBal.Cells(1, 1).Text = "PAYABLES LIST BY INVOICE DATE"
-        IncomBal.Cells(1, 1).Style.FontBold = True
-        IncomBal.Cells(1, 1).Style.FontSize = 10
-        IncomBal.Cells(1, 2).Text = "Page: [PageNo] of  [PageCount]"
-        IncomBal.Cells(1, 2).Style.FontBold = True
-        IncomBal.Rows(1).Style.FontSize = 10
-        IncomBal.Cells(2, 0).SpanCols = 3
-        IncomBal.Cells(2, 0).Text = "FROM Payables Invoice Date: " & Format(C1DFromDate.Value, "MMM dd, yyyy") & " TO: " & Format(C1DToDate.Value, "MMM dd, yyyy")
-        IncomBal.Cells(2, 0).Style.FontBold = True
-        IncomBal.Cells(2, 0).Style.TextAlignHorz = AlignHorzEnum.Center
-        IncomBal.Rows(2).Style.FontSize = 10
+        Pdoc.PageLayout.PageHeader = tblHeader
+        tblHeader.Cols(0).SizingMode = TableSizingModeEnum.Stretch
+        tblHeader.Cols(1).SizingMode = TableSizingModeEnum.Stretch
+        tblHeader.Cols(2).SizingMode = TableSizingModeEnum.Stretch
+        tblHeader.Style.Spacing.Bottom = "2mm"
+        tblHeader.Cols(0).Style.TextAlignHorz = AlignHorzEnum.Near
+        tblHeader.Cols(1).Style.TextAlignHorz = AlignHorzEnum.Center
+        tblHeader.Cols(2).Style.TextAlignHorz = AlignHorzEnum.Far
+        tblHeader.Cells(0, 0).SpanCols = 3
+        tblHeader.Cells(0, 0).Style.TextAlignHorz = AlignHorzEnum.Center
+        tblHeader.Cells(0, 0).Text = GetStrData(TSysValueTable, "Company").ToString().Trim()
+        tblHeader.Cells(0, 0).Style.FontSize = 12
+        tblHeader.Cells(0, 0).Style.FontBold = True
+        tblHeader.Cells(0, 0).Style.FontUnderline = True
+        tblHeader.Cells(1, 0).Text = "Date: " & Format(Now.Date, "MMM dd, yyyy")
+        tblHeader.Cells(1, 0).Style.FontBold = True
+        tblHeader.Cells(1, 1).Text = "PAYABLES LIST BY INVOICE DATE"
+        tblHeader.Cells(1, 1).Style.FontBold = True
+        tblHeader.Cells(1, 1).Style.FontSize = 10
+        tblHeader.Cells(1, 2).Text = "Page: [PageNo] of  [PageCount]"
+        tblHeader.Cells(1, 2).Style.FontBold = True
+        tblHeader.Rows(1).Style.FontSize = 10
+        tblHeader.Cells(2, 0).SpanCols = 3
+        tblHeader.Cells(2, 0).Text = "FROM Payables Invoice Date: " & Format(C1DFromDate.Value, "MMM dd, yyyy") & " TO: " & Format(C1DToDate.Value, "MMM dd, yyyy")
+        tblHeader.Cells(2, 0).Style.FontBold = True
+        tblHeader.Cells(2, 0).Style.TextAlignHorz = AlignHorzEnum.Center
+        tblHeader.Rows(2).Style.FontSize = 10
 
-        DayIbealTbl.RowGroups(0, 1).PageHeader = True
-        DayIbealTbl.Cols(0).Width = 0.9
-        DayIbealTbl.Cols(1).Width = 1.2
-        DayIbealTbl.Cols(2).Width = 2.8
-        DayIbealTbl.Cols(3).Width = 1
-        DayIbealTbl.Cols(4).Width = 0.9
-        DayIbealTbl.Cols(5).Width = 0.9
-        DayIbealTbl.Cols(6).Width = 1
-        DayIbealTbl.Cols(7).Width = 1
-        DayIbealTbl.Cols(8).Width = 0.9
+        tblBody.RowGroups(0, 1).PageHeader = True
+        tblBody.Cols(0).Width = 0.9
+        tblBody.Cols(1).Width = 1.2
+        tblBody.Cols(2).Width = 2.8
+        tblBody.Cols(3).Width = 1
+        tblBody.Cols(4).Width = 0.9
+        tblBody.Cols(5).Width = 0.9
+        tblBody.Cols(6).Width = 1
+        tblBody.Cols(7).Width = 1
+        tblBody.Cols(8).Width = 0.9
         For xRow = 3 To 7
-            DayIbealTbl.Cols(xRow).Style.TextAlignHorz = AlignHorzEnum.Far
+            tblBody.Cols(xRow).Style.TextAlignHorz = AlignHorzEnum.Far
         Next
-        DayIbealTbl.Cells(0, 0).Text = "INV. DATE"
-        DayIbealTbl.Cells(0, 1).Text = "INVOICE"
-        DayIbealTbl.Cells(0, 2).Text = "DESCRIPTION"
-        DayIbealTbl.Cells(0, 3).Text = "AMOUNT"
-        DayIbealTbl.Cells(0, 4).Text = GetTaxText("GST", CDate(C1DToDate.Text).Date).ToString().Trim()
-        DayIbealTbl.Cells(0, 5).Text = GetTaxText("PST", CDate(C1DToDate.Text).Date).ToString().Trim()
-        DayIbealTbl.Cells(0, 6).Text = "TOTAL"
-        DayIbealTbl.Cells(0, 7).Text = "BALANCE"
-        DayIbealTbl.Cells(0, 8).Text = "DUE DATE"
-        DayIbealTbl.Rows(0).Style.Font = New Font("TIMES NEW ROMAN", 9, FontStyle.Bold)
-        DayIbealTbl.Rows(0).Style.TextAlignVert = AlignVertEnum.Center
-        DayIbealTbl.Rows(0).Style.TextAlignHorz = AlignHorzEnum.Center
-        DayIbealTbl.Rows(0).Style.BackColor = Color.FromArgb(225, 225, 225)
+        tblBody.Cells(0, 0).Text = "INV. DATE"
+        tblBody.Cells(0, 1).Text = "INVOICE"
+        tblBody.Cells(0, 2).Text = "DESCRIPTION"
+        tblBody.Cells(0, 3).Text = "AMOUNT"
+        tblBody.Cells(0, 4).Text = GetTaxText("GST", CDate(C1DToDate.Text).Date).ToString().Trim()
+        tblBody.Cells(0, 5).Text = GetTaxText("PST", CDate(C1DToDate.Text).Date).ToString().Trim()
+        tblBody.Cells(0, 6).Text = "TOTAL"
+        tblBody.Cells(0, 7).Text = "BALANCE"
+        tblBody.Cells(0, 8).Text = "DUE DATE"
+        tblBody.Rows(0).Style.Font = New Font("TIMES NEW ROMAN", 9, FontStyle.Bold)
+        tblBody.Rows(0).Style.TextAlignVert = AlignVertEnum.Center
+        tblBody.Rows(0).Style.TextAlignHorz = AlignHorzEnum.Center
+        tblBody.Rows(0).Style.BackColor = Color.FromArgb(225, 225, 225)
 
         RowCnt = 1
         lblMsg.Visible = True
@@ -233,50 +233,50 @@ Public Class PrPayList
             ' Rows come ordered by vendor; each vendor gets a heading row and a totals row.
             For Each dr In dsPay.Tables("PAYABLE").Rows
                 If VendCode1 Is Nothing OrElse dr("VENDOR").ToString.Trim <> VendCode1.ToString.Trim Then
-                    If VendCode1 IsNot Nothing Then RowCnt = VendorTotals(DayIbealTbl, RowCnt, VendList, vList)
+                    If VendCode1 IsNot Nothing Then RowCnt = VendorTotals(tblBody, RowCnt, VendList, vList)
                     VendCode1 = dr("VENDOR").ToString
                     lblMsg.Text = "Processing Vendor: " & VendCode1.ToString().Trim()
                     lblMsg.Refresh()
-                    DayIbealTbl.Rows(RowCnt).Style.BackColor = Color.FromArgb(225, 225, 225)
-                    DayIbealTbl.Cells(RowCnt, 0).SpanCols = 9
-                    DayIbealTbl.Cells(RowCnt, 0).Text = GetVendorName(FillInSpace(VendCode1.ToString.Trim, 20)).ToString().Trim() & "  " & VendCode1.ToString().Trim()
-                    DayIbealTbl.Rows(RowCnt).Style.Font = New Font("TIMES NEW ROMAN", 9, FontStyle.Bold)
+                    tblBody.Rows(RowCnt).Style.BackColor = Color.FromArgb(225, 225, 225)
+                    tblBody.Cells(RowCnt, 0).SpanCols = 9
+                    tblBody.Cells(RowCnt, 0).Text = GetVendorName(FillInSpace(VendCode1.ToString.Trim, 20)).ToString().Trim() & "  " & VendCode1.ToString().Trim()
+                    tblBody.Rows(RowCnt).Style.Font = New Font("TIMES NEW ROMAN", 9, FontStyle.Bold)
                     RowCnt = RowCnt + 1
                 End If
-                If Not IsDBNull(dr("INVDATE")) Then DayIbealTbl.Cells(RowCnt, 0).Text = Format(dr("INVDATE"), "MMM dd, yyyy")
-                DayIbealTbl.Cells(RowCnt, 1).Text = dr("INVOICENUM").ToString().Trim()
-                DayIbealTbl.Cells(RowCnt, 2).Text = dr("DESCRIPT").ToString().Trim()
+                If Not IsDBNull(dr("INVDATE")) Then tblBody.Cells(RowCnt, 0).Text = Format(dr("INVDATE"), "MMM dd, yyyy")
+                tblBody.Cells(RowCnt, 1).Text = dr("INVOICENUM").ToString().Trim()
+                tblBody.Cells(RowCnt, 2).Text = dr("DESCRIPT").ToString().Trim()
                 For xRow = 1 To 5
                     If IsDBNull(dr(aFld(xRow))) Then dr(aFld(xRow)) = 0
-                    DayIbealTbl.Cells(RowCnt, xRow + 2).Text = Format(CDbl(dr(aFld(xRow))), "$###,###,##0.00")
+                    tblBody.Cells(RowCnt, xRow + 2).Text = Format(CDbl(dr(aFld(xRow))), "$###,###,##0.00")
                     VendList(xRow) = Math.Round(VendList(xRow) + CDbl(dr(aFld(xRow))), 2)
                 Next
-                If Not IsDBNull(dr("DUEDATE")) Then DayIbealTbl.Cells(RowCnt, 8).Text = Format(dr("DUEDATE"), "MMM dd, yyyy")
-                DayIbealTbl.Rows(RowCnt).Style.Font = New Font("TIMES NEW ROMAN", 9, FontStyle.Regular)
+                If Not IsDBNull(dr("DUEDATE")) Then tblBody.Cells(RowCnt, 8).Text = Format(dr("DUEDATE"), "MMM dd, yyyy")
+                tblBody.Rows(RowCnt).Style.Font = New Font("TIMES NEW ROMAN", 9, FontStyle.Regular)
                 RowCnt = RowCnt + 1
             Next
         End If
-        If VendCode1 IsNot Nothing Then RowCnt = VendorTotals(DayIbealTbl, RowCnt, VendList, vList)
+        If VendCode1 IsNot Nothing Then RowCnt = VendorTotals(tblBody, RowCnt, VendList, vList)
 
         ' The grand total row is always written, and it shows zeros when no rows matched.
-        DayIbealTbl.Cells(RowCnt, 0).SpanCols = 3
-        DayIbealTbl.Cells(RowCnt, 0).Text = " GRAND TOTALS:"
+        tblBody.Cells(RowCnt, 0).SpanCols = 3
+        tblBody.Cells(RowCnt, 0).Text = " GRAND TOTALS:"
         For xRow = 1 To 5
-            DayIbealTbl.Cells(RowCnt, xRow + 2).Text = Format(vList(xRow), "$###,###,##0.00")
+            tblBody.Cells(RowCnt, xRow + 2).Text = Format(vList(xRow), "$###,###,##0.00")
         Next
-        DayIbealTbl.Rows(RowCnt).Style.Font = New Font("TIMES NEW ROMAN", 9, FontStyle.Bold)
+        tblBody.Rows(RowCnt).Style.Font = New Font("TIMES NEW ROMAN", 9, FontStyle.Bold)
 
-        DayIbealTbl.CellStyle.FontSize = 9
-        DayIbealTbl.CellStyle.Padding.All = ("1mm")
-        DayIbealTbl.Style.Borders.All = New LineDef("1pt", Color.Black)
-        DayIbealTbl.Style.GridLines.All = New LineDef("1pt", Color.Black)
-        DayIbealTbl.Style.GridLines.Horz = New LineDef("1pt", Color.Black)
-        DayIbealTbl.Style.GridLines.Vert = New LineDef("1pt", Color.Black)
-        Pdoc.Body.Children.Add(DayIbealTbl)
+        tblBody.CellStyle.FontSize = 9
+        tblBody.CellStyle.Padding.All = ("1mm")
+        tblBody.Style.Borders.All = New LineDef("1pt", Color.Black)
+        tblBody.Style.GridLines.All = New LineDef("1pt", Color.Black)
+        tblBody.Style.GridLines.Horz = New LineDef("1pt", Color.Black)
+        tblBody.Style.GridLines.Vert = New LineDef("1pt", Color.Black)
+        Pdoc.Body.Children.Add(tblBody)
 
         dsPay.Dispose()
-        DayIbealTbl = Nothing
-        IncomBal = Nothing
+        tblBody = Nothing
+        tblHeader = Nothing
         VendCode = Nothing
         VendCode1 = Nothing
         lblMsg.Visible = False
