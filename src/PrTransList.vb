@@ -180,8 +180,8 @@ Public Class PrTransList
         Pdoc.Style.FontName = "Times New Roman"
 
         ' Print Header 
-        With New With {SysVar.TSysValueTable}
-            .TSysValueTable.First()
+        With SysVar.TSysValueTable
+            .First()
 
             ' The header table is the page header, so it repeats on every page. [PageNo] and
             ' [PageCount] are filled in by Pdoc.Generate.
@@ -196,7 +196,7 @@ Public Class PrTransList
 
             pTable1.Cells(0, 0).SpanCols = 3
             pTable1.Cells(0, 0).Style.TextAlignHorz = C1.C1Preview.AlignHorzEnum.Center
-            pTable1.Cells(0, 0).Text = DBFOpen.GetStrData(.TSysValueTable, "Company").ToString.Trim
+            pTable1.Cells(0, 0).Text = DBFOpen.GetStrData(SysVar.TSysValueTable, "Company").ToString.Trim
             pTable1.Cells(0, 0).Style.FontSize = 12
             pTable1.Cells(0, 0).Style.FontBold = True
             pTable1.Cells(0, 0).Style.FontUnderline = True
