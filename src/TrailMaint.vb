@@ -135,7 +135,7 @@ Public Class TrailMaint
                     nTId = CLng(Val(DbGEqMaint(DbGEqMaint.Bookmark, 5)))
                     ' The table is positioned on the record by id, and it is deleted only if the
                     ' lock is obtained. The row is unlocked after Post.
-                    If SysVar.TEqMaintTable.Find("EQMAINTID:" & CStr(nTId), "EQMAINT_EQMAINTID", False, False) Then
+                    If SysVar.TEqMaintTable.Find("EQMAINTID:" & nTId, "EQMAINT_EQMAINTID", False, False) Then
                         If DBFOpen.LockRecord(SysVar.TEqMaintTable, "Trailer Maintenance Record") = True Then
                             Dim nRowId As Long = SysVar.TEqMaintTable.CurrentRow.RowId
                             SysVar.TEqMaintTable.Delete()

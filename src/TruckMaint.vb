@@ -135,7 +135,7 @@ Public Class TruckMaint
                     nTId = CLng(Val(DbGTrMaint(DbGTrMaint.Bookmark, 5)))
                     ' The table is positioned on the record by id, and it is deleted only if the
                     ' lock is obtained. The row is unlocked after Post.
-                    If SysVar.TTrMaintTable.Find("MAINTID:" & CStr(nTId), "TRMAINT_MAINTID", False, False) Then
+                    If SysVar.TTrMaintTable.Find("MAINTID:" & nTId, "TRMAINT_MAINTID", False, False) Then
                         If DBFOpen.LockRecord(SysVar.TTrMaintTable, "Truck Maintenance Record") = True Then
                             Dim nRowId As Long = SysVar.TTrMaintTable.CurrentRow.RowId
                             SysVar.TTrMaintTable.Delete()

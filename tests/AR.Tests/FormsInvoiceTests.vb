@@ -138,7 +138,7 @@ Public Class FormsInvoiceTests
         SysVar.TOffSetTable.PutString("LineType", "PAY")
         SysVar.TOffSetTable.PutDouble("Amount", 40)
         SysVar.TOffSetTable.Post()
-        Assert.Equal(110.0, CDbl(SysFunc.GetInvoiceBalance(1)), 2)
+        Assert.Equal(110.0, SysFunc.GetInvoiceBalance(1), 2)
 
         Dim f As New Reverse
         TestHelp.Answer(Sub() f.Show(), Sub(w) Press(w, "OK"))
@@ -149,7 +149,7 @@ Public Class FormsInvoiceTests
                             If AllButtons(w).Exists(Function(b) b.Text.Replace("&", "") = "Yes") Then Press(w, "Yes") Else Press(w, "OK")
                         End Sub)
         f.Close()
-        Assert.Equal(150.0, CDbl(SysFunc.GetInvoiceBalance(1)), 2)
+        Assert.Equal(150.0, SysFunc.GetInvoiceBalance(1), 2)
         Assert.True(SysVar.TInvoiceTable.Find("INVOICE:1", "INVOICE_INVOICE", False, False))
         Assert.Equal(150.0, DBFOpen.GetDoubleData(SysVar.TInvoiceTable, "OutStand"), 2)
         Assert.False(SysVar.TCashTable.Find("TRANSNO:2", "CASH_TRANSNO", False, False))
@@ -457,7 +457,7 @@ Public Class FormsInvoiceTests
         TestHelp.Answer(Sub() Click(d, "btnSave"), Sub(w) Press(w, "No"))
         TestHelp.Answer(Sub() Click(d, "btnSave"), Sub(w) Press(w, "Yes"))
         d.Close()
-        Assert.Equal(0.0, CDbl(SysFunc.GetInvoiceBalance(1)), 2)
+        Assert.Equal(0.0, SysFunc.GetInvoiceBalance(1), 2)
 
         AddInvoice(2, True, 50)
         AddTrans(2, 2, "I", 50, 0)
@@ -468,7 +468,7 @@ Public Class FormsInvoiceTests
         TestHelp.Answer(Sub() Click(n, "btnSave"), Sub(w) Press(w, "No"))
         TestHelp.Answer(Sub() Click(n, "btnSave"), Sub(w) Press(w, "Yes"))
         n.Close()
-        Assert.Equal(30.0, CDbl(SysFunc.GetInvoiceBalance(2)), 2)
+        Assert.Equal(30.0, SysFunc.GetInvoiceBalance(2), 2)
     End Sub
 
     ''' <summary>Saving an invoice header keeps its remarks and its own tax-exempt flag.</summary>
