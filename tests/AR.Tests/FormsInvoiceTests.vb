@@ -4,8 +4,8 @@ Imports VistaDB
 Imports VistaDB.DDA
 
 ''' <summary>
-''' One test per job of the invoice, receipt, report and payables forms of issues 12 and 14,
-''' driven through the forms as the program opens them.
+''' One test per job of the invoice, receipt, report and payables forms, driven through the
+''' forms as the program opens them.
 ''' </summary>
 Public Class FormsInvoiceTests
     Implements IDisposable

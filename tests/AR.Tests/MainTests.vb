@@ -3,8 +3,7 @@ Imports C1.Win.C1TrueDBGrid
 Imports C1.Win.C1Preview
 
 ''' <summary>
-''' Issue 15: the events the main window and the job editor now handle, each through the job it
-''' carries.
+''' The events the main window and the job editor handle, each through the job it carries.
 ''' </summary>
 Public Class MainTests
     Implements IDisposable
@@ -90,7 +89,7 @@ Public Class MainTests
         End Using
     End Sub
 
-    ''' <summary>Issue 21: a job saved in EditJob (which writes no COMPLETE) is listed by To Dispatch.</summary>
+    ''' <summary>A job saved in EditJob (which writes no COMPLETE) is listed by To Dispatch.</summary>
     <Fact>
     Public Sub EditJob_SavedJobIsListedToDispatch()
         SysVar.iRetVal = ""
