@@ -910,7 +910,7 @@ skipnext:
     '+++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++
     Private Sub mnuSystemPostingPeriod_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuSystemPostingPeriod.Click
         '+++ This Event Opens the Transactions Posting Period Form
-        If SysFunc.ScrAccess(1, "W") = True Then
+        If SysFunc.ScrAccess(EnumScrId.System_Configuration, "W") = True Then
             Dim frm As New FrmFiscalDates
             frm.ShowDialog()
             frm.Dispose()
@@ -919,7 +919,7 @@ skipnext:
     '+++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++
     Private Sub mnuSystemSalesTax_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuSystemSalesTax.Click
         '+++ This Event Opens the Sales Tax Defaults Form
-        If SysFunc.ScrAccess(1, "W") = True Then
+        If SysFunc.ScrAccess(EnumScrId.System_Configuration, "W") = True Then
             System.Windows.Forms.Cursor.Current = Cursors.WaitCursor
             Dim frm As New TaxDefault
             frm.Show()

@@ -18,7 +18,7 @@ Partial Public Class FrmMain
     '+++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++
     Private Sub mnuSystemEmailDef_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuSystemEmailDef.Click
         '+++ This Event Opens the E-Mail Defaults Form
-        If SysFunc.ScrAccess(1, "W") = True Then
+        If SysFunc.ScrAccess(EnumScrId.System_Configuration, "W") = True Then
             System.Windows.Forms.Cursor.Current = Cursors.WaitCursor
             Dim frm As New EMailDef
             frm.Show()
@@ -48,7 +48,7 @@ Partial Public Class FrmMain
     '+++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++
     Private Sub mnySystemChequeLayout_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnySystemChequeLayout.Click
         '+++ This Event Opens the Cheque Layout Form
-        If SysFunc.ScrAccess(1, "W") = True Then
+        If SysFunc.ScrAccess(EnumScrId.System_Configuration, "W") = True Then
             System.Windows.Forms.Cursor.Current = Cursors.WaitCursor
             Dim frm As New ChqLayout
             frm.Show()
@@ -61,7 +61,7 @@ Partial Public Class FrmMain
         Dim cUser As String
         Dim cGrid As String
 
-        If SysFunc.ScrAccess(1, "W") = False Then Exit Sub
+        If SysFunc.ScrAccess(EnumScrId.System_Configuration, "W") = False Then Exit Sub
         If MsgBox("Reset all Grid Layouts to their Default Settings?", MsgBoxStyle.YesNo, "Reset Grid Layout") = MsgBoxResult.No Then Exit Sub
 
         cUser = SysFunc.FillInSpace(SysVar.iUserId.ToString.Trim.ToUpper, 10)
@@ -120,7 +120,7 @@ Partial Public Class FrmMain
         Dim cOldStatus As String
         Dim nFixed As Integer = 0
 
-        If SysFunc.ScrAccess(1, "W") = False Then Exit Sub
+        If SysFunc.ScrAccess(EnumScrId.System_Configuration, "W") = False Then Exit Sub
         If MsgBox("Check the Balance of every Posted Invoice against its A/R Transactions and Correct it?", MsgBoxStyle.YesNo, "Data Integrity") = MsgBoxResult.No Then Exit Sub
 
         System.Windows.Forms.Cursor.Current = Cursors.WaitCursor

@@ -163,7 +163,7 @@ Public Class FrmVendor
     End Sub
 
     Private Sub btnAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAdd.Click
-        If ScrAccess(10, "W") = False Then Return
+        If ScrAccess(EnumScrId.Vendor_Setup, "W") = False Then Return
         BtnSet(True)
         lNewRec = True
         lAddErr = False
@@ -245,7 +245,7 @@ Public Class FrmVendor
     Private Sub btnEdit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEdit.Click
         If DbGVend.Bookmark < 0 Then Return
         cVendor = DbGVend.Item(DbGVend.Bookmark, 0).ToString
-        If ScrAccess(10, "W") = False Then Return
+        If ScrAccess(EnumScrId.Vendor_Setup, "W") = False Then Return
 
         lNewRec = False
         lAddErr = False
