@@ -503,11 +503,11 @@ Public Class ImpCust
 
             End If
         Next ct
-        ' NextCustNo is set 100 above the highest imported id. For example, a highest id of 2450
-        ' gives 2550. This runs even when no row was inserted, and then it writes 100. First()
-        ' positions on the first row before it is locked and written.
+        ' NextCustNo is set 100 above the highest imported id when that is above its stored value.
+        ' For example, a highest id of 2450 gives 2550. It is never lowered, also when no row was
+        ' inserted. First() positions on the first row before it is locked and written.
         SysVar.TSysValueTable.First()
-        nHigh = nHigh + 100
+        nHigh = Math.Max(nHigh + 100, DBFOpen.GetInt64Data(SysVar.TSysValueTable, "NextCustNo"))
         DBFOpen.LockRecord(SysVar.TSysValueTable, "System Defaults Record")
         SysVar.TSysValueTable.PutInt64("NextCustNo", nHigh)
         SysVar.TSysValueTable.Post()

@@ -255,4 +255,28 @@ Public Class FormsTablesTests
                             End Sub)
         End Using
     End Sub
+
+    ''' <summary>A customer import whose ids are far below the stored next customer number
+    ''' leaves that number as it was.</summary>
+    <Fact>
+    Public Sub ImpCust_KeepsHigherNextCustNo()
+        SysVar.TSysValueTable.First()
+        SysVar.TSysValueTable.PutInt64("NextCustNo", 5000)
+        SysVar.TSysValueTable.Post()
+        ' One sheet row as Load puts it in the grid: id, code, company, address, city line, phone.
+        Dim dt As New DataTable
+        For i As Integer = 1 To 6
+            dt.Columns.Add("C" & i)
+        Next
+        dt.Rows.Add("10", "ACME", "ACME LTD", "1 MAIN ST", "VANCOUVER BC V6B 1A1", "604-555-1234")
+        Using f As New ImpCust("CUST")
+            f.Show()
+            f.C1FCNExcel.DataSource = dt
+            f.C1NFromRow.Value = 1
+            f.C1NToRow.Value = 1
+            TestHelp.Answer(Sub() f.btnImport.PerformClick())
+        End Using
+        Assert.Equal(1L, Count("SELECT COUNT(*) FROM CUSTOMER WHERE CUST_ID = 10"))
+        Assert.Equal(5000L, Count("SELECT NEXTCUSTNO FROM SYSVALUE"))
+    End Sub
 End Class
