@@ -139,8 +139,8 @@ Public Class SelVdb
 
         If Me.ChkCurr.Checked Then
             Dim cDBFPathFile As String = lblPath.Text.ToString.Trim
-            ' Any exception on this path is ignored. A missing file or a failure leaves bReIndex
-            ' False, and the dialog closes with No.
+            ' A missing file leaves bReIndex False, and the dialog closes with No. An exception on
+            ' this path is shown and also closes the dialog with No.
             Try
                 If IO.File.Exists(cDBFPathFile.ToString) Then
                     bReIndex = True
@@ -160,7 +160,8 @@ Public Class SelVdb
                     End If
                 End If
             Catch ex As Exception
-
+                bReIndex = False
+                MsgBox(ex.Message, MsgBoxStyle.Critical, "System Data File Access")
             End Try
             cDBFPathFile = Nothing
             If Not bReIndex Then
@@ -478,7 +479,8 @@ Public Class SelVdb
 
     ''' <summary>
     ''' Loads the exported XML rows into BLANK.VDB5, which holds the new structure, then replaces
-    ''' the data file with it and removes BLANK.VDB5.
+    ''' the data file with it and removes BLANK.VDB5. If the open or import fails, the message is
+    ''' shown and the data file is left as it was.
     ''' </summary>
     Private Sub ImportToNewStruXML()
         Dim frmMyStatus As New frmStatus
@@ -504,7 +506,8 @@ Public Class SelVdb
             db1.Close()
         Catch exp_ As VistaDB.Diagnostic.VistaDBException
             MsgBox("CANNOT Open Database. Database locked by Another User." & exp_.Message, MsgBoxStyle.Critical, "System Data File Access")
-
+            frmMyStatus.Dispose()
+            Exit Sub
         End Try
         db1 = Nothing
         cXMLFile = Nothing
@@ -933,7 +936,7 @@ Public Class SelVdb
                 If SysVar.TDrAmtTable.Find("JOBNO:" & SysFunc.PrepareStr(cJobNo.ToString), "DRAMT_JOBNO", False, False) Then
                     bDispatched = True
                 End If
-                If DBFOpen.LockRecord(SysVar.TInvoiceTable, "Invoice record") Then
+                If DBFOpen.LockRecord(SysVar.TJobNoTable, "Job record") Then
                     SysVar.TJobNoTable.PutBoolean("Complete", bFound)
                     SysVar.TJobNoTable.PutBoolean("Dispatched", bDispatched)
                     SysVar.TJobNoTable.Post()

@@ -318,4 +318,54 @@ Public Class FormsStartTests
         Assert.Equal("PKU: PORT", DBFOpen.GetStrData(SysVar.TTxtMsgTable, "MessageText").Trim)
     End Sub
 
+    ''' <summary>Opens the data file at upgrade stage 9 through SelVdb's current-file choice, after
+    ''' cSetUp has run on the data folder, and returns the titles of the windows shown.</summary>
+    Private Shared Function OpenCurrentAtStage9(ByVal cSetUp As Action(Of String), ByRef nResult As DialogResult) As List(Of String)
+        With SysVar.TSysValueTable
+            .First() : .PutInt64("SysUpdate", 9) : .Post()
+        End With
+        TestHelp.CloseSet()
+        cSetUp(SysVar.iDataFilePath)
+        Dim aTitles As New List(Of String)
+        Using f As New SelVdb(SysVar.iDataFilePath)
+            f.Show()
+            f.ChkCurr.Checked = True
+            TestHelp.Answer(Sub() f.btnNext.PerformClick(), Sub(w)
+                                                               aTitles.Add(w.Text)
+                                                               w.Close()
+                                                           End Sub)
+            nResult = f.DialogResult
+        End Using
+        Return aTitles
+    End Function
+
+    <Fact>
+    Public Sub SelVdb_ImportIntoBlankFails_DataFileKeepsItsRows()
+        AddJob()
+        ' Another user holds BLANK.VDB5 alone, so the import into it fails.
+        Dim oOther As VistaDB.DDA.IVistaDBDatabase = Nothing
+        Dim nResult As DialogResult
+        Dim aTitles = OpenCurrentAtStage9(Sub(cDir)
+                                              File.Copy(Path.Combine(TestHelp.AppDir(), "BLANK.VDB5"), cDir & "BLANK.VDB5")
+                                              oOther = VistaDB.DDA.VistaDBEngine.Connections.OpenDDA().OpenDatabase(cDir & "BLANK.VDB5", VistaDB.VistaDBDatabaseOpenMode.ExclusiveReadWrite, Nothing)
+                                          End Sub, nResult)
+        oOther.Close()
+        Assert.Contains("System Data File Access", aTitles)
+        DBFOpen.OpenAllDbf()
+        Dim nJobs As Long = SysVar.TJobNoTable.RowCount
+        DBFOpen.CloseAllFiles()
+        Assert.Equal(2L, nJobs)
+    End Sub
+
+    <Fact>
+    Public Sub SelVdb_CurrentFileStepThrows_IsShownAndClosesWithNo()
+        ' A folder in the way of the XML export makes that step throw.
+        Dim nResult As DialogResult
+        Dim aTitles = OpenCurrentAtStage9(Sub(cDir) Directory.CreateDirectory(cDir & "TEST.XML"), nResult)
+        ' CreateTransferXML leaves its status window up when the export throws; it is closed here.
+        For Each f As frmStatus In Application.OpenForms.OfType(Of frmStatus).ToList : f.Dispose() : Next
+        Assert.Contains("System Data File Access", aTitles)
+        Assert.Equal(DialogResult.No, nResult)
+    End Sub
+
 End Class

@@ -82,6 +82,45 @@ Public Class StartTests
         End Try
     End Sub
 
+    ''' <summary>The stage 4 upgrade, run on the current data file from SelVdb, marks an invoiced
+    ''' job Complete while another user has that job's invoice open.</summary>
+    <Fact>
+    Public Sub StageFourUpgradeCompletesInvoicedJobWhileItsInvoiceIsOpenElsewhere()
+        TestHelp.OpenNewSet()
+        SysVar.TInvoiceTable.Insert() : SysVar.TInvoiceTable.PutInt64("Invoice", 1) : SysVar.TInvoiceTable.Post()
+        With SysVar.TJobNoTable
+            .Insert() : .PutString("JobNo", "J1") : .PutInt64("Invoice", 1) : .PutBoolean("Complete", False) : .Post()
+        End With
+        SysVar.TSysValueTable.First()
+        SysVar.TSysValueTable.PutInt64("SysUpdate", 4)
+        SysVar.TSysValueTable.Post()
+        TestHelp.CloseSet()
+        Dim db2 As VistaDB.DDA.IVistaDBDatabase = VistaDB.DDA.VistaDBEngine.Connections.OpenDDA().OpenDatabase(SysVar.iDataFilePath & SysVar.iDataFileName, VistaDB.VistaDBDatabaseOpenMode.NonexclusiveReadWrite, Nothing)
+        Try
+            Dim tOther As VistaDB.DDA.IVistaDBTable = db2.OpenTable("INVOICE", False, False)
+            Assert.True(tOther.Find("INVOICE:1", "INVOICE_INVOICE", False, False))
+            tOther.Lock(tOther.CurrentRow.RowId)
+            Dim f As New SelVdb
+            TestHelp.Answer(Sub()
+                                f.Show()
+                                f.ChkCurr.Checked = True
+                                f.btnNext.PerformClick()
+                            End Sub)
+            f.Close()
+        Finally
+            db2.Close()
+        End Try
+        DBFOpen.OpenAllDbf()
+        Try
+            SysVar.TSysValueTable.First()
+            Assert.Equal(7L, DBFOpen.GetInt64Data(SysVar.TSysValueTable, "SysUpdate"))
+            Assert.True(SysVar.TJobNoTable.Find("JOBNO:" & SysFunc.PrepareStr(SysFunc.FillInSpace("J1", 10)), "JOBNO_JOBNO", False, False))
+            Assert.True(CBool(SysVar.TJobNoTable.Get("Complete").Value))
+        Finally
+            DBFOpen.CloseAllFiles()
+        End Try
+    End Sub
+
     Private Shared Iterator Function MenuLeaves(ByVal items As ToolStripItemCollection) As IEnumerable(Of ToolStripMenuItem)
         For Each oItem As ToolStripItem In items
             Dim oMenu As ToolStripMenuItem = TryCast(oItem, ToolStripMenuItem)
