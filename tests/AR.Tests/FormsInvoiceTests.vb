@@ -15,7 +15,6 @@ Public Class FormsInvoiceTests
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        If oOtherUser IsNot Nothing Then oOtherUser.Close()
         TestHelp.CloseSet()
     End Sub
 
@@ -193,18 +192,6 @@ Public Class FormsInvoiceTests
         f.Close()
     End Sub
 
-    Private oOtherUser As IVistaDBDatabase
-
-    ''' <summary>Another user's handle on the data set, holding the lock of the row of cTable that
-    ''' cKey finds in index cIndex.</summary>
-    Private Function LockByOtherUser(ByVal cTable As String, ByVal cKey As String, ByVal cIndex As String) As IVistaDBTable
-        oOtherUser = VistaDBEngine.Connections.OpenDDA().OpenDatabase(SysVar.iDataFilePath & SysVar.iDataFileName, VistaDBDatabaseOpenMode.NonexclusiveReadWrite, Nothing)
-        Dim t As IVistaDBTable = oOtherUser.OpenTable(cTable, False, False)
-        Assert.True(t.Find(cKey, cIndex, False, False))
-        t.Lock(t.CurrentRow.RowId)
-        Return t
-    End Function
-
     ''' <summary>Presses Reverse and answers Yes to its question; every other box is closed. A
     ''' reversal that asks again and again is let go (the lock released) after six boxes, so the
     ''' count shows it. Returns the number of boxes shown.</summary>
@@ -235,7 +222,7 @@ Public Class FormsInvoiceTests
         With SysVar.TPayDetTable
             .Insert() : .PutInt64("PayTrans", 5) : .PutInt64("PayId", 1) : .PutDouble("Amount", 100) : .Post()
         End With
-        Dim tOther As IVistaDBTable = LockByOtherUser("PAYDET", "PAYTRANS:5", "PAYDET_PAYTRANS")
+        Dim tOther As IVistaDBTable = TestHelp.LockByOtherUser("PAYDET", "PAYTRANS:5", "PAYDET_PAYTRANS")
         Dim f As New ApRev
         TestHelp.Answer(Sub() f.Show(), Sub(w) Press(w, "OK"))
         CType(Ctl(f, "txtSchVendor"), TextBox).Text = "V1"
@@ -263,7 +250,7 @@ Public Class FormsInvoiceTests
             .Insert() : .PutInt64("DrAmtNum", 3) : .PutInt64("DrPayNum", 9) : .PutString("OwnId", "OWN1") : .PutDouble("Amount", 250)
             .PutDouble("AmtPaid", 250) : .PutDouble("Outstand", 0) : .PutString("DrStatus", "PAID") : .Post()
         End With
-        Dim tOther As IVistaDBTable = LockByOtherUser("DRAMT", "DRAMTNUM:3", "DRAMT_DRAMTNUM")
+        Dim tOther As IVistaDBTable = TestHelp.LockByOtherUser("DRAMT", "DRAMTNUM:3", "DRAMT_DRAMTNUM")
         Dim f As New RevDrPay
         TestHelp.Answer(Sub() f.Show(), Sub(w) Press(w, "OK"))
         CType(Ctl(f, "txtSchId"), TextBox).Text = "OWN1"
@@ -282,7 +269,7 @@ Public Class FormsInvoiceTests
             .Insert() : .PutInt64("PayId", 1) : .PutString("Vendor", "V1") : .PutString("Status", "DUE")
             .PutDouble("Total", 80) : .PutDouble("Amt_Paid", 0) : .PutDouble("OutStand", 80) : .Post()
         End With
-        LockByOtherUser("PAYABLE", "PAYID:1", "PAYABLE_PAYID")
+        TestHelp.LockByOtherUser("PAYABLE", "PAYID:1", "PAYABLE_PAYID")
         Using f As New PayOnePay(1)
             f.Show()
             TestHelp.Answer(Sub() Click(f, "btnPost"),
@@ -407,29 +394,22 @@ Public Class FormsInvoiceTests
         AddTrans(1, 1, "I", 150, 0)
         SysVar.TTransTable.PutDateTime("TransDate", SysVar.TSysValueTable.Get("FiscalStart").Value)
         SysVar.TTransTable.Post()
-        Dim db2 As VistaDB.DDA.IVistaDBDatabase = VistaDB.DDA.VistaDBEngine.Connections.OpenDDA().OpenDatabase(SysVar.iDataFilePath & SysVar.iDataFileName, VistaDB.VistaDBDatabaseOpenMode.NonexclusiveReadWrite, Nothing)
-        Try
-            Dim tOther As VistaDB.DDA.IVistaDBTable = db2.OpenTable("TRANS", False, False)
-            Assert.True(tOther.Find("TRANSNO:1", "TRANS_TRANSNO", False, False))
-            tOther.Lock(tOther.CurrentRow.RowId)
-            Dim f As New FrmInv
-            TestHelp.Answer(Sub() f.Show(), Sub(w) Press(w, "OK"))
-            Dim nLockMsgs As Integer = 0
-            TestHelp.Answer(Sub() CallPrivate(f, "mnuPostReOpen_Click", f, EventArgs.Empty),
-                            Sub(w)
-                                ' Before the mend every pass met the lock again; after the third
-                                ' message the other user lets go, so such a run ends.
-                                If w.Text = "Record lock failed" Then nLockMsgs += 1
-                                If nLockMsgs = 3 Then tOther.Unlock(tOther.CurrentRow.RowId)
-                                If AllButtons(w).Exists(Function(b) b.Text.Replace("&", "") = "Yes") Then Press(w, "Yes") Else Press(w, "OK")
-                            End Sub)
-            f.Close()
-            Assert.Equal(1, nLockMsgs)
-            Assert.True(SysVar.TTransTable.Find("TRANSNO:1", "TRANS_TRANSNO", False, False))
-            Assert.True(SysFunc.IsInvoicePosted(1))
-        Finally
-            db2.Close()
-        End Try
+        Dim tOther As IVistaDBTable = TestHelp.LockByOtherUser("TRANS", "TRANSNO:1", "TRANS_TRANSNO")
+        Dim f As New FrmInv
+        TestHelp.Answer(Sub() f.Show(), Sub(w) Press(w, "OK"))
+        Dim nLockMsgs As Integer = 0
+        TestHelp.Answer(Sub() CallPrivate(f, "mnuPostReOpen_Click", f, EventArgs.Empty),
+                        Sub(w)
+                            ' Before the mend every pass met the lock again; after the third
+                            ' message the other user lets go, so such a run ends.
+                            If w.Text = "Record lock failed" Then nLockMsgs += 1
+                            If nLockMsgs = 3 Then tOther.Unlock(tOther.CurrentRow.RowId)
+                            If AllButtons(w).Exists(Function(b) b.Text.Replace("&", "") = "Yes") Then Press(w, "Yes") Else Press(w, "OK")
+                        End Sub)
+        f.Close()
+        Assert.Equal(1, nLockMsgs)
+        Assert.True(SysVar.TTransTable.Find("TRANSNO:1", "TRANS_TRANSNO", False, False))
+        Assert.True(SysFunc.IsInvoicePosted(1))
     End Sub
 
     ''' <summary>A credit note keeps its sign when the first save is declined, and an amount

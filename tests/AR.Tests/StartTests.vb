@@ -95,21 +95,15 @@ Public Class StartTests
         SysVar.TSysValueTable.PutInt64("SysUpdate", 4)
         SysVar.TSysValueTable.Post()
         TestHelp.CloseSet()
-        Dim db2 As VistaDB.DDA.IVistaDBDatabase = VistaDB.DDA.VistaDBEngine.Connections.OpenDDA().OpenDatabase(SysVar.iDataFilePath & SysVar.iDataFileName, VistaDB.VistaDBDatabaseOpenMode.NonexclusiveReadWrite, Nothing)
-        Try
-            Dim tOther As VistaDB.DDA.IVistaDBTable = db2.OpenTable("INVOICE", False, False)
-            Assert.True(tOther.Find("INVOICE:1", "INVOICE_INVOICE", False, False))
-            tOther.Lock(tOther.CurrentRow.RowId)
-            Dim f As New SelVdb
-            TestHelp.Answer(Sub()
-                                f.Show()
-                                f.ChkCurr.Checked = True
-                                f.btnNext.PerformClick()
-                            End Sub)
-            f.Close()
-        Finally
-            db2.Close()
-        End Try
+        TestHelp.LockByOtherUser("INVOICE", "INVOICE:1", "INVOICE_INVOICE")
+        Dim f As New SelVdb
+        TestHelp.Answer(Sub()
+                            f.Show()
+                            f.ChkCurr.Checked = True
+                            f.btnNext.PerformClick()
+                        End Sub)
+        f.Close()
+        TestHelp.CloseSet()
         DBFOpen.OpenAllDbf()
         Try
             SysVar.TSysValueTable.First()

@@ -31,12 +31,25 @@ Public Module TestHelp
     Private lOpen As Boolean
 
     Public Sub CloseSet()
+        If oOtherUser IsNot Nothing Then oOtherUser.Close() : oOtherUser = Nothing
         If lOpen Then
             lOpen = False
             SysVar.TCon.Close()
             DBFOpen.CloseAllFiles()
         End If
     End Sub
+
+    Private oOtherUser As VistaDB.DDA.IVistaDBDatabase
+
+    ''' <summary>Another user's handle on the data set, holding the lock of the row of cTable that
+    ''' cKey finds in index cIndex until CloseSet.</summary>
+    Public Function LockByOtherUser(ByVal cTable As String, ByVal cKey As String, ByVal cIndex As String) As VistaDB.DDA.IVistaDBTable
+        oOtherUser = VistaDB.DDA.VistaDBEngine.Connections.OpenDDA().OpenDatabase(SysVar.iDataFilePath & SysVar.iDataFileName, VistaDB.VistaDBDatabaseOpenMode.NonexclusiveReadWrite, Nothing)
+        Dim t As VistaDB.DDA.IVistaDBTable = oOtherUser.OpenTable(cTable, False, False)
+        Assert.True(t.Find(cKey, cIndex, False, False))
+        t.Lock(t.CurrentRow.RowId)
+        Return t
+    End Function
 
     ''' <summary>The folder of AR.exe, where the shipped data files are.</summary>
     Public Function AppDir() As String
